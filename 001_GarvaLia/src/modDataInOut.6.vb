@@ -5,11 +5,6 @@ Partial Module modDataInOut
 #Region "Unit Test"
 #End Region
 
-    Private Function EscapeSqlValue(ByVal sValue As String) As String
-        If sValue Is Nothing Then Return ""
-        Return sValue.Replace("\", "\\").Replace("'", "''")
-    End Function
-
     Public Function GetDocumentRevisionIDFromPurchaseID(ByVal PurchaseID As String) As String
         Dim ReturnThis As String = ""
         Dim MyTable As New DataTable

@@ -10,6 +10,15 @@ Module modProgram
     Public gsUserName As String = ""
     Public gsUserID As String = ""
 
+    Public gsWebService As String = ""
+    Public gbWebServiceOverWriteSecurity As Boolean
+    Public gbWebServiceSecure As Boolean = True
+    Public gbCertificateAcceptAny As Boolean
+    Public goSecurityProtocolType As System.Net.SecurityProtocolType = System.Net.SecurityProtocolType.SystemDefault
+    Public gsSugarURL As String = ""
+    Public gsSugarPassword As String = ""
+    Public gsBackgroundImage As String = ""
+
 
     Public gbUseFortiNet As Boolean
 

@@ -17,6 +17,13 @@ Module modShortcut
 
 #Region " General Shortcut Keys "
 
+    ' The form that has the focus, where FindKey looks when no form is given.
+    Public ReadOnly Property ActiveForm As System.Windows.Forms.Form
+        Get
+            Return System.Windows.Forms.Form.ActiveForm
+        End Get
+    End Property
+
     ''' <summary>
     ''' True when a GeneralButton directly on the form has an access key matching KeyString,
     ''' ignoring case. Example: "&amp;Print" matches "p". Only the first "&amp;" is examined, and
