@@ -1,21 +1,19 @@
 #!/bin/bash
-# Stand-in services: builds the kernel32 stub, starts MariaDB (the SugarCRM database) with a fresh schema, and SugarServer (the SugarCRM server); "stop" stops SugarServer.
+# Stand-in services: starts MariaDB (the SugarCRM database) with a fresh schema, and SugarServer (the SugarCRM server); "stop" stops SugarServer.
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
-port=${GARVALIA_PORT:-8443} data=/tmp/garvalia-mariadb pidf=/tmp/sugarserver.pid log=/tmp/sugarserver.log
+port=${GARVALIA_PORT:-8443} dbport=${GARVALIA_DBPORT:-3306}
+data=/tmp/garvalia-mariadb-$dbport pidf=/tmp/sugarserver-$port.pid log=/tmp/sugarserver-$port.log
 stop() { [ -f $pidf ] && kill "$(cat $pidf)" 2>/dev/null && while kill -0 "$(cat $pidf)" 2>/dev/null; do sleep 0.2; done; rm -f $pidf; }
 fail() { echo "services.sh: $1" >&2; tail -n 20 "$2" >&2; exit 1; }
 if [ "$1" = stop ]; then stop; exit 0; fi
-
-command -v gcc >/dev/null || DEBIAN_FRONTEND=noninteractive apt-get install -y -qq gcc >/dev/null 2>&1
-gcc -shared -fPIC -O2 -o "$here/kernel32/libkernel32stub.so" "$here/kernel32/kernel32stub.c"
 
 sql() { mariadb --socket=$data/sock -uroot "$@"; }
 if ! sql -e 'SELECT 1' >/dev/null 2>&1; then
   [ -d $data/mysql ] || mariadb-install-db --user=root --datadir=$data --auth-root-authentication-method=normal >$data.install.log 2>&1 \
     || fail "mariadb-install-db failed" $data.install.log
   setsid mariadbd --no-defaults --user=root --datadir=$data --socket=$data/sock --pid-file=$data/pid --bind-address=127.0.0.1 \
-    --port=3306 --sql-mode=NO_ENGINE_SUBSTITUTION --log-error=$data/error.log </dev/null >/dev/null 2>&1 &
+    --port=$dbport --sql-mode=NO_ENGINE_SUBSTITUTION --log-error=$data/error.log </dev/null >/dev/null 2>&1 &
   for i in $(seq 150); do sql -e 'SELECT 1' >/dev/null 2>&1 && break; sleep 0.2; done
   sql -e 'SELECT 1' >/dev/null 2>&1 || fail "MariaDB did not start" $data/error.log
 fi
@@ -24,7 +22,7 @@ sql sugarcrm <"$here/../001_GarvaLia/db/schema.sql"
 
 stop
 dotnet build "$here/SugarServer" -c Release -nologo -v q >$log 2>&1 || fail "SugarServer build failed" $log
-GARVALIA_PORT=$port setsid dotnet "$here/SugarServer/bin/Release/net10.0/SugarServer.dll" </dev/null >$log 2>&1 &
+GARVALIA_PORT=$port GARVALIA_DB="Server=127.0.0.1;Port=$dbport;User ID=root;Password=;AllowUserVariables=true" setsid dotnet "$here/SugarServer/bin/Release/net10.0/SugarServer.dll" </dev/null >$log 2>&1 &
 echo $! >$pidf
 for i in $(seq 100); do
   [ "$(printf 'GET /sugarcrm/rest/check.php HTTP/1.0\r\n\r\n' | openssl s_client -quiet -connect 127.0.0.1:$port 2>/dev/null | tail -n 1)" = 2 ] && exit 0

@@ -1,6 +1,7 @@
 -- MariaDB schema of the two databases GarvaLia reaches through the REST service: `sugarcrm` and `snapshotlogs`.
--- Only the tables and columns the program's SQL names. Ids made by GenerateSugarID are 36-character GUIDs;
+-- Only the tables and columns the program uses. Ids made by GenerateSugarID are 36-character GUIDs;
 -- the case-insensitive collation matches the SQL that upper-cases a contact id before comparing it.
+-- GetListOfFields names the database `SugarCRM`: the server needs lower_case_table_names=1 for that spelling to resolve.
 DROP DATABASE IF EXISTS `sugarcrm`;
 CREATE DATABASE `sugarcrm` CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
 DROP DATABASE IF EXISTS `snapshotlogs`;

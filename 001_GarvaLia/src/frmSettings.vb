@@ -391,6 +391,11 @@ Public Class frmSettings
         End Try
     End Sub
 
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        cmdConnectWebService_Click(sender, e)
+        Button1.BackColor = cmdConnectWebService.BackColor
+    End Sub
+
     Private Sub cmdOptions_Click(sender As Object, e As EventArgs) Handles cmdOptions.Click
         frmOptions.ShowDialog(Me)
     End Sub
