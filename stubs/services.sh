@@ -10,10 +10,10 @@ if [ "$1" = stop ]; then stop; exit 0; fi
 
 sql() { mariadb --socket=$data/sock -uroot "$@"; }
 if ! sql -e 'SELECT 1' >/dev/null 2>&1; then
-  [ -d $data/mysql ] || mariadb-install-db --user=root --datadir=$data --auth-root-authentication-method=normal >$data.install.log 2>&1 \
+  [ -d $data/mysql ] || mariadb-install-db --user=root --datadir=$data --auth-root-authentication-method=normal --lower-case-table-names=1 >$data.install.log 2>&1 \
     || fail "mariadb-install-db failed" $data.install.log
   setsid mariadbd --no-defaults --user=root --datadir=$data --socket=$data/sock --pid-file=$data/pid --bind-address=127.0.0.1 \
-    --port=$dbport --sql-mode=NO_ENGINE_SUBSTITUTION --log-error=$data/error.log </dev/null >/dev/null 2>&1 &
+    --port=$dbport --sql-mode=NO_ENGINE_SUBSTITUTION --lower-case-table-names=1 --log-error=$data/error.log </dev/null >/dev/null 2>&1 &
   for i in $(seq 150); do sql -e 'SELECT 1' >/dev/null 2>&1 && break; sleep 0.2; done
   sql -e 'SELECT 1' >/dev/null 2>&1 || fail "MariaDB did not start" $data/error.log
 fi
