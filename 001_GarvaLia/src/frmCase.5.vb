@@ -6,11 +6,6 @@ Partial Public Class frmCase
 
     'module name for error notification
 
-    Private Enum EntryState As Integer
-        Reading = 1
-        Listing
-    End Enum
-
 #Region "Items Used tab"
 
     Private Sub cmdItemsUsedOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _

@@ -320,7 +320,7 @@ Public Class frmCorporations
 
     Private Sub DoTheVooDoo(ByVal sender As Object, ByVal e As EventArgs)
 
-        For Each menu In rcList.Items
+        For Each menu As Object In rcList.Items
 
             Debug.Print(menu.text)
 

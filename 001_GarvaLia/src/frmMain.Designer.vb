@@ -24,12 +24,25 @@ Partial Class frmMain
         Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AccountsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CasesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PurchasesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TrackersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TasksToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.RemindersToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.BackupsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.EsxiToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.StationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CorporationsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MikrotikToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PhoneSystemsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.VoIPSpendingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.AccountsToolStripMenuItem, Me.CasesToolStripMenuItem, Me.PurchasesToolStripMenuItem, Me.TrackersToolStripMenuItem, Me.TasksToolStripMenuItem, Me.RemindersToolStripMenuItem, Me.BackupsToolStripMenuItem, Me.EsxiToolStripMenuItem, Me.StationsToolStripMenuItem, Me.CorporationsToolStripMenuItem, Me.MikrotikToolStripMenuItem, Me.PhoneSystemsToolStripMenuItem, Me.VoIPSpendingToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1000, 24)
@@ -51,11 +64,76 @@ Partial Class frmMain
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
         Me.ExitToolStripMenuItem.Text = "E&xit"
         '
+        'AccountsToolStripMenuItem
+        '
+        Me.AccountsToolStripMenuItem.Name = "AccountsToolStripMenuItem"
+        Me.AccountsToolStripMenuItem.Text = "&Accounts"
+        '
+        'CasesToolStripMenuItem
+        '
+        Me.CasesToolStripMenuItem.Name = "CasesToolStripMenuItem"
+        Me.CasesToolStripMenuItem.Text = "&Cases"
+        '
+        'PurchasesToolStripMenuItem
+        '
+        Me.PurchasesToolStripMenuItem.Name = "PurchasesToolStripMenuItem"
+        Me.PurchasesToolStripMenuItem.Text = "&Purchases"
+        '
+        'TrackersToolStripMenuItem
+        '
+        Me.TrackersToolStripMenuItem.Name = "TrackersToolStripMenuItem"
+        Me.TrackersToolStripMenuItem.Text = "&Trackers"
+        '
+        'TasksToolStripMenuItem
+        '
+        Me.TasksToolStripMenuItem.Name = "TasksToolStripMenuItem"
+        Me.TasksToolStripMenuItem.Text = "Tas&ks"
+        '
+        'RemindersToolStripMenuItem
+        '
+        Me.RemindersToolStripMenuItem.Name = "RemindersToolStripMenuItem"
+        Me.RemindersToolStripMenuItem.Text = "&Reminders"
+        '
+        'BackupsToolStripMenuItem
+        '
+        Me.BackupsToolStripMenuItem.Name = "BackupsToolStripMenuItem"
+        Me.BackupsToolStripMenuItem.Text = "&Backups"
+        '
+        'EsxiToolStripMenuItem
+        '
+        Me.EsxiToolStripMenuItem.Name = "EsxiToolStripMenuItem"
+        Me.EsxiToolStripMenuItem.Text = "&ESXi"
+        '
+        'StationsToolStripMenuItem
+        '
+        Me.StationsToolStripMenuItem.Name = "StationsToolStripMenuItem"
+        Me.StationsToolStripMenuItem.Text = "S&tations"
+        '
+        'CorporationsToolStripMenuItem
+        '
+        Me.CorporationsToolStripMenuItem.Name = "CorporationsToolStripMenuItem"
+        Me.CorporationsToolStripMenuItem.Text = "C&orporations"
+        '
+        'MikrotikToolStripMenuItem
+        '
+        Me.MikrotikToolStripMenuItem.Name = "MikrotikToolStripMenuItem"
+        Me.MikrotikToolStripMenuItem.Text = "&Mikrotik"
+        '
+        'PhoneSystemsToolStripMenuItem
+        '
+        Me.PhoneSystemsToolStripMenuItem.Name = "PhoneSystemsToolStripMenuItem"
+        Me.PhoneSystemsToolStripMenuItem.Text = "P&hone Systems"
+        '
+        'VoIPSpendingToolStripMenuItem
+        '
+        Me.VoIPSpendingToolStripMenuItem.Name = "VoIPSpendingToolStripMenuItem"
+        Me.VoIPSpendingToolStripMenuItem.Text = "&VoIP Spending"
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.ClientSize = New System.Drawing.Size(1240, 800)
         Me.Controls.Add(Me.MenuStrip1)
         Me.IsMdiContainer = True
         Me.MainMenuStrip = Me.MenuStrip1
@@ -71,4 +149,17 @@ Partial Class frmMain
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AccountsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CasesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PurchasesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrackersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TasksToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RemindersToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BackupsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EsxiToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CorporationsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MikrotikToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PhoneSystemsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VoIPSpendingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

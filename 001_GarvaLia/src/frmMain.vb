@@ -9,6 +9,14 @@ Public Class frmMain
             If CheckForNewVersion() Then
                 If MsgBox("A new version of " & My.Application.Info.AssemblyName & " is available. Install it now?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then frmUpdate.ShowDialog(Me)
             End If
+            If gbOpenAtStartup_Accounts Then AccountsToolStripMenuItem.PerformClick()
+            If gbOpenAtStartup_Cases Then CasesToolStripMenuItem.PerformClick()
+            If gbOpenAtStartup_Purchases Then PurchasesToolStripMenuItem.PerformClick()
+            If gbOpenAtStartup_Trackers Then TrackersToolStripMenuItem.PerformClick()
+            If gbOpenAtStartup_Tasks Then TasksToolStripMenuItem.PerformClick()
+            If gbOpenAtStartup_Backups Then BackupsToolStripMenuItem.PerformClick()
+            If gbOpenAtStartup_Esxi Then EsxiToolStripMenuItem.PerformClick()
+            If gbOpenAtStartup_Stations Then StationsToolStripMenuItem.PerformClick()
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "frmMain_Load", ex.Message, Erl())
         End Try
@@ -36,6 +44,58 @@ Public Class frmMain
 
     Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsToolStripMenuItem.Click
         frmSettings.LoadTheForm()
+    End Sub
+
+    Private Sub AccountsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AccountsToolStripMenuItem.Click
+        frmAccount.LoadTheForm("")
+    End Sub
+
+    Private Sub CasesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CasesToolStripMenuItem.Click
+        frmCase2.LoadTheForm("", Me)
+    End Sub
+
+    Private Sub PurchasesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PurchasesToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmPurchases)
+    End Sub
+
+    Private Sub TrackersToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TrackersToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmTrackers)
+    End Sub
+
+    Private Sub TasksToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles TasksToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmTasks)
+    End Sub
+
+    Private Sub RemindersToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RemindersToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmReminders)
+    End Sub
+
+    Private Sub BackupsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles BackupsToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmBackups)
+    End Sub
+
+    Private Sub EsxiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EsxiToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmEsxiVMs)
+    End Sub
+
+    Private Sub StationsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles StationsToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmStations)
+    End Sub
+
+    Private Sub CorporationsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CorporationsToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmCorporations)
+    End Sub
+
+    Private Sub MikrotikToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MikrotikToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmMikrotik_List)
+    End Sub
+
+    Private Sub PhoneSystemsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PhoneSystemsToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmPhoneSystems)
+    End Sub
+
+    Private Sub VoIPSpendingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles VoIPSpendingToolStripMenuItem.Click
+        LoadFormAsMdiChild(frmVoIPSpending)
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click

@@ -14,4 +14,11 @@ Module modSugar
         Return System.Guid.NewGuid.ToString
     End Function
 
+    ' PENDING issue 3: placeholders until the SugarCRM documents are written.
+    Public goScanImageFile As String = ""
+    Public Function UploadMyFile(ByVal sPath As String) As Boolean
+    End Function
+    Public Function DownloadMyImage(ByVal sRevisionID As String) As Boolean
+    End Function
+
 End Module
