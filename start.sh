@@ -4,7 +4,7 @@ set -e
 here=$(cd "$(dirname "$0")" && pwd)
 bash "$here/stubs/services.sh"
 dotnet build "$here/001_GarvaLia/src" -nologo -v q
-ini=~/.config/GarvaLia/Settings2.ini
+ini=${XDG_CONFIG_HOME:-~/.config}/GarvaLia/Settings2.ini
 if [ ! -f $ini ]; then
   mkdir -p "$(dirname $ini)"
   cat >$ini <<INI
@@ -13,6 +13,7 @@ gsWebService=127.0.0.1:${GARVALIA_PORT:-8443}
 gbWebServiceOverWriteSecurity=True
 gbCertificateAcceptAny=True
 goSecurityProtocolType=48
+gsPhoneIP=127.0.0.1:$((${GARVALIA_PORT:-8443} + 1000))
 INI
 fi
 if [ -z "$DISPLAY" ]; then

@@ -1,10 +1,12 @@
 #!/bin/bash
-# Stand-in services: starts MariaDB (the SugarCRM database) with a fresh schema, and SugarServer (the SugarCRM server); "stop" stops SugarServer.
+# Stand-in services: starts MariaDB (the SugarCRM database) with a fresh schema, SugarServer (the SugarCRM server) and DeskPhone (the desk phone, on port+1000); "stop" stops the last two.
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
 port=${GARVALIA_PORT:-8443} dbport=${GARVALIA_DBPORT:-3306}
 data=/tmp/garvalia-mariadb-$dbport pidf=/tmp/sugarserver-$port.pid log=/tmp/sugarserver-$port.log
-stop() { [ -f $pidf ] && kill "$(cat $pidf)" 2>/dev/null && while kill -0 "$(cat $pidf)" 2>/dev/null; do sleep 0.2; done; rm -f $pidf; }
+phoneport=$((port + 1000)); phonepidf=/tmp/deskphone-$phoneport.pid phonelog=/tmp/deskphone-$phoneport.log
+stop1() { [ -f $1 ] && kill "$(cat $1)" 2>/dev/null && while kill -0 "$(cat $1)" 2>/dev/null; do sleep 0.2; done; rm -f $1; }
+stop() { stop1 $pidf; stop1 $phonepidf; }
 fail() { echo "services.sh: $1" >&2; tail -n 20 "$2" >&2; exit 1; }
 if [ "$1" = stop ]; then stop; exit 0; fi
 
@@ -24,6 +26,9 @@ stop
 dotnet build "$here/SugarServer" -c Release -nologo -v q >$log 2>&1 || fail "SugarServer build failed" $log
 GARVALIA_PORT=$port GARVALIA_DB="Server=127.0.0.1;Port=$dbport;User ID=root;Password=;AllowUserVariables=true" setsid dotnet "$here/SugarServer/bin/Release/net10.0/SugarServer.dll" </dev/null >$log 2>&1 &
 echo $! >$pidf
+dotnet build "$here/DeskPhone" -c Release -nologo -v q >$phonelog 2>&1 || fail "DeskPhone build failed" $phonelog
+GARVALIA_PHONEPORT=$phoneport setsid dotnet "$here/DeskPhone/bin/Release/net10.0/DeskPhone.dll" </dev/null >$phonelog 2>&1 &
+echo $! >$phonepidf
 for i in $(seq 100); do
   [ "$(printf 'GET /sugarcrm/rest/check.php HTTP/1.0\r\n\r\n' | openssl s_client -quiet -connect 127.0.0.1:$port 2>/dev/null | tail -n 1)" = 2 ] && exit 0
   sleep 0.3

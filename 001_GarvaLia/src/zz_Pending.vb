@@ -109,10 +109,3 @@ Public Class frmCallANumber
     Public Function LoadTheForm(ParamArray a() As Object) As Boolean
     End Function
 End Class
-
-' issue 4 (dialling)
-Public Class frmDialer
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class

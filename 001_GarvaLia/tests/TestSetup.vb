@@ -5,10 +5,16 @@ Public Module TestSetup
     Public Sub UseStandIn()
         If mbReady Then Exit Sub
         gsWebService = "127.0.0.1:" & If(Environment.GetEnvironmentVariable("GARVALIA_PORT"), "8443")
+        gsPhoneIP = "127.0.0.1:" & PhonePort()
         gbWebServiceOverWriteSecurity = True
         gbCertificateAcceptAny = True
         goSecurityProtocolType = System.Net.SecurityProtocolType.Ssl3
         EstablishProperProtocol()
         mbReady = True
     End Sub
+
+    ' The desk phone stand-in listens on the server's port + 1000 and writes each number it dials to this file.
+    Public Function PhonePort() As Integer
+        Return CInt(If(Environment.GetEnvironmentVariable("GARVALIA_PORT"), "8443")) + 1000
+    End Function
 End Module
