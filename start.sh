@@ -5,6 +5,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 bash "$here/stubs/services.sh"
 dotnet build "$here/001_GarvaLia/src" -nologo -v q
 ini=${XDG_CONFIG_HOME:-~/.config}/GarvaLia/Settings2.ini
+# [SQL] is where frmVoipDownload writes call records straight to MariaDB; the password is the program's EncryptString of root's empty one.
 if [ ! -f $ini ]; then
   mkdir -p "$(dirname $ini)"
   cat >$ini <<INI
@@ -14,6 +15,9 @@ gbWebServiceOverWriteSecurity=True
 gbCertificateAcceptAny=True
 goSecurityProtocolType=48
 gsPhoneIP=127.0.0.1:$((${GARVALIA_PORT:-8443} + 1000))
+[SQL]
+gsMySQLDatabasePath=127.0.0.1;Port=${GARVALIA_DBPORT:-3306}
+gsMySQLDatabasePassword=Wd/ruGL/8as=
 INI
 fi
 if [ -z "$DISPLAY" ]; then

@@ -129,6 +129,12 @@ Public Class frmVoipSpendingEdit
         End Try
     End Sub
 
+    Private Sub cmdNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdNew.Click
+        ' An empty id makes the next save a new DID.
+        lblID.Text = ""
+        ClearControls()
+    End Sub
+
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         mbOK = False
         Me.Close()

@@ -561,4 +561,30 @@ Partial Module modDataInOut
         Dim gr_purchases_id_c As String
         Dim entry_type As String
     End Structure
+
+    ''' <summary>
+    ''' Reads a delimited text file (quoted fields allowed) into dt. Unless bFirstLineIsData, the
+    ''' first line is the header and is skipped. False when the file cannot be read.
+    ''' </summary>
+    Public Function CsvFileToDataTable(ByVal sPath As String, ByRef dt As DataTable, ByVal sDelimiter As String, ByVal bFirstLineIsData As Boolean) As Boolean
+        CsvFileToDataTable = False
+        Try
+            dt = New DataTable
+            Using parser As New FileIO.TextFieldParser(sPath)
+                parser.SetDelimiters(sDelimiter)
+                parser.HasFieldsEnclosedInQuotes = True
+                If Not bFirstLineIsData AndAlso Not parser.EndOfData Then parser.ReadLine()
+                Do Until parser.EndOfData
+                    Dim sFields() As String = parser.ReadFields()
+                    Do While dt.Columns.Count < sFields.Length
+                        dt.Columns.Add()
+                    Loop
+                    dt.Rows.Add(sFields)
+                Loop
+            End Using
+            CsvFileToDataTable = True
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "CsvFileToDataTable", ex.Message, Erl)
+        End Try
+    End Function
 End Module

@@ -398,6 +398,42 @@ Module modPhone
 
     End Function
 
+    ''' <summary>
+    ''' Waits, letting the browser work, until its last completed page (kept in Tag by the forms'
+    ''' DocumentCompleted handlers) is sURL when bExactMatch is set, or contains it. False after iSeconds.
+    ''' </summary>
+    Public Function WaitForPageToComplete(ByRef MyWebBrowser As WebBrowser, ByVal sURL As String, ByVal bExactMatch As Boolean, ByVal iSeconds As Integer) As Boolean
+        Try
+            Dim sw As Stopwatch = Stopwatch.StartNew
+            Do While sw.ElapsedMilliseconds < iSeconds * 1000
+                Application.DoEvents()
+                Dim sPage As String = CStr(MakeBlankIfNull(MyWebBrowser.Tag, ""))
+                If sPage <> "" AndAlso If(bExactMatch, sPage.TrimEnd("/"c) = sURL.TrimEnd("/"c), sPage.Contains(sURL)) Then Return True
+                System.Threading.Thread.Sleep(50)
+            Loop
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "WaitForPageToComplete", ex.Message, Erl)
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Waits, letting the browser work, until the loaded page holds the element sControlID. False after iSeconds.
+    ''' </summary>
+    Public Function WaitToSeeControlOnPage(ByRef MyWebBrowser As WebBrowser, ByVal sControlID As String, ByVal iSeconds As Integer) As Boolean
+        Try
+            Dim sw As Stopwatch = Stopwatch.StartNew
+            Do While sw.ElapsedMilliseconds < iSeconds * 1000
+                Application.DoEvents()
+                If MyWebBrowser.Document IsNot Nothing AndAlso MyWebBrowser.Document.GetElementById(sControlID) IsNot Nothing Then Return True
+                System.Threading.Thread.Sleep(50)
+            Loop
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "WaitToSeeControlOnPage", ex.Message, Erl)
+        End Try
+        Return False
+    End Function
+
 #End Region
 
 #Region "Private Functions"

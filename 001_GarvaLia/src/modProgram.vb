@@ -725,6 +725,25 @@ Module modProgram
         Dim RelatingAccountName As String
         Dim Active_DID As Integer
     End Structure
+    ''' <summary>
+    ''' VoIP providers as gr_voip_accounts.provider stores them: the position in frmVoipSpendingEdit's provider list.
+    ''' </summary>
+    Public Enum VoipProvider_e
+        Babytel = 0
+        BV = 1
+        Securenet = 2
+        Unlimitel = 3
+        VoIP_MS = 4
+    End Enum
+    ''' <summary>
+    ''' The provider's name as the provider lists show it; "" for an unknown number.
+    ''' </summary>
+    Public Function VoipProviderFromNumber(ByVal iProvider As Object) As String
+        Dim sNames() As String = {"Babytel", "BV", "Securenet", "Unlimitel", "VoIP.MS"}
+        Dim i As Integer = CInt(MakeZeroIfNull(iProvider, -1))
+        If i >= 0 And i < sNames.Length Then Return sNames(i)
+        Return ""
+    End Function
 #End Region
 
 #Region "Case List"

@@ -6,6 +6,9 @@ Public Module TestSetup
         If mbReady Then Exit Sub
         gsWebService = "127.0.0.1:" & If(Environment.GetEnvironmentVariable("GARVALIA_PORT"), "8443")
         gsPhoneIP = "127.0.0.1:" & PhonePort()
+        gsIniFilePath = IO.Path.Combine(IO.Path.GetTempPath, "garvalia-tests-" & PhonePort() & ".ini")
+        WriteIni("SQL", "gsMySQLDatabasePath", "127.0.0.1;Port=" & If(Environment.GetEnvironmentVariable("GARVALIA_DBPORT"), "3306"))
+        WriteIni("SQL", "gsMySQLDatabasePassword", EncryptString(""))
         gbWebServiceOverWriteSecurity = True
         gbCertificateAcceptAny = True
         goSecurityProtocolType = System.Net.SecurityProtocolType.Ssl3
@@ -13,7 +16,7 @@ Public Module TestSetup
         mbReady = True
     End Sub
 
-    ' The desk phone stand-in listens on the server's port + 1000 and writes each number it dials to this file.
+    ' The desk phone stand-in (stubs/DeskPhone) listens on the server's port + 1000.
     Public Function PhonePort() As Integer
         Return CInt(If(Environment.GetEnvironmentVariable("GARVALIA_PORT"), "8443")) + 1000
     End Function
