@@ -654,6 +654,15 @@ Public Class frmBackups
         ' ----------------------------------------------------------------------------------------------------------------
     End Sub
 
+    Private Sub MarkAsSuccessfulToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MarkAsSuccessfulToolStripMenuItem.Click, MarkAsFailedToolStripMenuItem.Click
+        If ListView1.SelectedItems.Count > 0 Then
+            For Each item As ListViewItem In ListView1.SelectedItems
+                ChangeBackupResult(MakeZeroIfNull(item.SubItems(ListCol.Entry_ID).Text, ""), Backup_Result_e.Backup_e, IIf(sender Is MarkAsFailedToolStripMenuItem, "Failed", "Successful"))
+            Next
+            LoadTheList()
+        End If
+    End Sub
+
     Private Sub MonitorToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MonitorToolStripMenuItem.Click
         If ListView1.SelectedItems.Count > 0 Then
             ' ----------------------------------------------------------------------------------------------------------------

@@ -144,7 +144,7 @@ Public Class frmEsxiVMs
     End Try
   End Function
 
-  Private Sub ViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewToolStripMenuItem.Click
+  Private Sub ViewToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ViewToolStripMenuItem.Click, cmdEdit.Click
     Try
       If lstVMs.SelectedItems.Count > 0 Then
         If frmEsxi.LoadTheForm((lstVMs.SelectedItems(0).Text), Me) Then

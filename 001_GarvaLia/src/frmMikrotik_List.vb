@@ -175,7 +175,7 @@ Public Class frmMikrotik_List
         Return """" & lsValue.Replace("""", "\""") & """"
     End Function
 
-    Private Sub EditEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditEntryToolStripMenuItem.Click
+    Private Sub EditEntryToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditEntryToolStripMenuItem.Click, cmdEdit.Click
         Try
             If lstMikrotik.SelectedItems.Count > 0 Then
                 Dim lsContactID As String = lstMikrotik.SelectedItems(0).Text

@@ -107,6 +107,21 @@ Partial Module modDataInOut
     End Function
 
     ''' <summary>
+    ''' Renames the backup site (snapshotlogs.tblsites) ID. An empty name is refused.
+    ''' </summary>
+    Public Function UpdateBackupSiteName(ByVal ID As Long, ByVal sNewName As String) As Boolean
+        UpdateBackupSiteName = False
+        Try
+            If Trim(sNewName) = "" Then Exit Function
+            Dim Fields As New NameValueCollection
+            Fields.Add("SiteName", sNewName)
+            UpdateBackupSiteName = MakeZeroIfNull(RESTUpdate("`snapshotlogs`.`tblsites`", ID, Fields, "id"), "") = 1
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "UpdateBackupSiteName", ex.Message, Erl())
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Returns "" when nothing matches or the query fails. FromAccountID switches the filter from
     ''' the server id to the linked account id.
     ''' </summary>

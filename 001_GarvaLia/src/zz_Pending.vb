@@ -59,17 +59,6 @@ Public Class frmPurchases
     End Sub
 End Class
 
-' issue 12 (backups)
-Public Class frmBackupsAccount
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-Public Module modPendingBackups
-    Public Function UpdateBackupSiteName(ParamArray a() As Object) As Boolean
-    End Function
-End Module
-
 ' issue 15 (phone systems)
 Public Class frmPhoneSystemsActiveStatus
     Inherits Form
