@@ -179,7 +179,7 @@ CREATE TABLE `gr_stations` (`id` char(36) NOT NULL PRIMARY KEY, `name` varchar(2
   `config_hd_auto_clear` int, `config_hd_find_drives_auto` int, `config_ilo_read` tinyint(1) DEFAULT 0, `config_ilo_url` varchar(255),
   `config_ilo_user` varchar(255), `config_ilo_password` varchar(255), `config_ilo_version` int, `config_process_monitor` text,
   `config_services_to_monitor` text, `config_services_interval` int, `config_report_to_server_every` int, `config_wu_control` int,
-  `config_wu_day` int, `config_wu_time` int);
+  `config_wu_day` int, `config_wu_time` int, `station_local_id` varchar(255));
 CREATE TABLE `gr_stations_accounts_c` (`id` char(36) NOT NULL PRIMARY KEY, `gr_stations_accountsaccounts_ida` varchar(36),
   `gr_stations_accountsgr_stations_idb` varchar(36), `date_modified` datetime, `deleted` tinyint(1) NOT NULL DEFAULT 0,
   KEY (`gr_stations_accountsgr_stations_idb`));

@@ -566,7 +566,7 @@ Partial Public Class frmAccount
             ' The station list is reloaded only when LoadMyStation returns True, sorted by account
             ' name and then name, ascending.
             If LoadMyStation(lstStations) Then
-                LoadStationList(lstStations, "", False, False, "AccountName, Name", "ASC", "")
+                LoadStationList(lstStations, lblID.Text, False, False, "AccountName, Name", "ASC", "")
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "lstStations_DoubleClick", ex.Message, Erl)

@@ -235,4 +235,262 @@ Partial Public Class frmStation
 
     End Function
 
+    ' The station as read by LoadTheRecord; keeps the values no control shows for SaveStation.
+    Private moStation As Station_Struc
+
+    ''' <summary>
+    ''' Reads the gr_stations row of txtID into the controls, and its account link into txtAccount
+    ''' (name in Text, account id in Tag). False when no row has that id.
+    ''' </summary>
+    Friend Function LoadTheRecord() As Boolean
+
+        LoadTheRecord = False
+        Dim MyData As New DataTable
+
+        Try
+            Dim sSQL As String = ""
+            sSQL &= " SELECT `gr_stations`.*, `ConfigAccount`.`name` AS `ConfigAccountName`, `Creator`.`user_name` AS `CreatorName`, `Modifier`.`user_name` AS `ModifierName` "
+            sSQL &= " FROM `sugarcrm`.`gr_stations` "
+            sSQL &= " LEFT JOIN `sugarcrm`.`accounts` AS `ConfigAccount` ON (`gr_stations`.`account_id_c` = `ConfigAccount`.`id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Creator` ON (`gr_stations`.`created_by` = `Creator`.`id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Modifier` ON (`gr_stations`.`modified_user_id` = `Modifier`.`id`) "
+            sSQL &= " WHERE (`gr_stations`.`id` = '" & MySqlHelper.EscapeString(txtID.Text) & "'); "
+
+            MyData = RESTGet(sSQL)
+            If MyData.Rows.Count = 0 Then Exit Function
+            Dim r As DataRow = MyData.Rows(0)
+
+            moStation = New Station_Struc
+            moStation.ID = txtID.Text
+            moStation.StationAccountRelationID = ""
+            moStation.config_anydesk_auto_update = MakeZeroIfNull(r("config_anydesk_auto_update"))
+
+            txtFriendlyName.Text = r("name").ToString
+            txtOperatingSystem.Text = r("operating_system").ToString
+            txtWindowsKey.Text = r("windows_key").ToString
+            txtUpTime.Text = r("up_time").ToString
+            txtAnyDeskID.Text = r("anydesk_id").ToString
+            txtRunningVersion.Text = r("running_version").ToString
+
+            TextToList(lstHardDrives, r("hard_drives").ToString)
+            TextToList(lstProcesses, r("process_monitor").ToString)
+            TextToList(lstServices, r("services_monitor").ToString)
+            txtIloResult.Text = r("ilo_result").ToString
+            txtIloLastRead.Text = DateOrBlankFromDatabase(r("ilo_last_read"))
+
+            txtStationLocalID.Text = r("station_local_id").ToString
+            txtLastCheckedIn.Text = DateOrBlankFromDatabase(r("last_checked_in"))
+            txtDateCreated.Text = DateOrBlankFromDatabase(r("date_entered"))
+            txtDateModified.Text = DateOrBlankFromDatabase(r("date_modified"))
+            txtCreatedBy.Text = r("CreatorName").ToString
+            txtModifiedBy.Text = r("ModifierName").ToString
+
+            txtConfigFriendlyName.Text = r("config_friendly_name").ToString
+            lblConfigAccountID.Text = r("account_id_c").ToString
+            txtConfigAccountName.Text = r("ConfigAccountName").ToString
+            chkConfigMonitorThisStation.Checked = MakeZeroIfNull(r("monitor_this_station")) = 1
+            chkConfigAlwaysON.Checked = MakeZeroIfNull(r("always_on")) = 1
+            chkConfigSendToStation.Checked = MakeZeroIfNull(r("send_to_station")) = 1
+            chkConfigAnyDeskUpdate.Checked = MakeZeroIfNull(r("config_anydesk_update")) = 1
+            cboConfigReportToServer.Text = r("config_report_to_server_every").ToString
+            txtConfigHardDrives.Text = r("config_hard_drives").ToString
+            chkConfigHdAuto.Checked = MakeZeroIfNull(r("config_hd_find_drives_auto")) = 1
+            chkHdAutoClear.Checked = MakeZeroIfNull(r("config_hd_auto_clear")) = 1
+            txtConfigProcessMonitor.Text = r("config_process_monitor").ToString
+            txtConfigServiceMonitor.Text = r("config_services_to_monitor").ToString
+            cboConfigServiceInterval.Text = r("config_services_interval").ToString
+            chkConfig_WU_Control.Checked = MakeZeroIfNull(r("config_wu_control")) = 1
+            ' A blank day or time keeps the default that LoadTheForm selected.
+            If r("config_wu_day").ToString <> "" Then cboConfig_WU_Day.SelectedIndex = CInt(r("config_wu_day"))
+            If r("config_wu_time").ToString <> "" Then cboConfig_WU_Time.SelectedIndex = CInt(r("config_wu_time"))
+            If r("reboot_day").ToString <> "" Then cboRebootDay.SelectedIndex = CInt(r("reboot_day"))
+            If r("reboot_time").ToString <> "" Then cboRebootTime.SelectedIndex = CInt(r("reboot_time"))
+            chkConfigIloRead.Checked = MakeZeroIfNull(r("config_ilo_read")) = 1
+            txtConfigIloUrl.Text = r("config_ilo_url").ToString
+            txtConfigIloUser.Text = r("config_ilo_user").ToString
+            txtConfigIloPassword.Text = r("config_ilo_password").ToString
+            cboConfigIloVersion.Text = r("config_ilo_version").ToString
+
+            txtMikrotik_Model.Text = r("mikrotik_model").ToString
+            txtMikrotik_RemoteRequest.Text = r("mikrotik_remoterequest").ToString
+            txtMikrotik_IpServices.Text = r("mikrotik_ipservice").ToString
+            lblMikrotik_LastRead.Text = DateOrBlankFromDatabase(r("mikrotik_lastread"))
+
+            chkSfc.Checked = MakeZeroIfNull(r("sfc_run")) = 1
+            cboSfc_Hour.Text = r("sfc_hour").ToString
+            cboSfcMinute.Text = r("sfc_minute").ToString
+            txtSfcResult.Text = r("sfc_result").ToString
+            lblSfcLastRun.Text = DateOrBlankFromDatabase(r("sfc_lastrun"))
+
+            ' The account link lives in gr_stations_accounts_c.
+            If LoadStationRelation(moStation) Then
+                txtAccount.Tag = moStation.AccountID
+                txtAccount.Text = GetOneThing("accounts", "id", moStation.AccountID & "", "name")
+            End If
+
+            LoadTheRecord = True
+
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl)
+        Finally
+            MyData.Dispose()
+            MyData = Nothing
+        End Try
+
+    End Function
+
+    ''' <summary>
+    ''' One row a line of the text, its columns separated by commas.
+    ''' </summary>
+    Private Sub TextToList(ByRef MyList As ListView, ByVal sText As String)
+        For Each sLine As String In sText.Split(New Char() {vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+            MyList.Items.Add(New ListViewItem(sLine.Split(","c)))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The first column of every row, separated by commas: what the station reports now.
+    ''' </summary>
+    Private Function ListToText(ByRef MyList As ListView) As String
+        Dim sItems As New List(Of String)
+        For Each MyItem As ListViewItem In MyList.Items
+            sItems.Add(MyItem.Text)
+        Next
+        Return String.Join(",", sItems)
+    End Function
+
+    ''' <summary>
+    ''' Links the station to the account, in place of the link it had.
+    ''' </summary>
+    Private Function SaveAccountLink(ByVal sAccountID As String) As Boolean
+
+        SaveAccountLink = False
+
+        Try
+            Dim MyStation As New Station_Struc
+            MyStation.ID = txtID.Text
+            MyStation.StationAccountRelationID = ""
+            If sAccountID <> "" AndAlso LoadStationRelation(MyStation) Then
+                MyStation.AccountID = sAccountID
+                SaveAccountLink = SaveStationRelation(MyStation)
+            End If
+            If SaveAccountLink Then
+                mbOK = True
+                txtAccount.Tag = sAccountID
+                txtAccount.Text = GetOneThing("accounts", "id", sAccountID, "name")
+                SetStatus("Account Link Saved")
+            Else
+                SetStatus("Failed to Save the Account Link", Color.LightPink)
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "SaveAccountLink", ex.Message, Erl)
+        End Try
+
+    End Function
+
+    Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
+
+        Try
+            If Not ValidateControls() Then
+                SetStatus("Some Required Fields are Missing", Color.LightPink)
+                Exit Sub
+            End If
+
+            moStation.ID = txtID.Text
+            moStation.name = txtFriendlyName.Text
+            moStation.config_friendly_name = txtConfigFriendlyName.Text
+            moStation.config_account_id_c = lblConfigAccountID.Text
+            moStation.MonitorThisStation = IIf(chkConfigMonitorThisStation.Checked, 1, 0)
+            moStation.AlwaysOn = IIf(chkConfigAlwaysON.Checked, 1, 0)
+            moStation.SendToStation = IIf(chkConfigSendToStation.Checked, 1, 0)
+            moStation.config_anydesk_update = IIf(chkConfigAnyDeskUpdate.Checked, 1, 0)
+            moStation.config_report_to_server_every = Val(cboConfigReportToServer.Text)
+            moStation.config_hard_drives = txtConfigHardDrives.Text
+            moStation.config_hd_find_drives_auto = IIf(chkConfigHdAuto.Checked, 1, 0)
+            moStation.config_hd_auto_clear = IIf(chkHdAutoClear.Checked, 1, 0)
+            moStation.config_process_monitor = txtConfigProcessMonitor.Text
+            moStation.config_services_to_monitor = txtConfigServiceMonitor.Text
+            moStation.config_services_interval = Val(cboConfigServiceInterval.Text)
+            moStation.config_wu_control = IIf(chkConfig_WU_Control.Checked, 1, 0)
+            moStation.config_wu_day = cboConfig_WU_Day.SelectedIndex
+            moStation.config_wu_time = cboConfig_WU_Time.SelectedIndex
+            moStation.reboot_day = cboRebootDay.SelectedIndex
+            moStation.reboot_time = cboRebootTime.SelectedIndex
+            moStation.config_ilo_read = IIf(chkConfigIloRead.Checked, 1, 0)
+            moStation.config_ilo_url = txtConfigIloUrl.Text
+            moStation.config_ilo_user = txtConfigIloUser.Text
+            moStation.config_ilo_password = txtConfigIloPassword.Text
+            moStation.config_ilo_version = Val(cboConfigIloVersion.Text)
+            moStation.sfc_run = IIf(chkSfc.Checked, 1, 0)
+            moStation.sfc_hour = cboSfc_Hour.Text
+            moStation.sfc_minute = cboSfcMinute.Text
+
+            If SaveStation(moStation) Then
+                mbOK = True
+                SetStatus("Record Saved Successfully")
+            Else
+                SetStatus("Failed to Save the Record", Color.LightPink)
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "cmdSave_Click", ex.Message, Erl)
+        End Try
+
+    End Sub
+
+    Private Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub cmdReload2_Click(sender As Object, e As EventArgs) Handles cmdReload2.Click
+        Dim sID As String = txtID.Text
+        ClearControls()
+        txtID.Text = sID
+        If LoadTheRecord() Then
+            SetStatus("Record Loaded Successfully")
+        Else
+            SetStatus("Failed to Loaded Record from ID: " & sID)
+        End If
+    End Sub
+
+    Private Sub cmdAccount_Click(sender As Object, e As EventArgs) Handles cmdAccount.Click
+        Dim sID As String = ""
+        Dim sName As String = ""
+        If frmPickAccount.LoadTheForm(sID, sName, Me) Then SaveAccountLink(sID)
+    End Sub
+
+    Private Sub cmdAccountSave_Click(sender As Object, e As EventArgs) Handles cmdAccountSave.Click
+        ' Links the station to the account picked on the Configuration tab.
+        SaveAccountLink(lblConfigAccountID.Text)
+    End Sub
+
+    Private Sub cmdConfigAccount_Click(sender As Object, e As EventArgs) Handles cmdConfigAccount.Click
+        frmPickAccount.LoadTheForm(lblConfigAccountID.Text, txtConfigAccountName.Text, Me)
+    End Sub
+
+    Private Sub cmdConfigAccountClear_Click(sender As Object, e As EventArgs) Handles cmdConfigAccountClear.Click
+        ' SaveStation leaves a blank account id out, so the clear is written at once.
+        If ModifyAFieldOnOneRecord("gr_stations", "account_id_c", "", txtID.Text) Then
+            txtConfigAccountName.Text = ""
+            lblConfigAccountID.Text = ""
+            mbOK = True
+            SetStatus("Configured Account Cleared")
+        End If
+    End Sub
+
+    Private Sub cmdDefaultDrives_Click(sender As Object, e As EventArgs) Handles cmdDefaultDrives.Click
+        txtConfigHardDrives.Text = ListToText(lstHardDrives)
+    End Sub
+
+    Private Sub cmdDefaultProcess_Click(sender As Object, e As EventArgs) Handles cmdDefaultProcess.Click
+        txtConfigProcessMonitor.Text = ListToText(lstProcesses)
+    End Sub
+
+    Private Sub cmdDefaultService_Click(sender As Object, e As EventArgs) Handles cmdDefaultService.Click
+        txtConfigServiceMonitor.Text = ListToText(lstServices)
+    End Sub
+
+    Private Sub chkSfc_CheckedChanged(sender As Object, e As EventArgs) Handles chkSfc.CheckedChanged
+        GroupBoxSfc.Enabled = chkSfc.Checked
+    End Sub
+
 End Class

@@ -445,6 +445,7 @@ Partial Module modDataInOut
             ' the existing link is updated by its id.
             Dim NewContact As Boolean = MyStation.StationAccountRelationID.Trim = ""
             Dim MyValueList As New System.Collections.Specialized.NameValueCollection
+            If NewContact Then MyStation.StationAccountRelationID = GenerateSugarID()
 
             MyValueList.Add("id", MyStation.StationAccountRelationID)
 

@@ -1,14 +1,6 @@
 ' PENDING: placeholders that let the whole program compile while each issue writes the real member.
 ' Each block names its issue; the issue's work deletes the block. This file goes once it is empty.
 
-' issue 14 (stations)
-Partial Public Class frmStation
-    Private Sub InitializeComponent()
-    End Sub
-    Private Function LoadTheRecord() As Boolean
-    End Function
-End Class
-
 ' issue 6 (cases)
 Partial Public Class frmCase2
     Private Sub LoadTheListByEmployee()
