@@ -4,7 +4,7 @@ set -e
 here=$(cd "$(dirname "$0")" && pwd)
 bash "$here/stubs/services.sh"
 dotnet build "$here/001_GarvaLia/src" -nologo -v q
-ini=~/.config/GarvaLia/Settings2.ini
+ini=${XDG_CONFIG_HOME:-$HOME/.config}/GarvaLia/Settings2.ini
 if [ ! -f $ini ]; then
   mkdir -p "$(dirname $ini)"
   cat >$ini <<INI
@@ -13,6 +13,9 @@ gsWebService=127.0.0.1:${GARVALIA_PORT:-8443}
 gbWebServiceOverWriteSecurity=True
 gbCertificateAcceptAny=True
 goSecurityProtocolType=48
+gsUserName=admin
+gsSugarURL=https://127.0.0.1:${GARVALIA_PORT:-8443}/sugarcrm/soap.php
+gsSugarPassword=nkJCN7x3oYOOdEh7Y2vauw==
 INI
 fi
 if [ -z "$DISPLAY" ]; then
@@ -20,4 +23,4 @@ if [ -z "$DISPLAY" ]; then
   pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }
 fi
 cd "$here/001_GarvaLia/src/bin/Debug/net48"
-TEMP=/tmp MONO_IOMAP=all exec mono GarvaLia.exe
+TEMP=/tmp temp=/tmp MONO_IOMAP=all exec mono GarvaLia.exe

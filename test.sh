@@ -3,4 +3,4 @@
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
 bash "$here/stubs/services.sh"
-TEMP=/tmp MONO_IOMAP=all dotnet test "$here/001_GarvaLia/tests" -nologo "$@"
+TEMP=/tmp temp=/tmp MONO_IOMAP=all dotnet test "$here/001_GarvaLia/tests" -nologo "$@"

@@ -5,6 +5,8 @@ Public Class frmMain
         Try
             LoadProgramSettings()
             EstablishProperProtocol()
+            Dim sLoginError As String = ""
+            If Not LoginToSugarCRM(sLoginError) Then MsgBox("Could not log in to SugarCRM as " & gsUserName & ": " & sLoginError, MsgBoxStyle.Exclamation)
             KeepMainFormBounds()
             If CheckForNewVersion() Then
                 If MsgBox("A new version of " & My.Application.Info.AssemblyName & " is available. Install it now?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then frmUpdate.ShowDialog(Me)

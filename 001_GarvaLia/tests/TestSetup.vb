@@ -8,6 +8,7 @@ Public Module TestSetup
         gbWebServiceOverWriteSecurity = True
         gbCertificateAcceptAny = True
         goSecurityProtocolType = System.Net.SecurityProtocolType.Ssl3
+        gsSugarURL = "https://" & gsWebService & "/sugarcrm/soap.php"
         EstablishProperProtocol()
         mbReady = True
     End Sub

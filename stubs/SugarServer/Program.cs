@@ -1,8 +1,10 @@
-// Stand-in for the SugarCRM server: its PHP REST service under /sugarcrm/rest/, over HTTPS on 127.0.0.1 with a self-signed certificate.
+// Stand-in for the SugarCRM server: its PHP REST service under /sugarcrm/rest/ and its SOAP service /sugarcrm/soap.php, over HTTPS on 127.0.0.1 with a self-signed certificate.
+using System.Collections.Concurrent;
 using System.Globalization;
 using System.Net;
 using System.Security.Cryptography;
 using System.Security.Cryptography.X509Certificates;
+using System.Xml.Linq;
 using MySqlConnector;
 
 var db = new MySqlConnectionStringBuilder(Environment.GetEnvironmentVariable("GARVALIA_DB")
@@ -49,9 +51,93 @@ app.MapPost(Rest + "statement.php", (HttpRequest q) => Sql(q, async (cmd, f) =>
     await cmd.ExecuteNonQueryAsync();
     return "1";
 }));
-// The SOAP service, /sugarcrm/soap.php, is mapped here.
+// The SOAP service (SOAP 1.1, RPC/encoded, as CandyWrapper's proxy sends it): the operation is the Body's first element,
+// objects follow it and are found by href/id. Sessions live in memory; document bytes are kept in a folder under their revision id.
+XNamespace Env = "http://schemas.xmlsoap.org/soap/envelope/";
+var sessions = new ConcurrentDictionary<string, string>();
+var uploads = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), $"sugarserver-{port}-upload")).FullName;
+app.MapPost("/sugarcrm/soap.php", async (HttpRequest q) =>
+{
+    try
+    {
+        var body = (await XDocument.LoadAsync(q.Body, LoadOptions.None, default)).Root.Elements().First(e => e.Name.LocalName == "Body");
+        var op = body.Elements().First();
+        XElement Arg(string name)
+        {
+            var a = op.Element(name);
+            var href = (string)a?.Attribute("href");
+            return href == null ? a : body.Elements().First(e => (string)e.Attribute("id") == href.TrimStart('#'));
+        }
+        string Text(XElement e, string name) => (string)e?.Element(name) ?? "";
+        var session = Text(op, "session");
+        XElement result = op.Name.LocalName switch
+        {
+            "login" => await Login(Text(Arg("user_auth"), "user_name"), Text(Arg("user_auth"), "password")),
+            "get_user_id" => new XElement("return", sessions.TryGetValue(session, out var user) ? user : throw new SoapFault("Invalid Session ID")),
+            "set_document_revision" => SetRevision(session, Text(Arg("note"), "id"), Text(Arg("note"), "file")),
+            "get_document_revision" => await GetRevision(session, Text(op, "i")),
+            var other => throw new SoapFault("Unknown operation " + other),
+        };
+        return Soap(new XElement(op.Name.LocalName + "Response", result));
+    }
+    catch (Exception e)
+    {
+        return Soap(new XElement(Env + "Fault", new XElement("faultcode", "SOAP-ENV:" + (e is SoapFault ? "Client" : "Server")), new XElement("faultstring", e.Message)), 500);
+    }
+});
 
 app.Run();
+
+// login: the user name and the password's MD5 against `users`; a new session on success.
+async Task<XElement> Login(string userName, string md5)
+{
+    await using var c = new MySqlConnection(db.ConnectionString);
+    await c.OpenAsync();
+    await using var cmd = c.CreateCommand();
+    cmd.CommandText = "SELECT `id` FROM `users` WHERE `user_name`=@u AND LOWER(`user_hash`)=LOWER(@h)";
+    cmd.Parameters.AddWithValue("@u", userName);
+    cmd.Parameters.AddWithValue("@h", md5);
+    if (await cmd.ExecuteScalarAsync() is not string id)
+        return Result("-1", Error("10", "Invalid Login", "Login attempt failed please check the username and password"));
+    var session = Guid.NewGuid().ToString("N");
+    sessions[session] = id;
+    return Result(session, Error("0", "No Error", "No Error"));
+}
+
+XElement SetRevision(string session, string id, string file)
+{
+    if (!sessions.ContainsKey(session)) return Result("-1", InvalidSession());
+    File.WriteAllBytes(Upload(id), Convert.FromBase64String(file));
+    return Result(id, Error("0", "No Error", "No Error"));
+}
+
+// The bytes come back with the revision's row in `document_revisions`.
+async Task<XElement> GetRevision(string session, string id)
+{
+    if (!sessions.ContainsKey(session)) return new XElement("return", InvalidSession());
+    await using var c = new MySqlConnection(db.ConnectionString);
+    await c.OpenAsync();
+    await using var cmd = c.CreateCommand();
+    cmd.CommandText = "SELECT r.`filename`, r.`revision`, d.`document_name` FROM `document_revisions` r LEFT JOIN `documents` d ON d.`id` = r.`document_id` WHERE r.`id`=@id";
+    cmd.Parameters.AddWithValue("@id", id);
+    await using var r = await cmd.ExecuteReaderAsync();
+    if (!await r.ReadAsync() || !File.Exists(Upload(id)))
+        return new XElement("return", Error("20", "Record Not Found", "The document revision was not found"));
+    return new XElement("return", new XElement("document_revision", new XElement("id", id), new XElement("document_name", Text(r, 2)),
+        new XElement("revision", Text(r, 1)), new XElement("filename", Text(r, 0)), new XElement("file", Convert.ToBase64String(File.ReadAllBytes(Upload(id))))),
+        Error("0", "No Error", "No Error"));
+}
+
+string Upload(string id) => string.IsNullOrEmpty(id) || Path.GetFileName(id) != id ? throw new SoapFault("Bad revision id") : Path.Combine(uploads, id);
+
+static XElement Result(string id, XElement error) => new("return", new XElement("id", id), error);
+static XElement Error(string number, string name, string description) =>
+    new("error", new XElement("number", number), new XElement("name", name), new XElement("description", description));
+static XElement InvalidSession() => Error("11", "Invalid Session ID", "The session ID is invalid");
+
+IResult Soap(XElement content, int status = 200) => Results.Text(
+    new XElement(Env + "Envelope", new XAttribute(XNamespace.Xmlns + "SOAP-ENV", Env), new XElement(Env + "Body", content)).ToString(SaveOptions.DisableFormatting),
+    "text/xml; charset=utf-8", statusCode: status);
 
 // Runs one request on its own connection; any failure answers HTTP 500 with the message.
 async Task<IResult> Sql(HttpRequest q, Func<MySqlCommand, IFormCollection, Task<string>> job)
@@ -100,3 +186,6 @@ static X509Certificate2 SelfSigned()
     req.CertificateExtensions.Add(san.Build());
     return req.CreateSelfSigned(DateTimeOffset.Now.AddDays(-1), DateTimeOffset.Now.AddYears(5));
 }
+
+// A fault the caller caused; it answers SOAP-ENV:Client.
+class SoapFault(string message) : Exception(message);
