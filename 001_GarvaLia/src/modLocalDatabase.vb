@@ -81,6 +81,8 @@ Module modLocalDatabase
 10:
             lcFilePath = ""
             Dim HasItems As Boolean = False
+            ' The local database that the report reads is built anew before the case is copied in.
+            VerifyDatabase()
 
 20:
 
@@ -151,6 +153,24 @@ Module modLocalDatabase
             WriteToErrorLog(msModuleName, "ShowMyReport", ex.Message, Erl)
         End Try
 
+        Return RetVal
+    End Function
+
+    ''' <summary>
+    ''' Fills vsPrinters with the names of the installed printers; it keeps its size when there are none.
+    ''' </summary>
+    Public Function GetPrinterNames(ByRef vsPrinters() As String) As Boolean
+        Dim RetVal As Boolean = False
+        Try
+            Dim oPrinters As System.Drawing.Printing.PrinterSettings.StringCollection = System.Drawing.Printing.PrinterSettings.InstalledPrinters
+            If oPrinters.Count > 0 Then
+                ReDim vsPrinters(oPrinters.Count - 1)
+                oPrinters.CopyTo(vsPrinters, 0)
+            End If
+            RetVal = True
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "GetPrinterNames", ex.Message, Erl)
+        End Try
         Return RetVal
     End Function
 

@@ -42,16 +42,6 @@ Public Class frmItemUsedEditor
     End Function
 End Class
 
-' issue 8 (report)
-Public Module modPendingReport
-    Public Enum ReportToShow_enum
-        CaseFSR_e
-        Case_1Page_1
-    End Enum
-    Public Function ShowMyReport(ParamArray a() As Object) As Boolean
-    End Function
-End Module
-
 ' issue 9 (purchases)
 Public Class frmPurchases
     Inherits Form
