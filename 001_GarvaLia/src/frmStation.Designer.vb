@@ -826,7 +826,7 @@ Partial Class frmStation
         '
         'lstProcesses
         '
-        Me.lstProcesses.Columns.Add("Processe", 200)
+        Me.lstProcesses.Columns.Add("Process", 200)
         Me.lstProcesses.Columns.Add("Status", 190)
         Me.lstProcesses.FullRowSelect = True
         Me.lstProcesses.Location = New System.Drawing.Point(428, 78)
