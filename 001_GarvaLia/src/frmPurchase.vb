@@ -407,6 +407,7 @@ Public Class frmPurchase
                         ' The id in oStruc after SavePurchase is written back to lblID, which
                         ' enables the item and document commands on the next timer tick.
                         lblID.Text = oStruc.id
+                        msID = oStruc.id
                         bReturn = True
 
                     End If

@@ -52,13 +52,6 @@ Public Module modPendingReport
     End Function
 End Module
 
-' issue 9 (purchases)
-Public Class frmPurchases
-    Inherits Form
-    Public Sub LoadTheList()
-    End Sub
-End Class
-
 ' issue 12 (backups)
 Public Class frmBackupsAccount
     Inherits Form
