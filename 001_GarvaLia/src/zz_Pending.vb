@@ -32,15 +32,6 @@ Public Class frmCaseLaboutEditor
     Public Function LoadTheForm(ParamArray a() As Object) As Boolean
     End Function
 End Class
-Public Class frmItemUsedEditor
-    Inherits Form
-    Public Enum ItemRelation_enum
-        Case_e
-        Purchase_e
-    End Enum
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
 
 ' issue 8 (report)
 Public Module modPendingReport
