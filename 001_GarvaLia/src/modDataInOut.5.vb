@@ -283,7 +283,6 @@ Partial Module modDataInOut
                 ' MainID is the case or purchase id on the far side of the relation. The
                 ' relation's new-or-existing state comes from RelationID, not from the item's id.
                 bNewRecord = (MyStructure.RelationID = "")
-                MyStructure.RelationID = ""
 
                 If InsertOrUpdateSugarRelation(sMainTable_R,
                                                sMainTable_R_Main_Field, MyStructure.id,
