@@ -519,8 +519,8 @@ Public Class frmPurchase
                 Dim sFileNameAndPath As String = Me.OpenFileDialog1.FileName
                 ' InStrRev gives a 1-based position, which is also the 0-based start of the next
                 ' character. With "C:\Scans\inv.pdf" it returns 9 and Substring(9) gives
-                ' "inv.pdf". With no backslash the whole string is kept.
-                Dim sFileName As String = sFileNameAndPath.Substring(InStrRev(sFileNameAndPath, "\"))
+                ' "inv.pdf". A "/" (Mono's dialog gives "/tmp/inv.pdf") counts as a backslash.
+                Dim sFileName As String = sFileNameAndPath.Substring(InStrRev(sFileNameAndPath.Replace("/", "\"), "\"))
 
 
                 If Not FileAlreadyInList(sFileName) Then

@@ -43,4 +43,28 @@ Public Class PurchasesTests
         Assert.False(MyPoExists(GenerateSugarID(), ""))
     End Sub
 
+    <Fact>
+    Public Sub AttachedDocumentIsListedAndDownloaded()
+        UseStandIn()
+        gsUserName = "admin"
+        gsSugarPassword = "admin"
+        Assert.True(LoginToSugarCRM(""))
+        Dim p = NewPurchase(GenerateSugarID())
+        Assert.True(SavePurchase(p))
+        ' As frmPurchase's cmdNewDocument: the document first, then the copy named by its revision id goes up.
+        Dim oDoc As New modDataInOut.Document_struc
+        oDoc.document_name = GenerateSugarID() & ".png"
+        oDoc.MainID = p.id
+        Assert.True(SaveDocument(oDoc))
+        Dim sTempPath As String = IO.Path.Combine(Environ("temp"), oDoc.document_revision_id)
+        IO.File.WriteAllText(sTempPath, "invoice scan")
+        Assert.True(UploadMyFile(sTempPath))
+        IO.File.Delete(sTempPath)
+
+        Assert.Equal(oDoc.document_revision_id, GetDocumentRevisionIDFromPurchaseID(p.id))
+        Assert.True(DownloadMyImage(oDoc.document_revision_id))
+        Assert.Equal("invoice scan", IO.File.ReadAllText(goScanImageFile))
+        IO.File.Delete(goScanImageFile)
+    End Sub
+
 End Class
