@@ -24,22 +24,6 @@ Public Class frmCaseLaboutEditor
     Public Function LoadTheForm(ParamArray a() As Object) As Boolean
     End Function
 End Class
-Public Class frmItemUsedEditor
-    Inherits Form
-    Public Enum ItemRelation_enum
-        Case_e
-        Purchase_e
-    End Enum
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-
-' issue 9 (purchases)
-Public Class frmPurchases
-    Inherits Form
-    Public Sub LoadTheList()
-    End Sub
-End Class
 
 ' issue 12 (backups)
 Public Class frmBackupsAccount
