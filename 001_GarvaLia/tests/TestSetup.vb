@@ -9,6 +9,7 @@ Public Module TestSetup
         gbWebServiceOverWriteSecurity = True
         gbCertificateAcceptAny = True
         goSecurityProtocolType = System.Net.SecurityProtocolType.Ssl3
+        gsSugarURL = "https://" & gsWebService & "/sugarcrm/soap.php"
         If Not mbProtocol Then EstablishProperProtocol()
         mbProtocol = True
     End Sub
