@@ -73,10 +73,8 @@ Partial Module modDataInOut
 
             If bSaveOK = True Then
                 ' Whether the relation row is new is decided apart from the entry itself. An
-                ' existing entry can still get its first case link. RelationID is read into
-                ' bNewRecord and only then cleared before being passed on.
+                ' existing entry can still get its first case link.
                 bNewRecord = (MyStructure.RelationID = "")
-                MyStructure.RelationID = ""
 
                 If InsertOrUpdateSugarRelation("`sugarcrm`.`" & sCaseEntries_Cases_TableName & "`",
                                                sCaseEntries_Cases_Field_Entry, MyStructure.id,
@@ -283,7 +281,6 @@ Partial Module modDataInOut
                 ' MainID is the case or purchase id on the far side of the relation. The
                 ' relation's new-or-existing state comes from RelationID, not from the item's id.
                 bNewRecord = (MyStructure.RelationID = "")
-                MyStructure.RelationID = ""
 
                 If InsertOrUpdateSugarRelation(sMainTable_R,
                                                sMainTable_R_Main_Field, MyStructure.id,
@@ -364,7 +361,6 @@ Partial Module modDataInOut
 
             If bSaveOK = True Then
                 bNewRecord = (MyStructure.RelationID = "")
-                MyStructure.RelationID = ""
 
                 If InsertOrUpdateSugarRelation("`sugarcrm`.`gr_case_labour_cases_c`",
                                                "gr_case_labour_casesgr_labour_idb", MyStructure.id,

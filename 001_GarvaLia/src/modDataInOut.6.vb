@@ -200,8 +200,8 @@ Partial Module modDataInOut
             myStruc.Quantity = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(8).Text, "")
             myStruc.SerialNumber1 = "Enter a Number"
             myStruc.SerialNumber2 = ""
-            myStruc.Cost = MyList.SelectedItems(0).SubItems(9).Text
-            myStruc.Price = MyList.SelectedItems(0).SubItems(10).Text
+            myStruc.Cost = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(9).Text, "")
+            myStruc.Price = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(10).Text, "")
             myStruc.Notes = MyList.SelectedItems(0).SubItems(11).Text
 
             If SaveItemUsed(myStruc, ForWhatModule) Then DuplicateItemUsed = True
