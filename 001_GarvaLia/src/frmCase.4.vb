@@ -581,7 +581,7 @@ Partial Public Class frmCase
 
             ' The cases list is refreshed only when that form is open.
             If MyFormIsOpened(MyFormName.Case_e) Then
-                frmCases.RefreshMyList()
+                frmCase2.RefreshMyList()
             End If
         End If
 

@@ -729,7 +729,7 @@ Module modProgram
 
 #Region "Case List"
 
-    Public Function LoadCasesListByAccount(ByRef MyList As ListView, ByVal sAccountID As String, Optional ByVal ShowForAllRelatedCompanies As Boolean = False) As Boolean
+    Public Function LoadCasesListByAccount(ByRef MyList As ListView, ByVal sAccountID As String, Optional ByVal ShowForAllRelatedCompanies As Boolean = False, Optional ByVal IncludeClosed As Boolean = False) As Boolean
         LoadCasesListByAccount = False
         Dim tblListLoad As New DataTable
 
@@ -756,11 +756,11 @@ Module modProgram
             sScript &= " INNER JOIN `sugarcrm`.`users` AS `AssignedUser` ON (`cases`.`assigned_user_id` = `AssignedUser`.`id`) "
             sScript &= " INNER JOIN `sugarcrm`.`accounts_cases` ON (`cases_cstm`.`id_c` = `accounts_cases`.`case_id`) "
             sScript &= " INNER JOIN `sugarcrm`.`accounts` ON (`accounts_cases`.`account_id` = `accounts`.`id`) "
-            sScript &= " AND ( `cases`.`status` = 'Assigned' OR `cases`.`status` = 'Deferred' OR `cases`.`status` = 'Duplicate' OR `cases`.`status` = 'New' OR `cases`.`status` = 'Pending Input' OR `cases`.`status` = 'PreInvoice' OR `cases`.`status` = 'ToInvoice' OR `cases`.`status` = 'Waiting' )"
+            If Not IncludeClosed Then sScript &= " AND ( `cases`.`status` = 'Assigned' OR `cases`.`status` = 'Deferred' OR `cases`.`status` = 'Duplicate' OR `cases`.`status` = 'New' OR `cases`.`status` = 'Pending Input' OR `cases`.`status` = 'PreInvoice' OR `cases`.`status` = 'ToInvoice' OR `cases`.`status` = 'Waiting' )"
 
             If ShowForAllRelatedCompanies Then
                 sScript &= " AND ( `accounts`.`id` IN (  "
-                sScript &= String.Join(",", Array.ConvertAll(CType(GetAllAccountIDsOfCorporation(sAccountID), String()), Function(p) "'" & p & "'"))
+                sScript &= String.Join(",", Array.ConvertAll(CType(If(GetAllAccountIDsOfCorporation(sAccountID), {sAccountID}), String()), Function(p) "'" & p & "'"))
 
                 sScript &= " )) "
             Else

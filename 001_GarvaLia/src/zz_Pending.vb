@@ -9,30 +9,6 @@ Partial Public Class frmStation
     End Function
 End Class
 
-' issue 6 (cases)
-Partial Public Class frmCase2
-    Private Sub LoadTheListByEmployee()
-    End Sub
-    Private Sub LoadMyRecord(ByVal ID As String)
-    End Sub
-End Class
-Public Class frmCases
-    Public Shared Sub RefreshMyList()
-    End Sub
-End Class
-Public Class frmCaseNew
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-
-' issue 7 (labour, items used)
-Public Class frmCaseLaboutEditor
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-
 ' issue 8 (report)
 Public Module modPendingReport
     Public Enum ReportToShow_enum
