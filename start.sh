@@ -4,7 +4,7 @@ set -e
 here=$(cd "$(dirname "$0")" && pwd)
 bash "$here/stubs/services.sh"
 dotnet build "$here/001_GarvaLia/src" -nologo -v q
-ini=${XDG_CONFIG_HOME:-~/.config}/GarvaLia/Settings2.ini
+ini=${XDG_CONFIG_HOME:-$HOME/.config}/GarvaLia/Settings2.ini
 # [SQL] is where frmVoipDownload writes call records straight to MariaDB; the password is the program's EncryptString of root's empty one.
 if [ ! -f $ini ]; then
   mkdir -p "$(dirname $ini)"
@@ -14,6 +14,9 @@ gsWebService=127.0.0.1:${GARVALIA_PORT:-8443}
 gbWebServiceOverWriteSecurity=True
 gbCertificateAcceptAny=True
 goSecurityProtocolType=48
+gsUserName=admin
+gsSugarURL=https://127.0.0.1:${GARVALIA_PORT:-8443}/sugarcrm/soap.php
+gsSugarPassword=nkJCN7x3oYOOdEh7Y2vauw==
 gsPhoneIP=127.0.0.1:$((${GARVALIA_PORT:-8443} + 1000))
 [SQL]
 gsMySQLDatabasePath=127.0.0.1;Port=${GARVALIA_DBPORT:-3306}
@@ -25,4 +28,4 @@ if [ -z "$DISPLAY" ]; then
   pgrep -f "Xvfb :99" >/dev/null || { Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 & sleep 1; }
 fi
 cd "$here/001_GarvaLia/src/bin/Debug/net48"
-TEMP=/tmp MONO_IOMAP=all exec mono GarvaLia.exe
+TEMP=/tmp temp=/tmp MONO_IOMAP=all exec mono GarvaLia.exe

@@ -1,9 +1,10 @@
 ' Points the program's settings at the stand-in server that stubs/services.sh starts, as the start command's settings file does.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Module TestSetup
-    Private mbReady As Boolean
+    Private mbProtocol As Boolean
 
     Public Sub UseStandIn()
-        If mbReady Then Exit Sub
         gsWebService = "127.0.0.1:" & If(Environment.GetEnvironmentVariable("GARVALIA_PORT"), "8443")
         gsPhoneIP = "127.0.0.1:" & PhonePort()
         gsIniFilePath = IO.Path.Combine(IO.Path.GetTempPath, "garvalia-tests-" & PhonePort() & ".ini")
@@ -12,8 +13,9 @@ Public Module TestSetup
         gbWebServiceOverWriteSecurity = True
         gbCertificateAcceptAny = True
         goSecurityProtocolType = System.Net.SecurityProtocolType.Ssl3
-        EstablishProperProtocol()
-        mbReady = True
+        gsSugarURL = "https://" & gsWebService & "/sugarcrm/soap.php"
+        If Not mbProtocol Then EstablishProperProtocol()
+        mbProtocol = True
     End Sub
 
     ' The desk phone stand-in (stubs/DeskPhone) listens on the server's port + 1000.
