@@ -14,8 +14,9 @@ sql() { mariadb --socket=$data/sock -uroot "$@"; }
 if ! sql -e 'SELECT 1' >/dev/null 2>&1; then
   [ -d $data/mysql ] || mariadb-install-db --user=root --datadir=$data --auth-root-authentication-method=normal --lower-case-table-names=1 >$data.install.log 2>&1 \
     || fail "mariadb-install-db failed" $data.install.log
+  # NO_NULL_COLLATION_IDS: the MySql.Data that modMySQL connects with cannot read collations that have no id.
   setsid mariadbd --no-defaults --user=root --datadir=$data --socket=$data/sock --pid-file=$data/pid --bind-address=127.0.0.1 \
-    --port=$dbport --sql-mode=NO_ENGINE_SUBSTITUTION --lower-case-table-names=1 --log-error=$data/error.log </dev/null >/dev/null 2>&1 &
+    --port=$dbport --sql-mode=NO_ENGINE_SUBSTITUTION --old-mode=UTF8_IS_UTF8MB3,NO_NULL_COLLATION_IDS --lower-case-table-names=1 --log-error=$data/error.log </dev/null >/dev/null 2>&1 &
   for i in $(seq 150); do sql -e 'SELECT 1' >/dev/null 2>&1 && break; sleep 0.2; done
   sql -e 'SELECT 1' >/dev/null 2>&1 || fail "MariaDB did not start" $data/error.log
 fi
