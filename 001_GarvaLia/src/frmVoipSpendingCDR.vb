@@ -187,6 +187,10 @@ Public Class frmVoipSpendingCDR
         ProviderButtonClicked(sender)
     End Sub
     '--------------------------------------------------------------------------------------------------------------------------------
+    Private Sub cboProvider_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboProvider.SelectedIndexChanged
+        LoadTheList()
+    End Sub
+    '--------------------------------------------------------------------------------------------------------------------------------
     Private Sub rbByProvider_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles rbByProvider.CheckedChanged
         ProviderButtonClicked(sender)
     End Sub
