@@ -196,11 +196,9 @@ Public Class frmPhoneSystemEditor
                 ' connection_status, so these indices must follow that SubItems order. Matching is
                 ' case-insensitive and by substring: "Not Registered" or "Link Down" both count,
                 ' but only on required trunks.
-                If lvItem.SubItems(3).Text.ToUpper.Contains("YES") Then
-                    If lvItem.SubItems(2).Text.ToUpper.Contains("NOT") Or lvItem.SubItems(2).Text.ToUpper.Contains("DOWN") Then
-                        lvItem.BackColor = System.Drawing.Color.LightPink
-                        iErrorCount += 1
-                    End If
+                If TrunkIsDown(lvItem.SubItems(3).Text, lvItem.SubItems(2).Text) Then
+                    lvItem.BackColor = System.Drawing.Color.LightPink
+                    iErrorCount += 1
                 End If
             Next
             lblErrorCount.Text = iErrorCount
@@ -384,5 +382,57 @@ Public Class frmPhoneSystemEditor
 
     Private Sub ToolStripButton5_Click(sender As Object, e As EventArgs) Handles ToolStripButton5.Click
         LoadTheExtensionList()
+    End Sub
+
+    ''' <summary>
+    ''' A required trunk ("Yes", or 1) whose status reads "Not ..." or "... Down" is a problem;
+    ''' frmPhoneSystemsWarning lists them too.
+    ''' </summary>
+    Friend Shared Function TrunkIsDown(ByVal sRequired As String, ByVal sStatus As String) As Boolean
+        Return (sRequired.ToUpper.Contains("YES") Or sRequired = "1") And (sStatus.ToUpper.Contains("NOT") Or sStatus.ToUpper.Contains("DOWN"))
+    End Function
+
+    Private Sub cmdAccount_Click(sender As Object, e As EventArgs) Handles cmdAccount.Click
+        Try
+            frmPickAccount.LoadTheForm(txtAccount.Tag, txtAccount.Text, Me)
+        Catch ex As Exception
+            modErrorHandling.WriteToErrorLog(msModuleName, "cmdAccount_Click", ex.Message, Erl())
+        End Try
+    End Sub
+
+    ' Deletes the list's selected row of sTable and its relation row; True when it was deleted.
+    Private Function DeleteSelected(ByVal lv As ListView, ByVal sTable As String, ByVal sRelationTable As String, ByVal sRelationField As String) As Boolean
+        DeleteSelected = False
+        If lv.SelectedItems.Count > 0 AndAlso ConfirmDeletion() Then
+            DeleteMySugarRowUsingREST(sRelationTable, sRelationField, lv.SelectedItems(0).Text)
+            DeleteSelected = DeleteMySugarRowUsingREST(sTable, "id", lv.SelectedItems(0).Text) = "1"
+        End If
+    End Function
+
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles ToolStripButton1.Click
+        If lblID.Text <> "" AndAlso ConfirmDeletion() Then
+            If DeleteMySugarRowUsingREST("gr_phone_system", "id", lblID.Text) = "1" Then
+                mbOK = True
+                Me.Close()
+            End If
+        End If
+    End Sub
+
+    Private Sub cmdExtensionsDelete_Click(sender As Object, e As EventArgs) Handles cmdExtensionsDelete.Click
+        If DeleteSelected(lstExtensions, "gr_phone_extensions", "gr_phone_system_gr_phone_extensions_c", "gr_phone_system_gr_phone_extensionsgr_phone_extensions_idb") Then LoadTheExtensionList()
+    End Sub
+
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles ToolStripButton2.Click
+        If My.Forms.frmPhoneSystemsTrunkEditor.LoadTheForm("", Me) Then
+            LoadTheTrunkList()
+        End If
+    End Sub
+
+    Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs) Handles ToolStripButton3.Click
+        lstTrunks_DoubleClick(Nothing, Nothing)
+    End Sub
+
+    Private Sub ToolStripButton4_Click(sender As Object, e As EventArgs) Handles ToolStripButton4.Click
+        If DeleteSelected(lstTrunks, "gr_phone_trunks", "gr_phone_system_gr_phone_trunks_c", "gr_phone_system_gr_phone_trunksgr_phone_trunks_idb") Then LoadTheTrunkList()
     End Sub
 End Class

@@ -171,7 +171,7 @@ Public Class frmPhoneSystems
         LoadTheList()
     End Sub
 
-    Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub ListView1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstPhoneSystems.ColumnClick
         SortMyListViewByColumn(Me.lstPhoneSystems, e.Column, False)
     End Sub
 

@@ -181,4 +181,14 @@ Public Class frmPhoneSystemsExtensionEditor
 
     End Sub
 
+    ' The phone system is the one open in the editor that opened this form.
+    Private Sub cmdPhoneSystem_Click(sender As Object, e As EventArgs) Handles cmdPhoneSystem.Click
+        Dim ed As frmPhoneSystemEditor = TryCast(Owner, frmPhoneSystemEditor)
+        If ed IsNot Nothing AndAlso ed.lblID.Text <> "" Then
+            txtPhoneSystem.Text = ed.txtFriendlyName.Text
+            txtPhoneSystem.Tag = ed.lblID.Text
+            lblPhoneSystemID.Text = ed.lblID.Text
+        End If
+    End Sub
+
 End Class
