@@ -61,6 +61,8 @@ Public Class frmPhoneSystemsTrunkEditor
             Me.mbOK = False
             ClearControls()
             lblTrunkID.Text = ID
+            ' A read trunk keeps the number it was found under; a new one is typed in.
+            txtTrunk.ReadOnly = (ID <> "")
 
             If LoadTheRecord() Then
 
