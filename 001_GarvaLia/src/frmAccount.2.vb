@@ -126,6 +126,7 @@ Partial Public Class frmAccount
             txtCellular.Text = ""
             txtCellularName.Text = ""
             txtCity.Text = ""
+            cboCompany.SelectedIndex = -1
             cboCompany.Text = ""
             txtCountry.Text = ""
             txtData.Text = ""
@@ -149,8 +150,8 @@ Partial Public Class frmAccount
             txtPollerID.Text = ""
             txtPostalCode.Text = ""
             ' Setting SelectedIndex to -1 removes the selection, so ValidateControls treats the
-            ' profile type as missing until one is chosen. The company combo is cleared by its
-            ' text instead.
+            ' profile type as missing until one is chosen. The company combo is cleared above,
+            ' by its index (Mono keeps the old selection when only the text is cleared) and text.
             cboProfileType.SelectedIndex = -1
             txtProvince.Text = ""
             txtReferenceNumber.Text = ""

@@ -379,6 +379,7 @@ Partial Public Class frmAccount
             ' The form returns to Reading only after a successful save. On failure it stays in
             ' Editing, so the input is kept.
             If SaveTheForm() = True Then
+                LoadRecord()
                 SetStatus("Record Saved", Nothing)
                 moControls.State = Control_Class.State_enum.Reading
             End If
@@ -500,6 +501,8 @@ Partial Public Class frmAccount
 
         Try
             ClearControls()
+            ' A new account keeps nothing of the last one, such as its corporation link's id.
+            moAccount = Nothing
             ' The form is cleared before the state switches to Editing. An exception in
             ' ClearControls leaves the state unchanged.
             moControls.State = Control_Class.State_enum.Editing
@@ -723,6 +726,104 @@ Partial Public Class frmAccount
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "cmdActiveCasesEdit_Click", ex.Message, Erl)
         End Try
+
+    End Sub
+
+    Private Sub cmdContactNew_Click(sender As Object, e As EventArgs) Handles cmdContactNew.Click
+        Try
+            If frmContacts.LoadTheForm("", lblID.Text, txtName.Text, Me) Then
+                LoadContactList()
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "cmdContactNew_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub cmdContactReload_Click(sender As Object, e As EventArgs) Handles cmdContactReload.Click
+        LoadContactList()
+    End Sub
+
+    Private Sub cmdContactDelete_Click(sender As Object, e As EventArgs) Handles cmdContactDelete.Click
+        Try
+            ' The contact is marked deleted, which the contact lists and GetContact leave out.
+            If lstContacts.SelectedItems.Count > 0 Then
+                If ConfirmDeletion("") Then
+                    If MarkAsDeleted("contacts", lstContacts.SelectedItems(0).Text) Then
+                        LoadContactList()
+                    End If
+                End If
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "cmdContactDelete_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub CallCellularNumberToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CallCellularNumberToolStripMenuItem.Click
+        Try
+            If lstContacts.SelectedItems.Count > 0 Then
+                With lstContacts.SelectedItems(0)
+                    DialMyNumberFromAnyWhere(.SubItems(2).Text & " " & .SubItems(3).Text, .SubItems(5).Text, True, lblID.Text, .Text, False)
+                End With
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "CallCellularNumberToolStripMenuItem_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub cmdPhone_Click(sender As Object, e As EventArgs) Handles cmdPhone.Click
+        Try
+            If lblID.Text <> "" Then
+                DialMyNumberFromAnyWhere(txtName.Text, txtPhone.Text, False, lblID.Text, "NULL", False)
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "cmdPhone_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub cmdRemote_Click(sender As Object, e As EventArgs) Handles cmdRemote.Click
+        If lblID.Text <> "" Then OpenInSugarRemote("Account=" & lblID.Text)
+    End Sub
+
+    Private Sub OpenInSugarRemoteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenInSugarRemoteToolStripMenuItem.Click
+        If lstContacts.SelectedItems.Count > 0 Then OpenInSugarRemote("Contact=" & lstContacts.SelectedItems(0).Text)
+    End Sub
+
+    ''' <summary>
+    ''' As frmStations does: a running SugarRemote gets the command over UDP, otherwise SugarRemote
+    ''' starts with it on its command line.
+    ''' </summary>
+    Private Sub OpenInSugarRemote(ByVal sCommand As String)
+        Try
+            If ProcessNameIsRunning("SugarRemote") Then
+                SendUdpMessage(sCommand, CInt(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\SugarRemote", "giUdpPort", 55001)))
+            Else
+                Shell("c:\zaldatia\sugarremote\sugarremote UserName=" & gsSugarUserName & " UserID=" & gsSugarUserID & " " & sCommand, AppWinStyle.NormalFocus, False, -1)
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "OpenInSugarRemote", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub cmdActiveCasesNew_Click(sender As Object, e As EventArgs) Handles cmdActiveCasesNew.Click
+        Try
+            Dim sCaseID As String = ""
+            If frmCaseNew.LoadTheForm(Me, sCaseID, lblID.Text, txtName.Text, "", "") Then
+                LoadMyCasesList()
+            End If
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "cmdActiveCasesNew_Click", ex.Message, Erl)
+        End Try
+    End Sub
+
+    Private Sub lstActiveCases_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lstActiveCases.ColumnClick
+        SortMyListViewByColumn(lstActiveCases, e.Column, False)
+    End Sub
+
+    Private Sub lstActiveCases_DoubleClick(sender As Object, e As EventArgs) Handles lstActiveCases.DoubleClick
+        cmdActiveCasesEdit_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub lstActiveCases_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstActiveCases.SelectedIndexChanged
 
     End Sub
 

@@ -200,7 +200,7 @@ Public Class frmContacts
 
     ''' <summary>
     ''' ByRef is used here for the same reason as in ControlsToStructure. The account ID goes both
-    ''' to the status bar and to txtAccountName.Tag, which ControlsToStructure reads back.
+    ''' to the status bar and to txtAccountName.Tag; ControlsToStructure reads it back from the status bar.
     ''' </summary>
     Private Sub StructureToControls(ByRef MyContact As Contact_Struc)
         Try
@@ -256,13 +256,13 @@ Public Class frmContacts
     End Sub
     ''' <summary>
     ''' Writes every field back through ByRef, so the changes reach the caller's variable even if
-    ''' Contact_Struc is a value type. The account ID is read from txtAccountName.Tag, not from
-    ''' lblAccountID.
+    ''' Contact_Struc is a value type. The account ID is read from lblAccountID, which LoadTheForm
+    ''' and the account picker write.
     ''' </summary>
     Private Sub ControlsToStructure(ByRef MyContact As Contact_Struc)
         Try
             MyContact.ID = lblID.Text
-            MyContact.AccountID = txtAccountName.Tag
+            MyContact.AccountID = lblAccountID.Text
             MyContact.AccountName = txtAccountName.Text
             ' SugarProfileID gets the same account ID that the status bar shows.
             MyContact.SugarProfileID = lblAccountID.Text

@@ -160,6 +160,7 @@ Public Class frmCorporations
             If (ListView1.SelectedItems.Count > 0) Then
                 If (ConfirmDeletion("")) Then
                     DeleteMySugarRowUsingREST("gr_corporations", "id", ListView1.SelectedItems.Item(0).SubItems.Item(0).Text)
+                    LoadTheList()
                 End If
             End If
         Catch ex As Exception

@@ -20,6 +20,7 @@ Public Class frmSearchBox
         LoadTheForm = False
         Try
             mWhatToLoad = WhatToLoad
+            moTextBox = MyTextBox
             ListView1.Dock = DockStyle.Fill
             ' Columns(1) is the name column. The ID column stays at width 0, so the name column
             ' takes the form width minus 5, e.g. 568 gives 563.
@@ -38,7 +39,7 @@ Public Class frmSearchBox
                 ' Bounds are relative to the owning ToolStrip. Using Height as Y places the list
                 ' below the item.
                 Dim locationOnForm As System.Drawing.Point = New Point(MyTextBox.Bounds.Left, MyTextBox.Bounds.Height)
-                Dim locationOnScreen As System.Drawing.Point = Me.PointToScreen(locationOnForm)
+                Dim locationOnScreen As System.Drawing.Point = CallingForm.PointToScreen(locationOnForm)
                 Me.Left = locationOnScreen.X
                 Me.Top = locationOnScreen.Y
             End If
@@ -76,6 +77,7 @@ Public Class frmSearchBox
 
         End Select
         moDataTable = RESTBigGet(sSQL)
+        DataTableToSeachList(ListView1, moDataTable, txtSearch.Text)
     End Sub
     Private Sub ListView1_DoubleClick(sender As Object, e As EventArgs) Handles ListView1.DoubleClick
         If ListView1.SelectedItems.Count > 0 Then
@@ -83,6 +85,7 @@ Public Class frmSearchBox
             ' holds the visible name and goes to Text.
             moTextBox.Text = ListView1.SelectedItems.Item(0).SubItems(1).Text.ToString
             moTextBox.Tag = ListView1.SelectedItems.Item(0).SubItems(0).Text.ToString
+            Me.Visible = False
         End If
     End Sub
 
@@ -127,7 +130,7 @@ Public Class frmSearchBox
     End Sub
 
     Private Sub cmdSearch_Click(sender As Object, e As EventArgs) Handles cmdSearch.Click
-
+        DataTableToSeachList(ListView1, moDataTable, txtSearch.Text)
     End Sub
 
     Private Sub ToolStrip1_ItemClicked(sender As Object, e As ToolStripItemClickedEventArgs) Handles ToolStrip1.ItemClicked

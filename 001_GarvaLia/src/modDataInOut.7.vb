@@ -350,18 +350,12 @@ ExitMe:
             MyCollection.Add("modified_user_id", gsSugarUserID)
 
             If sNewSet Then
-                MyCollection.Add("id", GenerateSugarID)
+                sID = GenerateSugarID()
+                MyCollection.Add("id", sID)
                 MyCollection.Add("date_entered", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
                 MyCollection.Add("created_by", gsSugarUserID)
-                ' sID is replaced by whatever RESTInsert returns. Success is judged only by that
-                ' value being 31 to 39 characters long.
-                sID = RESTInsert("gr_corporations", MyCollection)
-                'Returns the ID of the new record if successful
-                If sID.Length > 30 And sID.Length < 40 Then
-                    SaveCorporation = True
-                Else
-                    SaveCorporation = False
-                End If
+                ' sID gets the generated ID; RESTInsert answers "0" when the row went in.
+                SaveCorporation = (RESTInsert("gr_corporations", MyCollection) = "0")
             Else
                 SaveCorporation = MakeZeroIfNull(RESTUpdate("gr_corporations", sID, MyCollection, "id")) = 1
             End If
