@@ -407,6 +407,7 @@ Public Class frmPurchase
                         ' The id in oStruc after SavePurchase is written back to lblID, which
                         ' enables the item and document commands on the next timer tick.
                         lblID.Text = oStruc.id
+                        msID = oStruc.id
                         bReturn = True
 
                     End If
@@ -518,8 +519,8 @@ Public Class frmPurchase
                 Dim sFileNameAndPath As String = Me.OpenFileDialog1.FileName
                 ' InStrRev gives a 1-based position, which is also the 0-based start of the next
                 ' character. With "C:\Scans\inv.pdf" it returns 9 and Substring(9) gives
-                ' "inv.pdf". With no backslash the whole string is kept.
-                Dim sFileName As String = sFileNameAndPath.Substring(InStrRev(sFileNameAndPath, "\"))
+                ' "inv.pdf". A "/" (Mono's dialog gives "/tmp/inv.pdf") counts as a backslash.
+                Dim sFileName As String = sFileNameAndPath.Substring(InStrRev(sFileNameAndPath.Replace("/", "\"), "\"))
 
 
                 If Not FileAlreadyInList(sFileName) Then
