@@ -150,8 +150,8 @@ Partial Public Class frmAccount
             txtPollerID.Text = ""
             txtPostalCode.Text = ""
             ' Setting SelectedIndex to -1 removes the selection, so ValidateControls treats the
-            ' profile type as missing until one is chosen. The company combo is cleared above,
-            ' by its index (Mono keeps the old selection when only the text is cleared) and text.
+            ' profile type as missing until one is chosen. The company combo is cleared above by
+            ' its index and text (Mono keeps the last selection when only the text is blanked).
             cboProfileType.SelectedIndex = -1
             txtProvince.Text = ""
             txtReferenceNumber.Text = ""

@@ -24,6 +24,8 @@ Partial Public Class frmAccount
             txtCellular.Text = moAccount.Cellular
             txtCellularName.Text = moAccount.CellularName
             txtCity.Text = moAccount.City
+            ' The index first: Mono keeps the last company selected when the text is only blanked.
+            cboCompany.SelectedIndex = -1
             cboCompany.Text = moAccount.Company
             txtCountry.Text = moAccount.Country
             txtData.Text = moAccount.Data
@@ -689,7 +691,7 @@ Partial Public Class frmAccount
     End Sub
 
     Private Sub cmdMiscDelete_Click(sender As System.Object, e As System.EventArgs) Handles cmdMiscDelete.Click
-
+        MiscList_DeleteThisRelationToolStripMenuItem_Click(Nothing, Nothing)
     End Sub
 
     Private Sub cboRelated_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles cboRelated.SelectedIndexChanged

@@ -33,6 +33,9 @@ Public Class frmAccountOpen
         Catch ex As Exception
             Call WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl())
         End Try
+        ' As the pickers do: each Open gets a fresh form (under Mono a form closed from its list's
+        ' double-click takes no more input when shown again).
+        Me.Dispose()
         Return bReply
     End Function
     Private Sub LoadList()
