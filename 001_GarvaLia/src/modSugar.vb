@@ -88,7 +88,7 @@ Module modSugar
         Try
             Dim oResult As return_document_revision = MySugarSoap.get_document_revision(msSugarSession, sRevisionID)
             If Not SugarFailed(oResult.error) AndAlso oResult.document_revision IsNot Nothing Then
-                goScanImageFile = IO.Path.Combine(Environ("temp"), oResult.document_revision.filename)
+                goScanImageFile = IO.Path.Combine(Environ("temp"), IO.Path.GetFileName(oResult.document_revision.filename))
                 IO.File.WriteAllBytes(goScanImageFile, Convert.FromBase64String(oResult.document_revision.file))
                 DownloadMyImage = True
             End If
