@@ -1,25 +1,6 @@
 ' PENDING: placeholders that let the whole program compile while each issue writes the real member.
 ' Each block names its issue; the issue's work deletes the block. This file goes once it is empty.
 
-' issue 14 (stations)
-Partial Public Class frmStation
-    Private Sub InitializeComponent()
-    End Sub
-    Private Function LoadTheRecord() As Boolean
-    End Function
-End Class
-
-' issue 12 (backups)
-Public Class frmBackupsAccount
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-Public Module modPendingBackups
-    Public Function UpdateBackupSiteName(ParamArray a() As Object) As Boolean
-    End Function
-End Module
-
 ' issue 15 (phone systems)
 Public Class frmPhoneSystemsActiveStatus
     Inherits Form
