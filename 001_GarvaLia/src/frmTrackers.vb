@@ -467,6 +467,7 @@ Public Class frmTrackers
             End If
 
             lblListCount.Text = ListView1.Items.Count
+            lblActiveLabel.Text = IIf(mbShowOnlyActive, "Active Only", "All")
 
             ColorTheList()
 
