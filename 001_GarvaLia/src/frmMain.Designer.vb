@@ -37,6 +37,7 @@ Partial Class frmMain
         Me.MikrotikToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.PhoneSystemsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VoIPSpendingToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TimerReminders = New System.Windows.Forms.Timer(Me.components)
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -129,6 +130,11 @@ Partial Class frmMain
         Me.VoIPSpendingToolStripMenuItem.Name = "VoIPSpendingToolStripMenuItem"
         Me.VoIPSpendingToolStripMenuItem.Text = "&VoIP Spending"
         '
+        'TimerReminders
+        '
+        Me.TimerReminders.Enabled = True
+        Me.TimerReminders.Interval = 30000
+        '
         'frmMain
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -162,4 +168,5 @@ Partial Class frmMain
     Friend WithEvents MikrotikToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PhoneSystemsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents VoIPSpendingToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TimerReminders As System.Windows.Forms.Timer
 End Class

@@ -98,6 +98,22 @@ Public Class frmMain
         LoadFormAsMdiChild(frmVoIPSpending)
     End Sub
 
+    ' Shows one frmReminder for each of the user's tasks whose reminder is due and not yet open.
+    Private Sub TimerReminders_Tick(sender As Object, e As EventArgs) Handles TimerReminders.Tick
+        Try
+            For Each oRow As DataRow In GetDueTaskReminders().Rows
+                Dim sID As String = oRow("id").ToString
+                Dim bOpen As Boolean = False
+                For Each oForm As Form In My.Application.OpenForms
+                    If TypeOf oForm Is frmReminder AndAlso CType(oForm, frmReminder).lblID.Text = sID Then bOpen = True
+                Next
+                If Not bOpen Then Call New frmReminder().LoadTheForm(sID, Me)
+            Next
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "TimerReminders_Tick", ex.Message, Erl())
+        End Try
+    End Sub
+
     Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub

@@ -376,6 +376,21 @@ Partial Module modDataInOut
     End Function
 
     ''' <summary>
+    ''' Ids of the logged-in user's tasks whose reminder is on, not seen yet and due
+    ''' (reminder_date_c is stored in UTC). frmMain's timer shows frmReminder for each.
+    ''' </summary>
+    Public Function GetDueTaskReminders() As DataTable
+        Dim sSql As String = ""
+        sSql &= " SELECT `tasks`.`id` FROM `sugarcrm`.`tasks` "
+        sSql &= " INNER JOIN `sugarcrm`.`tasks_cstm` ON (`tasks`.`id` = `tasks_cstm`.`id_c`) "
+        sSql &= " WHERE (`tasks_cstm`.`reminder_c` = 1) AND (`tasks_cstm`.`reminder_seen_c` = 0) "
+        sSql &= " AND (`tasks_cstm`.`reminder_date_c` <= '" & Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss") & "') "
+        sSql &= " AND (`tasks`.`assigned_user_id` = '" & Replace(Replace(gsSugarUserID, "\", "\\"), "'", "''") & "') "
+        sSql &= " ORDER BY `tasks_cstm`.`reminder_date_c`; "
+        Return RESTBigGet(sSql)
+    End Function
+
+    ''' <summary>
     ''' Sets or clears the reminder-seen flag on a task and can move its reminder date.
     ''' </summary>
     Public Function MarkTaskAsSeenOrNot(ByRef ID As String, MarkAsSeen As Boolean, Optional dNewDate As Date = #12:00:00 AM#) As Boolean
