@@ -95,7 +95,7 @@ Public Class frmReminder
             Dim nvc As New Collections.Specialized.NameValueCollection
             ' The snooze time is stored in UTC, matching how due dates are read back.
             Dim dDueAt = DateAdd(DateInterval.Second, nSeconds, Now.ToUniversalTime)
-            nvc.Add("reminder_date_c", dDueAt)
+            nvc.Add("reminder_date_c", Format(dDueAt, "yyyy-MM-dd HH:mm:ss"))
             ' Resetting the seen flag lets the reminder fire again at the new time.
             nvc.Add("reminder_seen_c", 0)
             Dim nID = MakeZeroIfNull(RESTUpdate("`sugarcrm`.`tasks_cstm`", lblID.Text, nvc, "id_c"), "")

@@ -117,6 +117,7 @@ Public Class frmTaskEditor
         txtAssignedTo.Tag = gsSugarUserID
         txtAccount.Text = ""
         txtAccount.Tag = ""
+        txtContact.Tag = ""
         chkStartDate.Checked = False
         dpStartDate.Value = Now
         chkDueDate.Checked = False
@@ -363,6 +364,7 @@ Public Class frmTaskEditor
             ' The snapshot is taken after the record and defaults are in the controls, so
             ' FormChanged starts out False.
             ControlsToStructure()
+            bReturn = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl)
         End Try

@@ -62,6 +62,7 @@ Public Class frmTasks
             PopulateEmployeeCombo(cboEmployee, False)
 
             Call SelectComboItemByValue(cboEmployee, gsSugarUserID)
+            lblLoggedInAs.Text = gsSugarUserName
             Call LoadTheList()
 
             Call LoadFormPosition(Me, True, 0, 0)
@@ -254,7 +255,7 @@ Public Class frmTasks
             Dim sAccount As String = "Not Filtering Account"
 
             If chkShowClosed.Checked Then sStatus = "Showing Closed"
-            If cboAccount.SelectedIndex >= 1 Then
+            If cboAccount.SelectedIndex > -1 Then
                 sAccount = "Showing Only " & cboAccount.Text
             End If
             lblFilter.Text = sStatus & ", " & sAccount

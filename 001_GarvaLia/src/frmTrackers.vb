@@ -467,7 +467,6 @@ Public Class frmTrackers
             End If
 
             lblListCount.Text = ListView1.Items.Count
-            lblActiveLabel.Text = IIf(mbShowOnlyActive, "Active Only", "All")
 
             ColorTheList()
 
