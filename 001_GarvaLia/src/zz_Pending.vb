@@ -1,41 +1,6 @@
 ' PENDING: placeholders that let the whole program compile while each issue writes the real member.
 ' Each block names its issue; the issue's work deletes the block. This file goes once it is empty.
 
-' issue 6 (cases)
-Partial Public Class frmCase2
-    Private Sub LoadTheListByEmployee()
-    End Sub
-    Private Sub LoadMyRecord(ByVal ID As String)
-    End Sub
-End Class
-Public Class frmCases
-    Public Shared Sub RefreshMyList()
-    End Sub
-End Class
-Public Class frmCaseNew
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-
-' issue 7 (labour, items used)
-Public Class frmCaseLaboutEditor
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-
-' issue 12 (backups)
-Public Class frmBackupsAccount
-    Inherits Form
-    Public Function LoadTheForm(ParamArray a() As Object) As Boolean
-    End Function
-End Class
-Public Module modPendingBackups
-    Public Function UpdateBackupSiteName(ParamArray a() As Object) As Boolean
-    End Function
-End Module
-
 ' issue 15 (phone systems)
 Public Class frmPhoneSystemsActiveStatus
     Inherits Form
