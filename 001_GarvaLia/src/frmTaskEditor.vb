@@ -730,7 +730,7 @@ Public Class frmTaskEditor
                 If txtBody.Text.Trim <> "" Then
                     Dim moCaseEntry As New CaseEntry_struc
                     moCaseEntry = Nothing
-                    moCaseEntry.id = GenerateSugarID()
+                    moCaseEntry.id = ""   ' SaveCaseEntry inserts an entry whose id is blank and gives it one
                     moCaseEntry.CaseID = sID
                     moCaseEntry.assigned_user_id = gsSugarUserID
                     moCaseEntry.TextEntry = txtBody.Text
