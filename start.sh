@@ -16,6 +16,7 @@ goSecurityProtocolType=48
 gsUserName=admin
 gsSugarURL=https://127.0.0.1:${GARVALIA_PORT:-8443}/sugarcrm/soap.php
 gsSugarPassword=nkJCN7x3oYOOdEh7Y2vauw==
+gsPhoneIP=127.0.0.1:$((${GARVALIA_PORT:-8443} + 1000))
 INI
 fi
 if [ -z "$DISPLAY" ]; then
