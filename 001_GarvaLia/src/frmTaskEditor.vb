@@ -117,6 +117,7 @@ Public Class frmTaskEditor
         txtAssignedTo.Tag = gsSugarUserID
         txtAccount.Text = ""
         txtAccount.Tag = ""
+        txtContact.Tag = ""
         chkStartDate.Checked = False
         dpStartDate.Value = Now
         chkDueDate.Checked = False
@@ -363,6 +364,7 @@ Public Class frmTaskEditor
             ' The snapshot is taken after the record and defaults are in the controls, so
             ' FormChanged starts out False.
             ControlsToStructure()
+            bReturn = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl)
         End Try
@@ -728,7 +730,7 @@ Public Class frmTaskEditor
                 If txtBody.Text.Trim <> "" Then
                     Dim moCaseEntry As New CaseEntry_struc
                     moCaseEntry = Nothing
-                    moCaseEntry.id = GenerateSugarID()
+                    moCaseEntry.id = ""   ' SaveCaseEntry inserts an entry whose id is blank and gives it one
                     moCaseEntry.CaseID = sID
                     moCaseEntry.assigned_user_id = gsSugarUserID
                     moCaseEntry.TextEntry = txtBody.Text
