@@ -403,33 +403,31 @@ Module modPhone
     ''' DocumentCompleted handlers) is sURL when bExactMatch is set, or contains it. False after iSeconds.
     ''' </summary>
     Public Function WaitForPageToComplete(ByRef MyWebBrowser As WebBrowser, ByVal sURL As String, ByVal bExactMatch As Boolean, ByVal iSeconds As Integer) As Boolean
-        Try
-            Dim sw As Stopwatch = Stopwatch.StartNew
-            Do While sw.ElapsedMilliseconds < iSeconds * 1000
-                Application.DoEvents()
-                Dim sPage As String = CStr(MakeBlankIfNull(MyWebBrowser.Tag, ""))
-                If sPage <> "" AndAlso If(bExactMatch, sPage.TrimEnd("/"c) = sURL.TrimEnd("/"c), sPage.Contains(sURL)) Then Return True
-                System.Threading.Thread.Sleep(50)
-            Loop
-        Catch ex As Exception
-            WriteToErrorLog(msModuleName, "WaitForPageToComplete", ex.Message, Erl)
-        End Try
-        Return False
+        Dim wb As WebBrowser = MyWebBrowser
+        Return WaitUntil(iSeconds, Function()
+                                       Dim sPage As String = CStr(MakeBlankIfNull(wb.Tag, ""))
+                                       Return sPage <> "" AndAlso If(bExactMatch, sPage.TrimEnd("/"c) = sURL.TrimEnd("/"c), sPage.Contains(sURL))
+                                   End Function)
     End Function
 
     ''' <summary>
     ''' Waits, letting the browser work, until the loaded page holds the element sControlID. False after iSeconds.
     ''' </summary>
     Public Function WaitToSeeControlOnPage(ByRef MyWebBrowser As WebBrowser, ByVal sControlID As String, ByVal iSeconds As Integer) As Boolean
+        Dim wb As WebBrowser = MyWebBrowser
+        Return WaitUntil(iSeconds, Function() wb.Document IsNot Nothing AndAlso wb.Document.GetElementById(sControlID) IsNot Nothing)
+    End Function
+
+    Private Function WaitUntil(ByVal iSeconds As Integer, ByVal bDone As Func(Of Boolean)) As Boolean
         Try
             Dim sw As Stopwatch = Stopwatch.StartNew
             Do While sw.ElapsedMilliseconds < iSeconds * 1000
                 Application.DoEvents()
-                If MyWebBrowser.Document IsNot Nothing AndAlso MyWebBrowser.Document.GetElementById(sControlID) IsNot Nothing Then Return True
+                If bDone() Then Return True
                 System.Threading.Thread.Sleep(50)
             Loop
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "WaitToSeeControlOnPage", ex.Message, Erl)
+            WriteToErrorLog(msModuleName, "WaitUntil", ex.Message, Erl)
         End Try
         Return False
     End Function

@@ -1,10 +1,4 @@
-Imports System.Reflection
-
 Public Class PhoneSystemsTests
-
-    Private Sub RunPrivate(ByVal oForm As Object, ByVal sName As String)
-        oForm.GetType.GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oForm, Nothing)
-    End Sub
 
     Private Function NewMac() As String
         Return Guid.NewGuid.ToString("N").Substring(0, 12)

@@ -22,4 +22,9 @@ Public Module TestSetup
     Public Function PhonePort() As Integer
         Return CInt(If(Environment.GetEnvironmentVariable("GARVALIA_PORT"), "8443")) + 1000
     End Function
+
+    ' Runs a form's private method as its own handlers do.
+    Public Function RunPrivate(ByVal oForm As Object, ByVal sName As String, ParamArray args() As Object) As Object
+        Return oForm.GetType.GetMethod(sName, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm, args)
+    End Function
 End Module

@@ -1,11 +1,6 @@
 Imports System.IO
-Imports System.Reflection
 
 Public Class VoipTests
-
-    Private Sub RunPrivate(ByVal oForm As Object, ByVal sName As String, ParamArray args() As Object)
-        oForm.GetType.GetMethod(sName, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(oForm, args)
-    End Sub
 
     Private Function NewDid(ByVal sNumber As String) As Voip_Account_struc
         Dim ud As New Voip_Account_struc
