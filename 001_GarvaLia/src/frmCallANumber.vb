@@ -1,20 +1,14 @@
+' Shows the account and its number (frmVoIPSpending's Call DID); Dial calls the number, as it then reads, through modPhone.
 Public Class frmCallANumber
-    Private msModuleName As String = "frmCallANumber"
+    Inherits frmDialer
 
-    ' Shows the account and the number; Call dials the number, as it then reads, through modPhone.
-    Public Function LoadTheForm(ByVal sAccountName As String, ByVal sNumber As String, ByRef CallingForm As Form) As Boolean
-        LoadTheForm = False
-        Try
-            lblAccountName.Text = sAccountName
-            txtNumber.Text = sNumber
-            LoadTheForm = (Me.ShowDialog(CallingForm) = DialogResult.OK)
-        Catch ex As Exception
-            WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl())
-        End Try
+    Public Overloads Function LoadTheForm(ByVal sAccountName As String, ByVal sNumber As String, ByRef CallingForm As Form) As Boolean
+        ' Shown modally, it is owned by the active form, which is CallingForm.
+        Return LoadTheForm(sAccountName, sNumber, False)
     End Function
 
-    Private Sub cmdCall_Click(sender As Object, e As EventArgs) Handles cmdCall.Click
-        If DialMyNumberFromAnyWhere(lblAccountName.Text, txtNumber.Text.Trim, False, "") Then Me.DialogResult = DialogResult.OK
-    End Sub
+    Protected Overrides Function DialTheNumber(ByVal sNumber As String) As Boolean
+        Return DialMyNumberFromAnyWhere(lblName.Text, sNumber.Trim, False, "")
+    End Function
 
 End Class

@@ -21,18 +21,18 @@ Public Class frmDialer
     End Sub
 
     Private Sub cmdDial_Click(sender As Object, e As EventArgs) Handles cmdDial.Click
-        lblStatus.Text = "Dialing " & gsPhonePrefix & txtNumber.Text & " ..."
+        lblStatus.Text = "Dialing " & txtNumber.Text & " ..."
         lblStatus.Refresh()
-        If DialTheDeskPhone(txtNumber.Text) Then
+        If DialTheNumber(txtNumber.Text) Then
             Me.DialogResult = DialogResult.OK
         Else
-            lblStatus.Text = "The phone at " & gsPhoneIP & " did not take the number."
+            lblStatus.Text = "The number was not dialled."
         End If
     End Sub
 
     ' Asks the desk phone at gsPhoneIP, logged in as gsPhoneUserName, to dial gsPhonePrefix and the number.
-    Private Function DialTheDeskPhone(ByVal sNumber As String) As Boolean
-        DialTheDeskPhone = False
+    Protected Overridable Function DialTheNumber(ByVal sNumber As String) As Boolean
+        DialTheNumber = False
         Try
             Dim sDial As String = Uri.EscapeDataString(gsPhonePrefix & sNumber)
             Dim sUrl As String = "http://" & gsPhoneIP
@@ -45,9 +45,9 @@ Public Class frmDialer
                 wc.Credentials = New Net.NetworkCredential(gsPhoneUserName, gsPhonePassword)
                 wc.DownloadString(sUrl)
             End Using
-            DialTheDeskPhone = True
+            DialTheNumber = True
         Catch ex As Exception
-            WriteToErrorLog(msModuleName, "DialTheDeskPhone", ex.Message, Erl())
+            WriteToErrorLog(msModuleName, "DialTheNumber", ex.Message, Erl())
         End Try
     End Function
 
