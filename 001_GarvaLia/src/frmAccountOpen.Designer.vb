@@ -105,6 +105,7 @@ Partial Class frmAccountOpen
         '
         'txtSearch
         '
+        Me.txtSearch.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.txtSearch.Name = "txtSearch"
         Me.txtSearch.Size = New System.Drawing.Size(200, 25)
         '

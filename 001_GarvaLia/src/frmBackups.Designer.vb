@@ -408,6 +408,7 @@ Partial Class frmBackups
         '
         'txtSearch
         '
+        Me.txtSearch.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.txtSearch.Name = "txtSearch"
         Me.txtSearch.Size = New System.Drawing.Size(100, 25)
         '

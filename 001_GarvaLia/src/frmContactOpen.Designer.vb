@@ -62,6 +62,7 @@ Partial Class frmContactOpen
         '
         'txtSearch
         '
+        Me.txtSearch.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.txtSearch.Name = "txtSearch"
         Me.txtSearch.Size = New System.Drawing.Size(200, 25)
         '

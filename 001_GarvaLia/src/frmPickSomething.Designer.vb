@@ -87,6 +87,7 @@ Partial Class frmPickSomething
         'txtSearch
         '
         Me.txtSearch.Font = New System.Drawing.Font("Segoe UI", 9.0!)
+        Me.txtSearch.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.txtSearch.Name = "txtSearch"
         Me.txtSearch.Size = New System.Drawing.Size(200, 23)
         '

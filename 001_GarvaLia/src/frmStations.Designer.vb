@@ -139,6 +139,7 @@ Partial Class frmStations
         '
         'txtSearch
         '
+        Me.txtSearch.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.txtSearch.Name = "txtSearch"
         Me.txtSearch.Size = New System.Drawing.Size(100, 25)
         '
