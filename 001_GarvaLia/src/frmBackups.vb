@@ -685,6 +685,36 @@ Public Class frmBackups
         End If
     End Sub
 
+    ''' <summary>
+    ''' Selects the next site whose row holds the search text, from the selected one on.
+    ''' </summary>
+    Private Sub cmdSearch_Click(sender As Object, e As EventArgs) Handles cmdSearch.Click
+        Try
+            Dim iStart As Integer = If(ListView1.SelectedItems.Count > 0, ListView1.SelectedItems(0).Index + 1, 0)
+            SelectUnselectListViewItems(ListView1, False)
+            For Each li As ListViewItem In ListView1.Items
+                If li.Index >= iStart Then
+                    For Each si As ListViewItem.ListViewSubItem In li.SubItems
+                        If si.Text.ToUpper.Contains(txtSearch.Text.Trim.ToUpper) Then
+                            li.Selected = True
+                            li.EnsureVisible()
+                            Exit Sub
+                        End If
+                    Next
+                End If
+            Next
+        Catch ex As Exception
+            WriteToErrorLog(msModuleName, "cmdSearch_Click", ex.Message, Erl())
+        End Try
+    End Sub
+
+    Private Sub txtSearch_KeyDown(sender As Object, e As KeyEventArgs) Handles txtSearch.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            e.SuppressKeyPress = True
+            cmdSearch_Click(Nothing, Nothing)
+        End If
+    End Sub
+
     Private Sub cmdCleanup_Click(sender As Object, e As EventArgs) Handles cmdCleanup.Click
         ' The cleanup dialog is modal. The list is not reloaded when it closes, so changes appear
         ' on the next reload or countdown.
