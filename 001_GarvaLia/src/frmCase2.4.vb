@@ -242,7 +242,7 @@ Partial Public Class frmCase2
 
     Private Sub LoadTheListByEmployee()
         If cboByEmployee.SelectedItem Is Nothing Then Exit Sub
-        Dim sWhere As String = " WHERE `cases`.`assigned_user_id` = '" & EscapeValue(cboByEmployee.SelectedItem.value) & "' "
+        Dim sWhere As String = " WHERE `cases`.`assigned_user_id` = '" & EscapeSqlValue(cboByEmployee.SelectedItem.value) & "' "
         sWhere &= " AND `cases`.`date_entered` >= '" & Format(dpByEmployeeStart.Value.ToUniversalTime, "yyyy-MM-dd HH:mm:ss") & "' "
         If Not chkByEmployeeClosed.Checked Then sWhere &= msActiveCases
         LoadCaseList(lstByEmployee, sWhere)
@@ -266,10 +266,6 @@ Partial Public Class frmCase2
 
     ' The statuses that the by-account list leaves out unless closed cases are included.
     Private msActiveCases As String = " AND `cases`.`status` NOT IN ('Closed', 'Invoiced', 'Rejected') "
-
-    Private Function EscapeValue(ByVal sValue As String) As String
-        Return sValue.Replace("\", "\\").Replace("'", "''")
-    End Function
 
     ''' <summary>
     ''' Fills MyList with the columns of SetLists for the cases that sWhere selects.

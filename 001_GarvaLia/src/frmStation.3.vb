@@ -254,7 +254,7 @@ Partial Public Class frmStation
             sSQL &= " LEFT JOIN `sugarcrm`.`accounts` AS `ConfigAccount` ON (`gr_stations`.`account_id_c` = `ConfigAccount`.`id`) "
             sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Creator` ON (`gr_stations`.`created_by` = `Creator`.`id`) "
             sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Modifier` ON (`gr_stations`.`modified_user_id` = `Modifier`.`id`) "
-            sSQL &= " WHERE (`gr_stations`.`id` = '" & MySqlHelper.EscapeString(txtID.Text) & "'); "
+            sSQL &= " WHERE (`gr_stations`.`id` = '" & EscapeSqlValue(txtID.Text) & "'); "
 
             MyData = RESTGet(sSQL)
             If MyData.Rows.Count = 0 Then Exit Function

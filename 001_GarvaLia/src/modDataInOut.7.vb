@@ -8,7 +8,7 @@ Partial Module modDataInOut
     ''' Doubles backslashes and single quotes so the value can sit inside a quoted MySQL literal.
     ''' Nothing becomes an empty string. O'Brien becomes O''Brien, and a\b becomes a\\b.
     ''' </summary>
-    Private Function EscapeSqlValue(ByVal sValue As String) As String
+    Friend Function EscapeSqlValue(ByVal sValue As String) As String
         Return If(sValue, "").Replace("\", "\\").Replace("'", "''")
     End Function
 
