@@ -166,12 +166,12 @@ CREATE TABLE `gr_esx_sensors_gr_esx_server_c` (`id` char(36) NOT NULL PRIMARY KE
 
 -- mikrotik: the router fields live on gr_stations (mikrotik_*) and on contacts_cstm (monitor_c); no table of its own
 
--- stations
+-- stations (the collector writes what the station screen shows; ilo_last_read holds its "date, result" text)
 CREATE TABLE `gr_stations` (`id` char(36) NOT NULL PRIMARY KEY, `name` varchar(255), `date_entered` datetime, `date_modified` datetime,
   `modified_user_id` varchar(36), `created_by` varchar(36), `deleted` tinyint(1) NOT NULL DEFAULT 0, `account_id_c` varchar(36),
   `anydesk_id` varchar(255), `up_time` varchar(255), `last_checked_in` datetime, `running_version` varchar(255),
   `operating_system` varchar(255), `windows_key` varchar(255), `hard_drives` text, `process_monitor` text, `services_monitor` text,
-  `ilo_result` text, `ilo_last_read` datetime, `sfc_result` text, `sfc_run` tinyint(1) DEFAULT 0, `sfc_hour` varchar(255),
+  `ilo_result` text, `ilo_last_read` varchar(255), `sfc_result` text, `sfc_run` tinyint(1) DEFAULT 0, `sfc_hour` varchar(255),
   `sfc_minute` varchar(255), `sfc_lastrun` datetime, `always_on` tinyint(1) DEFAULT 0, `monitor_this_station` tinyint(1) DEFAULT 0,
   `send_to_station` tinyint(1) DEFAULT 0, `reboot_day` int, `reboot_time` int, `mikrotik_lastread` datetime,
   `mikrotik_model` varchar(255), `mikrotik_remoterequest` varchar(255), `mikrotik_ipservice` text,
@@ -179,7 +179,15 @@ CREATE TABLE `gr_stations` (`id` char(36) NOT NULL PRIMARY KEY, `name` varchar(2
   `config_hd_auto_clear` int, `config_hd_find_drives_auto` int, `config_ilo_read` tinyint(1) DEFAULT 0, `config_ilo_url` varchar(255),
   `config_ilo_user` varchar(255), `config_ilo_password` varchar(255), `config_ilo_version` int, `config_process_monitor` text,
   `config_services_to_monitor` text, `config_services_interval` int, `config_report_to_server_every` int, `config_wu_control` int,
-  `config_wu_day` int, `config_wu_time` int, `station_local_id` varchar(255));
+  `config_wu_day` int, `config_wu_time` int, `station_local_id` varchar(255),
+  `computer_name` varchar(255), `manufacturer` varchar(255), `computer_model` varchar(255), `os_version` varchar(255),
+  `system_type` varchar(255), `cpu_name` varchar(255), `cpu_identifier` varchar(255), `cpu_speed` varchar(255),
+  `total_memory` varchar(255), `free_memory` varchar(255), `up_time_in_seconds` varchar(255), `office_version` varchar(255),
+  `office_key` varchar(255), `anydesk_name` varchar(255), `anydesk_version` varchar(255), `internal_ip` varchar(255),
+  `external_ip` varchar(255), `isp_name` varchar(255), `isp_city` varchar(255), `location` varchar(255),
+  `internet_speed` varchar(255), `active_sessions` text, `description` text, `windows_update_log` text,
+  `mikrotik_firmware` varchar(255), `mikrotik_serialnumber` varchar(255), `mikrotik_externalip` varchar(255),
+  `mikrotik_cloud` varchar(255));
 CREATE TABLE `gr_stations_accounts_c` (`id` char(36) NOT NULL PRIMARY KEY, `gr_stations_accountsaccounts_ida` varchar(36),
   `gr_stations_accountsgr_stations_idb` varchar(36), `date_modified` datetime, `deleted` tinyint(1) NOT NULL DEFAULT 0,
   KEY (`gr_stations_accountsgr_stations_idb`));

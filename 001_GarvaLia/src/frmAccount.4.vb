@@ -105,7 +105,8 @@ Partial Public Class frmAccount
             moAccount.Name = txtName.Text
             moAccount.Company = cboCompany.Text
             ' When no list item is selected, for example when typed text matches no entry,
-            ' CompanyID is saved empty while Company keeps the typed text.
+            ' CompanyID is left empty while Company keeps the typed text; SaveTheForm then saves
+            ' that text as a corporation.
             If cboCompany.SelectedItem Is Nothing Then
                 moAccount.CompanyID = ""
             Else
@@ -401,6 +402,7 @@ Partial Public Class frmAccount
             ' throws partway, moAccount keeps the fields copied before the failure.
             If ValidateControls() Then
                 If ControlsToStructure() Then
+                    If cboCompany.SelectedItem Is Nothing AndAlso moAccount.Company <> "" Then SaveCorporation(moAccount)
                     If SaveAccount(moAccount) Then
                         SaveTheForm = True
                     End If

@@ -136,8 +136,8 @@ Public Class frmEsxi
                 For i = 0 To DT.Rows.Count - 1
                     txtAccountID.Text = DT.Rows(i)("AccountID").ToString
                     txtAccountName.Text = DT.Rows(i)("AccountName").ToString
-                    txtCores.Text = DT.Rows(i)("socket_cores").ToString
-                    txtCpu.Text = DT.Rows(i)("total_cores").ToString
+                    txtCores.Text = DT.Rows(i)("total_cores").ToString
+                    txtCpu.Text = DT.Rows(i)("socket_cores").ToString
                     txtCpuDescription.Text = DT.Rows(i)("cpu_name").ToString
                     txtEsxiVersion.Text = DT.Rows(i)("version").ToString
                     txtHostName.Text = DT.Rows(i)("name").ToString

@@ -67,6 +67,7 @@ Public Class frmPhoneSystemEditor
             lblID.Text = ""
             txtFriendlyName.Text = ""
             txtAccount.Text = ""
+            txtAccount.Tag = ""
             txtDescription.Text = ""
             txtExternalIP.Text = ""
             txtFQDN.Text = ""

@@ -271,12 +271,37 @@ Partial Public Class frmStation
             txtUpTime.Text = r("up_time").ToString
             txtAnyDeskID.Text = r("anydesk_id").ToString
             txtRunningVersion.Text = r("running_version").ToString
+            txtComputerName.Text = r("computer_name").ToString
+            txtManufacturer.Text = r("manufacturer").ToString
+            txtComputerModel.Text = r("computer_model").ToString
+            txtOSVersion.Text = r("os_version").ToString
+            txtSystemType.Text = r("system_type").ToString
+            txtCpuName.Text = r("cpu_name").ToString
+            txtCpuIdentifier.Text = r("cpu_identifier").ToString
+            txtCpuSpeed.Text = r("cpu_speed").ToString
+            txtTotalMemory.Text = r("total_memory").ToString
+            txtFreeMemory.Text = r("free_memory").ToString
+            txtUpTimeInSeconds.Text = r("up_time_in_seconds").ToString
+            txtOfficeVersion.Text = r("office_version").ToString
+            txtOfficeKey.Text = r("office_key").ToString
+            txtAnyDeskName.Text = r("anydesk_name").ToString
+            txtAnyDeskVersion.Text = r("anydesk_version").ToString
+            txtDescription.Text = r("description").ToString
+            txtWindowsUpdateLog.Text = r("windows_update_log").ToString
+            txtInternalIP.Text = r("internal_ip").ToString
+            txtExternalIP.Text = r("external_ip").ToString
+            txtIspName.Text = r("isp_name").ToString
+            txtIspCity.Text = r("isp_city").ToString
+            txtLocation.Text = r("location").ToString
+            txtInternetSpeed.Text = r("internet_speed").ToString
 
             TextToList(lstHardDrives, r("hard_drives").ToString)
             TextToList(lstProcesses, r("process_monitor").ToString)
             TextToList(lstServices, r("services_monitor").ToString)
+            TextToList(lstActiveSessions, r("active_sessions").ToString)
             txtIloResult.Text = r("ilo_result").ToString
-            txtIloLastRead.Text = DateOrBlankFromDatabase(r("ilo_last_read"))
+            ' The collector's "date, result" text.
+            txtIloLastRead.Text = r("ilo_last_read").ToString
 
             txtStationLocalID.Text = r("station_local_id").ToString
             txtLastCheckedIn.Text = DateOrBlankFromDatabase(r("last_checked_in"))
@@ -312,11 +337,16 @@ Partial Public Class frmStation
             cboConfigIloVersion.Text = r("config_ilo_version").ToString
 
             txtMikrotik_Model.Text = r("mikrotik_model").ToString
+            txtMikrotik_Firmware.Text = r("mikrotik_firmware").ToString
+            txtMikrotik_SerialNumber.Text = r("mikrotik_serialnumber").ToString
+            txtMikrotik_ExternalIP.Text = r("mikrotik_externalip").ToString
+            txtMikrotik_Cloud.Text = r("mikrotik_cloud").ToString
             txtMikrotik_RemoteRequest.Text = r("mikrotik_remoterequest").ToString
             txtMikrotik_IpServices.Text = r("mikrotik_ipservice").ToString
             lblMikrotik_LastRead.Text = DateOrBlankFromDatabase(r("mikrotik_lastread"))
 
             chkSfc.Checked = MakeZeroIfNull(r("sfc_run")) = 1
+            GroupBoxSfc.Enabled = chkSfc.Checked
             cboSfc_Hour.Text = r("sfc_hour").ToString
             cboSfcMinute.Text = r("sfc_minute").ToString
             txtSfcResult.Text = r("sfc_result").ToString

@@ -396,7 +396,7 @@ Partial Module modDataInOut
             Dim NewContact As Boolean = MyStation.ID.Length < 30
             Dim MyValueList As New System.Collections.Specialized.NameValueCollection
             ' Only this user name may rename a station.
-            If gsSugarUserName = "AdminUser" Then
+            If gsSugarUserName = "adminuser" Then
                 MyValueList.Add("name", MyStation.name)
             End If
             MyValueList.Add("modified_user_id", gsSugarUserID)

@@ -13,7 +13,7 @@ Partial Module modDataInOut
 
             SugarValueCollection.Add("created_by", MyModule.SugarCreatedBy)
             SugarValueCollection.Add("date_entered", DateTimeFromAnything(MyModule.DateCreated, True, True, True, True))
-            SugarValueCollection.Add("date_modified", Date.UtcNow)
+            SugarValueCollection.Add("date_modified", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
             SugarValueCollection.Add("deleted", 0)
             SugarValueCollection.Add("description", MyModule.Notes)
             SugarValueCollection.Add("first_name", MyModule.FirstName)

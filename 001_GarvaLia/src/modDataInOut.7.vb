@@ -57,6 +57,7 @@ Partial Module modDataInOut
             If MyStructure.fqdn <> "" Or WriteBlanks Then MyCollection.Add("fqdn", MyStructure.fqdn)
             If MyStructure.internal_ip <> "" Or WriteBlanks Then MyCollection.Add("internal_ip", MyStructure.internal_ip)
             If MyStructure.last_reboot <> "" Or WriteBlanks Then MyCollection.Add("last_reboot", MyStructure.last_reboot)
+            If MyStructure.uptime <> "" Or WriteBlanks Then MyCollection.Add("uptime", MyStructure.uptime)
             If MyStructure.serial_number <> "" Or WriteBlanks Then MyCollection.Add("serial_number", MyStructure.serial_number)
             If MyStructure.system_type <> "" Or WriteBlanks Then MyCollection.Add("system_type", MyStructure.system_type)
             If MyStructure.url <> "" Or WriteBlanks Then MyCollection.Add("url", MyStructure.url)
@@ -276,6 +277,7 @@ ExitMe:
             ' ExtentionType is stored in the location column.
             If MyExtension.ExtentionType <> "" Or WriteBlanks = True Then MyCollection.Add("location", MyExtension.ExtentionType)
             If MyExtension.IpAddress <> "" Or WriteBlanks = True Then MyCollection.Add("ip_address", MyExtension.IpAddress)
+            If MyExtension.IpFixed <> 0 Or WriteBlanks = True Then MyCollection.Add("fixed_ip", MyExtension.IpFixed)
             If MyExtension.Description <> "" Or WriteBlanks = True Then MyCollection.Add("Description", MyExtension.Description)
             'Does it already exist
 

@@ -15,6 +15,7 @@ Public Class AccountsTests
         f.txtReferenceNumber.Text = "REF-" & sName
         f.cboProfileType.Text = "Customer"
         f.cboCompany.SelectedIndex = f.cboCompany.FindStringExact(sCorporation)
+        If f.cboCompany.SelectedIndex < 0 Then f.cboCompany.Text = sCorporation
         f.cmdSave.PerformClick()
         Return f.lblID.Text
     End Function
@@ -47,6 +48,15 @@ Public Class AccountsTests
             f.cboRelated.SelectedIndex = f.cboRelated.FindStringExact("First " & sCorporationID)
             Assert.Equal(sFirst, f.lblID.Text)
             Assert.Equal("REF-First " & sCorporationID, f.txtReferenceNumber.Text)
+
+            ' A company typed that is not in the list becomes a corporation, linked to the account.
+            Dim sTyped As String = "Typed " & sCorporationID
+            Dim t As New Account_Struc
+            t.ID = SaveInForm(f, "Third " & sCorporationID, sTyped)
+            Assert.Equal(sTyped, f.cboCompany.Text)
+            Assert.True(GetAccountFromDatabase(t))
+            Assert.Equal(GetCorporationID(sTyped), t.CompanyID)
+            Assert.Equal(36, t.CompanyID.Length)
         End Using
     End Sub
 
@@ -92,6 +102,7 @@ Public Class AccountsTests
             oContact.ID = f.lstContacts.Items(0).Text
             Assert.True(GetContact(oContact))
             Assert.Equal(a.ID, oContact.AccountID)
+            Assert.NotEqual("", DateOrBlankFromDatabase(GetOneThing("contacts", "id", oContact.ID, "date_modified")))
 
             ' Delete marks the contact deleted; Reload leaves it out.
             Assert.True(MarkAsDeleted("contacts", oContact.ID))

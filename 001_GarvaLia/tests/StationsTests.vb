@@ -1,7 +1,7 @@
 Public Class StationsTests
 
     ' A station row as the outside collector writes it; returns its id.
-    Private Function NewStation(ByVal sName As String) As String
+    Private Function NewStation(ByVal sName As String, Optional ByVal Extra As NameValueCollection = Nothing) As String
         Dim sID As String = GenerateSugarID()
         Dim nvc As New NameValueCollection
         nvc.Add("id", sID)
@@ -12,6 +12,10 @@ Public Class StationsTests
         nvc.Add("last_checked_in", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
         nvc.Add("station_local_id", "7")
         nvc.Add("hard_drives", "C:,OK" & vbCrLf & "D:,OK")
+        nvc.Add("computer_name", "WS-01")
+        nvc.Add("mikrotik_firmware", "7.12")
+        nvc.Add("active_sessions", "jane,Active" & vbCrLf & "admin,Disconnected")
+        If Extra IsNot Nothing Then nvc.Add(Extra)
         Assert.Equal("0", RESTInsert("gr_stations", nvc))
         Return sID
     End Function
@@ -51,6 +55,9 @@ Public Class StationsTests
             Assert.Equal("03", f.cboSfc_Hour.Text)
             Assert.Equal("7", f.txtStationLocalID.Text)
             Assert.Equal(2, f.lstHardDrives.Items.Count)
+            Assert.Equal("WS-01", f.txtComputerName.Text)
+            Assert.Equal("7.12", f.txtMikrotik_Firmware.Text)
+            Assert.Equal(2, f.lstActiveSessions.Items.Count)
             f.txtID.Text = GenerateSugarID()
             Assert.False(f.LoadTheRecord())
         End Using
@@ -61,8 +68,9 @@ Public Class StationsTests
         UseStandIn()
         Dim sAccount1 As String = NewAccount("Acme " & GenerateSugarID())
         Dim sAccount2 As String = NewAccount("Other " & GenerateSugarID())
-        Dim sStation1 As String = NewStation("PC-A")
-        Dim sStation2 As String = NewStation("PC-B")
+        ' The first reads its ILO (the collector's "date, result" text); the second has a failing drive.
+        Dim sStation1 As String = NewStation("PC-A", New NameValueCollection From {{"config_ilo_read", "1"}, {"ilo_last_read", Format(Now, "yyyy-MM-dd HH:mm:ss") & ", OK"}})
+        Dim sStation2 As String = NewStation("PC-B", New NameValueCollection From {{"hard_drives", "C:,Error"}})
         For Each sStation As String In New String() {sStation1, sStation2}
             Dim MyStation As New Station_Struc
             MyStation.ID = sStation
@@ -70,9 +78,13 @@ Public Class StationsTests
             MyStation.AccountID = sAccount1
             Assert.True(SaveStationRelation(MyStation))
         Next
-        Dim lv As New ListView
+        Dim lv As ListView = New frmStations().ListView1
         Assert.True(LoadStationList(lv, sAccount1))
         Assert.Equal(2, lv.Items.Count)
+        Assert.Equal(Drawing.Color.LightPink, lv.Items(1).SubItems(6).BackColor)
+        Dim iErrors, iWarnings As Integer
+        CountErrorsAndWarnings(lv, iErrors, iWarnings)
+        Assert.Equal(1, iErrors)
 
         ' Changing the link moves the station to the other account's list.
         Dim Moved As New Station_Struc
