@@ -15,7 +15,12 @@ Public Class StationsTests
         nvc.Add("computer_name", "WS-01")
         nvc.Add("mikrotik_firmware", "7.12")
         nvc.Add("active_sessions", "jane,Active" & vbCrLf & "admin,Disconnected")
-        If Extra IsNot Nothing Then nvc.Add(Extra)
+        ' Extra values replace the defaults above (Add would join both into one comma-separated value).
+        If Extra IsNot Nothing Then
+            For Each sKey As String In Extra.AllKeys
+                nvc(sKey) = Extra(sKey)
+            Next
+        End If
         Assert.Equal("0", RESTInsert("gr_stations", nvc))
         Return sID
     End Function
