@@ -6,6 +6,7 @@ Public Class Downloader_Class
     Private WithEvents wc As New WebClient()
     Private moProgressbar
     Private moStatusLabel
+    Private mbDownloadFailed As Boolean = False
 
     Private Sub Wait(WaitInSeconds As Integer)
         Try
@@ -58,6 +59,9 @@ Public Class Downloader_Class
             Do While Not wc Is Nothing And wc.IsBusy
 11:             Wait(1)
             Loop
+            If mbDownloadFailed Then
+                Exit Sub
+            End If
 12:         If RunTargetAfter Then
                 SetStatus("Running Download...", Color.Yellow)
                 If sTarget.Contains(":\") Then
@@ -93,7 +97,12 @@ Public Class Downloader_Class
         Try
             moProgressbar.Visible = False
             moProgressbar.Value = 0
-            SetStatus("Download Complete.")
+            If e.Error IsNot Nothing OrElse e.Cancelled Then
+                mbDownloadFailed = True
+                SetStatus("Download Failed.", Color.LightPink)
+            Else
+                SetStatus("Download Complete.")
+            End If
             Me.Finalize()
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "wc_DownloadFileCompleted", ex.Message, Erl())
@@ -113,6 +122,7 @@ Public Class Downloader_Class
             Else
                 URLExists = False
             End If
+            response.Close()
         Catch
             URLExists = False
         End Try
