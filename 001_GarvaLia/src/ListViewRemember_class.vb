@@ -39,6 +39,7 @@ Public Class ListViewRemember_class
                 If moLastVisibleItem Is Nothing Then
                 Else
                     If oItem.Text = moLastVisibleItem.Text Then
+                        oItem.EnsureVisible()
                         Exit For
                     End If
                 End If
