@@ -80,6 +80,7 @@ Public Class WebService_class
             oResult = TextToDataTable(sText)
         Catch ex As Exception
             WriteToErrorLog("modREST", "RESTGet", ex.Message, 0)
+            Throw
         End Try
         Return oResult
     End Function
@@ -103,6 +104,7 @@ Public Class WebService_class
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "TextToDataTable", ex.Message, Erl())
+            Throw
         End Try
         Return oReturn
     End Function

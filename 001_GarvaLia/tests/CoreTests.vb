@@ -57,7 +57,7 @@ Public Class CoreTests
         Assert.Equal("-1", RESTInsert("gr_addon_versions", nvc))
         Assert.Equal("0", RESTUpdate("gr_addon_versions", GenerateSugarID(), nvc, "id"))
         Assert.Equal("0", RESTExecuteStatement("DELETE FROM `no_such_table`"))
-        Assert.NotNull(RESTBigGet("SELECT nonsense FROM nowhere"))
+        Assert.ThrowsAny(Of Exception)(Function() RESTBigGet("SELECT nonsense FROM nowhere"))
     End Sub
 
     <Fact>
