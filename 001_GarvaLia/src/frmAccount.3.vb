@@ -83,7 +83,7 @@ Partial Public Class frmAccount
         Try
             Call SetLists()
             Call LoadFormPosition(Me, False, 0, 0)
-            Call LoadTheForm(0)
+            Call LoadTheForm("")
 
         Catch ex As Exception
             Call WriteToErrorLog(msModuleName, "frmAccounts_Load", ex.Message, Erl)
