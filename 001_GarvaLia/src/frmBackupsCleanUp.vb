@@ -73,7 +73,9 @@ Public Class frmBackupsCleanUp
         Try
             If ConfirmDelete("") Then
                 Dim ctr As Long = CountWithDate()
-                If ctr = 0 Then
+                If ctr < 0 Then
+                    MsgBox("Unable to count the records to delete.")
+                ElseIf ctr = 0 Then
                     MsgBox("Nothing To Delete!")
                 Else
                     ' The second confirmation shows the number counted for the picked date. A
@@ -137,6 +139,7 @@ Public Class frmBackupsCleanUp
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "CountWithDate", ex.Message, Erl())
+            CountWithDate = -1
         Finally
             dt.Dispose()
             dt = Nothing
