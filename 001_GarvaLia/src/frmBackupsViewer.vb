@@ -103,9 +103,13 @@ Public Class frmBackupsViewer
                     txtLog.Text = rsData.Rows(i)("BackupLog").ToString
                 Next
                 LoadTheRecord = True
+            Else
+                ClearControls()
+                lblSiteID.Text = "0"
+                lblObserving.Text = ""
             End If
 
-            LoadTheRecord = True
+            LoadTheRecord = (rsData.Rows.Count > 0)
             ' Loading txtLog above fires txtLog_TextChanged, which shows Save, so Save is hidden
             ' only after all fields are filled. Moving this line earlier would leave Save visible
             ' on every load.
