@@ -160,7 +160,7 @@ Partial Public Class frmCase
 
             For Each item As ListViewItem In lstLabour.Items
                 ' columns 4 and 5 are datetime_start and datetime_end
-                If item.SubItems(4).Text <> "" And item.SubItems(5).Text = "" Then PunchedIn = True
+                If item.SubItems(4).Text <> "" And item.SubItems(5).Text = "" And item.SubItems(2).Text = gsSugarUserName Then PunchedIn = True
 
                 If item.SubItems(4).Text <> "" And item.SubItems(5).Text <> "" Then
                     Dim dFrom As DateTime
@@ -638,6 +638,7 @@ Partial Public Class frmCase
                     ClearControls()
                     lblID.Text = sStructure.id
                     LoadTheForm(sStructure.id, Nothing)
+                    OpenCaseByNumber = True
 
                 End If
 
