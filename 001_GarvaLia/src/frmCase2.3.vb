@@ -340,6 +340,8 @@ Partial Public Class frmCase2
 
             mbFormIsOpening = False
 
+            LoadTheForm = True
+
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl())
         Finally
