@@ -55,7 +55,7 @@ Public Class frmCorporations
                 sSQL += " FROM `sugarcrm`.`gr_corporations` "
                 sSQL += " LEFT JOIN `sugarcrm`.`gr_corporations_accounts_c` ON (`gr_corporations`.`id` = `gr_corporations_accounts_c`.`gr_corporations_accountsgr_corporations_ida`) "
 
-                sSQL += " GROUP BY `gr_corporations`.`name`; "
+                sSQL += " GROUP BY `gr_corporations`.`id`, `gr_corporations`.`name`; "
 
                 dt = RESTBigGet(sSQL)
 
