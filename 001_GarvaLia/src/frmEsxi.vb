@@ -152,7 +152,7 @@ Public Class frmEsxi
                 LoadTheServer = True
             End If
 
-            LoadTheServer = True
+            LoadTheServer = (DT.Rows.Count > 0)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheServer", ex.Message, Erl())
         Finally
