@@ -161,7 +161,10 @@ Public Class frmMikrotik_List
             Dim lsArguments As String = QuoteArgument(li.SubItems(ListCol.IP).Text) & " " & QuoteArgument(li.SubItems(ListCol.User).Text) & " " & QuoteArgument(li.SubItems(ListCol.Password).Text)
 
             Dim lpProgram = New System.Diagnostics.Process()
-            Process.Start(lsProgram, lsArguments)
+            Using lpProgram
+                Using lpStarted As Process = Process.Start(lsProgram, lsArguments)
+                End Using
+            End Using
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "ConnectWithWinBox", ex.Message, Erl)
         End Try
