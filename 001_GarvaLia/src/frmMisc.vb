@@ -266,6 +266,7 @@ Public Class frmMisc
     ''' <remarks></remarks>
     Private Function SaveTheForm() As Boolean
         Dim bReturnValue As Boolean = False
+        Dim oLastLoaded As Misc_struc = moMyMisc
         Try
             If ValidateControls() Then
                 ControlsToStructure()
@@ -276,6 +277,7 @@ Public Class frmMisc
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "SaveTheForm", ex.Message, Erl)
         End Try
+        If Not bReturnValue Then moMyMisc = oLastLoaded
         Return bReturnValue
     End Function
 End Class
