@@ -82,6 +82,7 @@ Public Class frmPhoneSystemEditor
             txtUserPassword.Text = ""
             lblLastModified.Text = "N/A"
             chkObserve.Checked = False
+            cboSystemType.SelectedIndex = -1
 
             lstExtensions.Items.Clear()
             lstTrunks.Items.Clear()
@@ -174,8 +175,6 @@ Public Class frmPhoneSystemEditor
                 Next
                 LoadTheRecord = True
             End If
-
-            LoadTheRecord = True
 
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl())
@@ -277,8 +276,8 @@ Public Class frmPhoneSystemEditor
 
             dt = modREST.RESTBigGet(sSQL)
 
-            ' With no trunk rows, the count and error labels keep their previous values and the
-            ' function returns False.
+            ' With no trunk rows, the count and error labels show zero and the function returns
+            ' False.
             If dt.Rows.Count > 0 Then
                 Dim i As Integer = 0
                 For i = 0 To dt.Rows.Count - 1
@@ -289,17 +288,17 @@ Public Class frmPhoneSystemEditor
                     lvItem.SubItems.Add(dt.Rows(i)("connection_status").ToString)
                     ' CountErrors searches this text for YES; changing the wording stops errors
                     ' being counted.
-                    lvItem.SubItems.Add(IIf(dt.Rows(i)("required").ToString = 1, "Yes", "No"))
+                    lvItem.SubItems.Add(IIf(Val(dt.Rows(i)("required").ToString) = 1, "Yes", "No"))
                     lvItem.SubItems.Add(DateFromDBToString(dt.Rows(i)("date_modified").ToString, True))
 
                     lstTrunks.Items.Add(lvItem)
                 Next
-                lblTrunkListCount.Text = lstTrunks.Items.Count
-                CountErrors()
                 lvObj.ReselectOriginal()
                 lvObj = Nothing
                 LoadTheTrunkList = True
             End If
+            lblTrunkListCount.Text = lstTrunks.Items.Count
+            CountErrors()
 
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "LoadTheTrunkList", ex.Message, Erl())
