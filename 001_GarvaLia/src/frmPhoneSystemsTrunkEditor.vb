@@ -108,9 +108,9 @@ Public Class frmPhoneSystemsTrunkEditor
                     ' selected.
                     cboProvider.Text = dt.Rows(r).Item("voip_provider").ToString
                     ' IIf yields the string "True" or "False", which VB converts to Boolean. A
-                    ' blank or null required value makes CDbl throw; the error is logged and the
-                    ' later fields keep their cleared values.
-                    rbRequired.Checked = IIf(CDbl(dt.Rows(r).Item("required").ToString) = 1, "True", "False")
+                    ' blank or null required value reads as 0, so the trunk shows as not
+                    ' required and the later fields still load.
+                    rbRequired.Checked = IIf(Val(dt.Rows(r).Item("required").ToString) = 1, "True", "False")
 
                     txtUserName.Text = dt.Rows(r).Item("user_name").ToString
                     txtUserPassword.Text = dt.Rows(r).Item("user_password").ToString
