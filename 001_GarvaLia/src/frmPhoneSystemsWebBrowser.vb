@@ -283,7 +283,6 @@ Public Class frmPhoneSystemsWebBrowser
                 Next
 
             End If
-            LoadTheRecord = True
 
             ' Make URL with user name and password
             Dim msHTTP As String = msURL.Substring(0, InStr(msURL, "//") + 1)
@@ -292,7 +291,11 @@ Public Class frmPhoneSystemsWebBrowser
             msURLWithOutCredentials = msURL
 
             ' make just the plain URL
-            msURLPlain = msURL.Substring(msHTTP.Length, InStr(msHTTP.Length, msURL, ":") - msHTTP.Length - 1)
+            Dim nPortPos As Integer = InStr(msHTTP.Length, msURL, ":")
+            If nPortPos = 0 Then nPortPos = msURL.Length + 1
+            msURLPlain = msURL.Substring(msHTTP.Length, nPortPos - msHTTP.Length - 1)
+
+            LoadTheRecord = dt.Rows.Count > 0
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl)
@@ -315,6 +318,7 @@ Public Class frmPhoneSystemsWebBrowser
     Private Sub cmdExtractExtentionList_Click(sender As Object, e As EventArgs) Handles cmdExtractExtentionList.Click
         Try
             If mbPhoneSystemIsPro Then
+                lstExtensions.Items.Clear()
                 WebBrowser1.Navigate(msURLWithOutCredentials)
                 If WaitToSeeControlOnPage(WebBrowser1, "gwt-uid-20", 40) Then
                     ExtractExtensionsFromPro()
@@ -778,7 +782,8 @@ Public Class frmPhoneSystemsWebBrowser
             End If
 
         Catch ex As Exception
-
+            WriteToErrorLog(msModuleName, "cmdDownloadTrunks_Click", ex.Message, Erl)
+            SetStatus("Failed to get Trunk Registrations.", Drawing.Color.LightPink)
         Finally
             Me.Cursor = Cursors.Default
         End Try
