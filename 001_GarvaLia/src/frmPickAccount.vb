@@ -21,6 +21,7 @@ Public Class frmPickAccount
             ' Rows without a name are dropped, since the name is the only visible and searchable
             ' column.
             sSQL &= " WHERE name is not null   "
+            sSQL &= " AND deleted = 0   "
             sSQL &= " ORDER BY name  "
             moAccountDataTable = RESTBigGet(sSQL)
         Catch ex As Exception

@@ -60,6 +60,7 @@ Public Class frmSearchBox
                 sSQL = sSQL & " SELECT `id`, `name`  "
                 sSQL = sSQL & " FROM `sugarcrm`.`accounts`  "
                 sSQL = sSQL & " WHERE (`name` IS NOT NULL)  "
+                sSQL = sSQL & " AND (`deleted` = 0)  "
                 sSQL = sSQL & " ORDER BY `name` ASC  "
             Case ListToLoad_enum.Contacts
                 sSQL = sSQL & " SELECT id, CONCAT(first_name,' ',last_name) AS FullName  "
