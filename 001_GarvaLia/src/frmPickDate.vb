@@ -18,6 +18,7 @@ Public Class frmPickDate
 
             If MultipleSelected = True Then
                 MonthCalendar1.SetSelectionRange(Date1, Date2)
+                mbMultiple = MonthCalendar1.SelectionRange.End > MonthCalendar1.SelectionRange.Start
             Else
                 ' Start-date mode sets the lower bound to a fixed early date; end-date mode uses
                 ' Date1 as MinDate so the end cannot fall before the start.
@@ -33,8 +34,8 @@ Public Class frmPickDate
 
             ShowDialog(CallingForm)
 
-            ' mbMultiple changes only in DateSelected, so a preset range confirmed without a new
-            ' click is returned as a single date.
+            ' mbMultiple is set from a preset range and updated in DateSelected, so a preset range
+            ' confirmed without a new click is returned as a range.
             If mbOK = True Then
                 If mbMultiple = True Then
                     MultipleSelected = True
