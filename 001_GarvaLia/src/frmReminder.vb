@@ -51,7 +51,7 @@ Public Class frmReminder
             sSQL += " LEFT JOIN `sugarcrm`.`tasks_cstm` ON (`tasks`.`id` = `tasks_cstm`.`id_c`) "
             sSQL += " INNER JOIN `sugarcrm`.`users` AS `AssignedUser` ON (`tasks`.`assigned_user_id` = `AssignedUser`.`id`) "
             sSQL += " LEFT JOIN `sugarcrm`.`users` AS `CreatedUser` ON (`tasks`.`created_by` = `CreatedUser`.`id`) "
-            sSQL += " LEFT JOIN `sugarcrm`.`users` AS `ModifiedUser` ON (`tasks`.`created_by` = `ModifiedUser`.`id`) "
+            sSQL += " LEFT JOIN `sugarcrm`.`users` AS `ModifiedUser` ON (`tasks`.`modified_user_id` = `ModifiedUser`.`id`) "
             sSQL += " LEFT JOIN `sugarcrm`.`accounts`  ON (`tasks`.`parent_id` = `accounts`.`id`) "
             sSQL += " LEFT JOIN `sugarcrm`.`contacts` ON (`tasks`.`contact_id` = `contacts`.`id`)  "
             ' Backslashes are doubled as well as quotes, so a trailing backslash in the ID cannot
@@ -80,7 +80,6 @@ Public Class frmReminder
                 Next
                 LoadTheRecord = True
             End If
-            LoadTheRecord = True
         Catch ex As Exception
             Call WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl())
         Finally
