@@ -117,6 +117,10 @@ Public Class frmReportViewer
 
         Dim vbRtn As Boolean = False
 
+        If mcrReportDocument IsNot Nothing Then
+            mcrReportDocument.Close()
+            mcrReportDocument.Dispose()
+        End If
         mcrReportDocument = New ReportDocument
 
         ' Tell the Cyrstal Report Viewer the report to display
@@ -218,6 +222,10 @@ Public Class frmReportViewer
     Private Sub frmReportViewer_FormClosing(ByVal sender As Object, _
         ByVal e As FormClosingEventArgs) Handles Me.FormClosing
 
+        If mcrReportDocument IsNot Nothing Then
+            mcrReportDocument.Close()
+            mcrReportDocument.Dispose()
+        End If
         Me.Dispose()
 
     End Sub
@@ -253,7 +261,7 @@ Public Class frmReportViewer
 10:         CrystalReportViewer1.ShowLastPage()
 20:         pagenumber = CrystalReportViewer1.GetCurrentPageNumber()
 30:         CrystalReportViewer1.ShowFirstPage()
-40:         mcrReportDocument.Load(msReportPath)
+40:         If Not mcrReportDocument.IsLoaded Then mcrReportDocument.Load(msReportPath)
 50:         mcrReportDocument.PrintOptions.PrinterName = cboPrinters.Text
 60:         For i As Integer = 1 To pagenumber
 70:             MsgBox("Click Ok to Print Page" & i & " of " & pagenumber)

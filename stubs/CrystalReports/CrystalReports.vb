@@ -48,6 +48,16 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _FileName = filename
         End Sub
 
+        Public ReadOnly Property IsLoaded As Boolean
+            Get
+                Return _FileName <> ""
+            End Get
+        End Property
+
+        Public Sub Close()
+            _FileName = ""
+        End Sub
+
         ''' <summary>
         ''' Nothing is rendered, so nothing goes to the printer.
         ''' </summary>
