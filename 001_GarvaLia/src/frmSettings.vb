@@ -235,8 +235,9 @@ Public Class frmSettings
             If CheckForNewVersion() Then
                 bNewVersion = True
             End If
+            s = goLatestViersion.a_Major & "." & goLatestViersion.b_Minor & "." & goLatestViersion.c_Build & "." & goLatestViersion.d_Revision
             lblVersions.Text = "Running Version: " & My.Application.Info.Version.ToString & vbNewLine &
-                            "Available Version: " & goLatestViersion.a_Major & "." & goLatestViersion.b_Minor & "." & goLatestViersion.d_Revision & "." & goLatestViersion.c_Build
+                            "Available Version: " & s
             If My.Application.Info.Version.ToString = s Then
                 lblUpdateStatus.Text = "No new version, you have the latest."
             End If
@@ -250,6 +251,8 @@ Public Class frmSettings
 
         Catch ex As Exception
             Debug.Print(ex.Message)
+            lblVersions.Text = "THIS VERSION: " & My.Application.Info.Version.ToString
+            lblUpdateStatus.Text = "Update check failed: " & ex.Message
         Finally
             cmdCheckForUpdates.Enabled = True
             Me.Cursor = Cursors.Default
