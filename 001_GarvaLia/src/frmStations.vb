@@ -112,7 +112,7 @@ Public Class frmStations
 
         Try
             iListIndex = -1
-            If ListView1.SelectedItems.Count > 0 Then iListIndex = ListView1.SelectedItems(0).Index + 1
+            If ListView1.SelectedItems.Count > 0 Then iListIndex = ListView1.SelectedItems(0).Index
 
             Call SelectUnselectListViewItems(ListView1, False)
 
