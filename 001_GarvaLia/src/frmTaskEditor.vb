@@ -302,7 +302,9 @@ Public Class frmTaskEditor
                 ' For an update only a result of 1 counts as success.
                 bReturn = MakeZeroIfNull(RESTUpdate("`sugarcrm`.`tasks`", sSugarID, oPostVariables, "ID"), "") = 1
                 lblID.Text = sSugarID
-                ControlsToStructure()
+                If bReturn = True Then
+                    ControlsToStructure()
+                End If
             End If
 
         Catch ex As Exception
@@ -456,9 +458,8 @@ Public Class frmTaskEditor
                 If txtAccount.Text.Trim = "" Then
                     Me.Text = txtSubject.Text
                 Else
-                    Me.Text = txtAccount.Text
+                    Me.Text = "Task for " & txtAccount.Text
                 End If
-                Me.Text = "Task for " & txtAccount.Text
                 bReturn = True
             End If
 
@@ -580,9 +581,9 @@ Public Class frmTaskEditor
                     iNewLine = txtBody.Text.Length
                 Else
                     Dim iStartPosition As Integer = txtBody.SelectionStart
-                    ' With the caret at position 0, iStartPosition - 1 is -1. Substring throws,
-                    ' the catch logs it, and nothing is inserted.
-                    If txtBody.Text.Substring(iStartPosition - 1, 1) = vbLf Then
+                    ' With the caret at position 0 there is no previous character, so it is
+                    ' treated like the start of a new line.
+                    If iStartPosition = 0 OrElse txtBody.Text.Substring(iStartPosition - 1, 1) = vbLf Then
                         'DO Nothing. You are currently on a new line
                     Else
                         If WhatToInsert = Insert_enum.SeperatingEquals Then
@@ -592,7 +593,7 @@ Public Class frmTaskEditor
 
                     ' A timestamp gets a separating space unless the character before the caret is
                     ' already a space or a line feed.
-                    If txtBody.Text.Substring(iStartPosition - 1, 1) = " " Or txtBody.Text.Substring(iStartPosition - 1, 1) = vbLf Then
+                    If iStartPosition = 0 OrElse (txtBody.Text.Substring(iStartPosition - 1, 1) = " " Or txtBody.Text.Substring(iStartPosition - 1, 1) = vbLf) Then
                         'DO Nothing. There is already a space or a new line
                     Else
                         If WhatToInsert = Insert_enum.DateTime Then
@@ -604,7 +605,7 @@ Public Class frmTaskEditor
                     txtBody.Text = txtBody.Text.Substring(0, iStartPosition) & IIf(bNewSpace = True, " ", "") & sInsertedText1 & txtBody.Text.Substring(iStartPosition)
                     ' For example, with the caret at 10 and a space added before a timestamp: 10 +
                     ' 20 + 1 = 31, just after the stamp and its trailing space.
-                    iNewLine = (iStartPosition + sInsertedText1.Length) + IIf(WhatToInsert = Insert_enum.DateTime, 1, 0)
+                    iNewLine = (iStartPosition + sInsertedText1.Length) + IIf(bNewSpace = True, 1, 0)
                 End If
             Else
                 ' An empty body gets the text with no leading space or newline.
