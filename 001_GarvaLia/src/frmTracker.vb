@@ -142,8 +142,8 @@ Public Class frmTracker
             If ID = "" Then
                 SetStatus("New Record")
             Else
-                If LoadTheRecord(ID) Then
-
+                If Not LoadTheRecord(ID) Then
+                    Exit Function
                 End If
             End If
 
@@ -236,15 +236,14 @@ Public Class frmTracker
             ' Also returns True when no row matches. The form then stays cleared while lblID keeps
             ' the requested ID.
             LoadTheRecord = True
+            SetStatus("Record Loaded")
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheRecord", ex.Message, Erl())
+            SetStatus("Error loading record", System.Drawing.Color.LightPink)
         Finally
             dt.Dispose()
             dt = Nothing
-
-            ' Runs even after a failure, so the status always ends as "Record Loaded".
-            SetStatus("Record Loaded")
         End Try
     End Function
 
