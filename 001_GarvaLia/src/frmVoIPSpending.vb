@@ -374,8 +374,8 @@ Public Class frmVoIPSpending
 
             lblTotalMonthly.Text = FormatNumber(total, 2, , , True)
             lblSelectedSum.Text = FormatNumber(selectedTotal, 2, , , True)
-            ' With two selected fees of 10 and 5, this shows 15 * 12 + 15 = 195.
-            lblSelectedYearlySum.Text = FormatNumber((selectedYearlyTotal * 12) + selectedTotal, 2, , , True)
+            ' With two selected fees of 10 and 5, this shows 15 * 12 = 180.
+            lblSelectedYearlySum.Text = FormatNumber(selectedYearlyTotal * 12, 2, , , True)
 
 
         Catch ex As Exception

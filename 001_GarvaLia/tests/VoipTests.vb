@@ -64,6 +64,10 @@ Public Class VoipTests
         Assert.Equal("Unlimitel", row.SubItems(2).Text)
         Assert.Equal(FormatNumber(3.75, 2, , , TriState.True), row.SubItems(13).Text)
         Assert.Equal(FormatNumber(3.75, 2, , , TriState.True), row.SubItems(15).Text)
+        ' The selected DID's yearly sum is twelve monthly fees.
+        row.Selected = True
+        RunPrivate(sp, "SumTheList")
+        Assert.Equal(FormatNumber(150, 2, , , TriState.True), sp.lblSelectedYearlySum.Text)
     End Sub
 
     <Fact>
