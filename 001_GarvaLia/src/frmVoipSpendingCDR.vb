@@ -49,6 +49,7 @@ Public Class frmVoipSpendingCDR
             LoadTheList()
             ' ShowDialog blocks until the dialog is closed.
             Me.ShowDialog(CallingForm)
+            LoadTheForm = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheForm", ex.Message, Erl)
         End Try
@@ -73,10 +74,10 @@ Public Class frmVoipSpendingCDR
             SQL += " INNER JOIN `sugarcrm`.`gr_voip_accounts_gr_voip_transactions_c` ON (`gr_voip_transactions`.`id` = `gr_voip_accounts_gr_voip_transactions_c`.`gr_voip_accounts_gr_voip_transactionsgr_voip_transactions_idb`) "
             SQL += " INNER JOIN `sugarcrm`.`gr_voip_accounts` ON (`gr_voip_accounts_gr_voip_transactions_c`.`gr_voip_accounts_gr_voip_transactionsgr_voip_accounts_ida` = `gr_voip_accounts`.`id`) "
             SQL += " LEFT JOIN `sugarcrm`.`accounts` ON (`gr_voip_accounts`.`account_id_c` = `accounts`.`id`) "
-            ' Only the combo index picks the filter; the radio buttons just enable or disable the
-            ' combo. An index n above 0 maps to provider code n-1, so Babytel at index 1 queries
-            ' provider 0. Index 0 filters by the ID in lblID.
-            If cboProvider.SelectedIndex > 0 Then
+            ' The combo index picks the provider filter only while the by-provider button is
+            ' checked. An index n above 0 maps to provider code n-1, so Babytel at index 1 queries
+            ' provider 0. Otherwise the list filters by the ID in lblID.
+            If rbByProvider.Checked AndAlso cboProvider.SelectedIndex > 0 Then
                 SQL += " WHERE (`gr_voip_accounts`.`provider` = " + CStr(cboProvider.SelectedIndex - 1) + ") " ' BY Provider
             Else
                 ' Backslashes and single quotes are doubled so that the ID stays inside the quoted
@@ -153,6 +154,7 @@ Public Class frmVoipSpendingCDR
     End Sub
     '--------------------------------------------------------------------------------------------------------------------------------
     Private Sub ListView1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+        SumTheList()
     End Sub
     '--------------------------------------------------------------------------------------------------------------------------------
     Private Sub ListView1_ColumnClick(sender As System.Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
