@@ -57,7 +57,9 @@ Partial Module modDataInOut
 
 
             ' Direction is limited to ASC or DESC. Field names go through QuoteSortingFields.
-            MyRESTCommand = MyRESTCommand & " ORDER BY " & QuoteSortingFields(SortingFields) & " " & IIf(SortingOrder.Trim.ToUpper = "DESC", "DESC", "ASC")
+            ' When the last field already carries its own direction, SortingOrder is not added.
+            Dim MyOrderBy As String = QuoteSortingFields(SortingFields)
+            MyRESTCommand = MyRESTCommand & " ORDER BY " & MyOrderBy & IIf(MyOrderBy.EndsWith(" ASC") Or MyOrderBy.EndsWith(" DESC"), "", " " & IIf(SortingOrder.Trim.ToUpper = "DESC", "DESC", "ASC"))
 
             MyData = RESTGet(MyRESTCommand)
             If MyData.Rows.Count > 0 Then
@@ -274,20 +276,23 @@ Partial Module modDataInOut
 
                 Dim LastCheck As DateTime
                 Dim LastCheckAsDate As DateTime
-                ' Column 5 must hold a parsable date. ReturnDateInString leaves it blank when the
-                ' value can't be read, and the assignment then throws, which ends the loop for
-                ' every remaining row.
-                LastCheck = MyItem.SubItems.Item(5).Text
-                LastCheckAsDate = CDate(Format(LastCheck, "yyyy-MM-dd HH:mm:ss"))
-                Dim AlwaysOn As Boolean = MyItem.SubItems(13).Text = "Yes"
-                MyItem.SubItems.Add(LastCheck)
-                ' A station that misses its hourly check-in is counted as an error only when it is
-                ' always on. Otherwise it gets LemonChiffon, which is not counted.
-                If DateDiff(DateInterval.Minute, LastCheckAsDate, Now) > 60 Then
-                    If AlwaysOn Then
-                        MyItem.SubItems(5).BackColor = Color.LightPink
-                    Else
-                        MyItem.SubItems(5).BackColor = Color.LemonChiffon
+                ' ReturnDateInString leaves column 5 blank when the value can't be read. Such a
+                ' row gets no check-in colour.
+                If MyItem.SubItems.Item(5).Text = "" Then
+                    MyItem.SubItems.Add("")
+                Else
+                    LastCheck = MyItem.SubItems.Item(5).Text
+                    LastCheckAsDate = CDate(Format(LastCheck, "yyyy-MM-dd HH:mm:ss"))
+                    Dim AlwaysOn As Boolean = MyItem.SubItems(13).Text = "Yes"
+                    MyItem.SubItems.Add(LastCheck)
+                    ' A station that misses its hourly check-in is counted as an error only when it is
+                    ' always on. Otherwise it gets LemonChiffon, which is not counted.
+                    If DateDiff(DateInterval.Minute, LastCheckAsDate, Now) > 60 Then
+                        If AlwaysOn Then
+                            MyItem.SubItems(5).BackColor = Color.LightPink
+                        Else
+                            MyItem.SubItems(5).BackColor = Color.LemonChiffon
+                        End If
                     End If
                 End If
                 ' Column 12 is either "NoRead" or the raw ilo_last_read text. Column 9's Error/Ok
@@ -304,12 +309,11 @@ Partial Module modDataInOut
                             MyItem.SubItems(9).Text = "Failed"
                             MyItem.SubItems(9).BackColor = Color.Yellow
                         End If
-                        ' The text before the first comma must parse as a date, and a comma must
-                        ' be present. With no comma, InStr returns 0, Substring gets a length of
-                        ' -1 and throws, and the catch then stops colouring this row and all later
-                        ' rows.
-                        MyBackup = MyBackup.Substring(0, InStr(MyBackup, ",") - 1)
-                        Dim LastRead As Date = CDate(Format(CDate(MyBackup), "yyyy-MM-dd HH:mm:ss"))
+                        ' The text before the first comma, or the whole text when there is no
+                        ' comma, is read as a date. Text that is not a date is not counted as
+                        ' overdue.
+                        If InStr(MyBackup, ",") > 0 Then MyBackup = MyBackup.Substring(0, InStr(MyBackup, ",") - 1)
+                        Dim LastRead As Date = If(IsDate(MyBackup), CDate(Format(CDate(MyBackup), "yyyy-MM-dd HH:mm:ss")), Now)
                         If DateDiff(DateInterval.Hour, LastRead, Now) > 24 Then
                             MyItem.SubItems(9).Text = "Overdue"
                             MyItem.SubItems(9).BackColor = Color.LightPink

@@ -73,8 +73,8 @@ Public Class StationsTests
         UseStandIn()
         Dim sAccount1 As String = NewAccount("Acme " & GenerateSugarID())
         Dim sAccount2 As String = NewAccount("Other " & GenerateSugarID())
-        ' The first reads its ILO (the collector's "date, result" text); the second has a failing drive.
-        Dim sStation1 As String = NewStation("PC-A", New NameValueCollection From {{"config_ilo_read", "1"}, {"ilo_last_read", Format(Now, "yyyy-MM-dd HH:mm:ss") & ", OK"}})
+        ' The first reads its ILO (the collector's "date, result" text) and has never checked in; the second has a failing drive.
+        Dim sStation1 As String = NewStation("PC-A", New NameValueCollection From {{"config_ilo_read", "1"}, {"ilo_last_read", Format(Now, "yyyy-MM-dd HH:mm:ss") & ", OK"}, {"last_checked_in", ""}})
         Dim sStation2 As String = NewStation("PC-B", New NameValueCollection From {{"hard_drives", "C:,Error"}})
         For Each sStation As String In New String() {sStation1, sStation2}
             Dim MyStation As New Station_Struc
