@@ -608,6 +608,7 @@ Partial Module modDataInOut
             End If
 
             MyList.ResumeLayout()
+            MyFunction = True
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "DataTableToSeachList", ex.Message, Erl)
