@@ -367,6 +367,7 @@ Partial Module modDataInOut
             If RESTInsert("calls", fields) = 0 Then PhoneCallToSugar = True
 
             If PhoneCallToSugar Then
+                PhoneCallToSugar = False
                 If PhoneCallCstmToSugar(MyModule) Then
                     If PhoneCallCalendarToSugar(MyModule) Then
                         If MyModule.SugarContactID <> "NULL" Then
