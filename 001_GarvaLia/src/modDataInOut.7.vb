@@ -242,7 +242,7 @@ ExitMe:
             Dim sNewPhoneExtensionID As String = GenerateSugarID()
             If MyExtension.ExtentionName <> "" Then
                 ' A name without a space goes entirely into first_name, and last_name is cleared.
-                If CountNumberOfCharacters(MyExtension.ExtentionName, " ") = 0 Then
+                If CountNumberOfCharacters(MyExtension.ExtentionName.Trim, " ") = 0 Then
                     MyCollection.Add("first_name", MyExtension.ExtentionName)
                     MyCollection.Add("last_name", "")
                 Else
@@ -470,7 +470,7 @@ ExitMe:
             MyCollection.Add("modified_user_id", gsSugarUserID)
             MyCollection.Add("date_modified", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
 
-            MyCollection.Add("id", MyStructure.id)
+            If Not sNew Then MyCollection.Add("id", MyStructure.id)
             MyCollection.Add("name", MyStructure.Name)
             MyCollection.Add("Billing_Type", MyStructure.Billing_Type)
             MyCollection.Add("description", MyStructure.description)
