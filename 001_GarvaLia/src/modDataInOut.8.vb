@@ -31,9 +31,9 @@ Partial Module modDataInOut
             ' in the result.
             SQL += " INNER JOIN `sugarcrm`.`accounts_cstm` ON (`accounts`.`id` = `accounts_cstm`.`id_c`)  "
             SQL += " LEFT JOIN `sugarcrm`.`contacts` ON (`accounts_contacts`.`contact_id` = `contacts`.`id`)  "
-            ' This INNER JOIN follows a LEFT JOIN on contacts, so an account with no linked
-            ' contact fails the join on the NULL contacts.id and is left out.
-            SQL += " INNER JOIN `sugarcrm`.`contacts_cstm` ON (`contacts`.`id` = `contacts_cstm`.`id_c`)  "
+            ' This LEFT JOIN follows a LEFT JOIN on contacts, so an account with no linked
+            ' contact is kept with NULL contact columns.
+            SQL += " LEFT JOIN `sugarcrm`.`contacts_cstm` ON (`contacts`.`id` = `contacts_cstm`.`id_c`)  "
             ' Rows whose account id is an empty string are excluded.
             SQL += " WHERE (`accounts`.`id` <> '') AND ( "
             ' With % on both sides, the number matches anywhere in the field, including inside

@@ -84,6 +84,12 @@ Public Class VoipTests
         Assert.True(GetAccountsFromPhoneNumber("819" & sDigits, dt))
         Assert.Equal(1, dt.Rows.Count)
         Assert.Equal(sAccountID, dt.Rows(0)(0).ToString)
+        ' An account with no contact is found by its own number.
+        Dim sOwnID As String = GenerateSugarID()
+        RESTExecuteStatement("INSERT INTO accounts (id, name, phone_office) VALUES ('" & sOwnID & "', 'No contact', '450" & sDigits & "')")
+        RESTExecuteStatement("INSERT INTO accounts_cstm (id_c) VALUES ('" & sOwnID & "')")
+        Assert.True(GetAccountsFromPhoneNumber("450" & sDigits, dt))
+        Assert.Equal(sOwnID, dt.Rows(0)(0).ToString)
     End Sub
 
 End Class
