@@ -22,9 +22,9 @@ Partial Module modDataInOut
             Dim sSQL As String = ""
             sSQL &= " SELECT `" & NameOfFieldToReturnValue & "` "
             sSQL &= " FROM `sugarcrm`.`" & sTableName & "` "
-            ' Only the search value has its single quotes doubled, so a value containing an
-            ' apostrophe stays inside the string literal.
-            sSQL &= " WHERE (`" & sSearchFieldName & "` = '" & sSearchFieldValue.Replace("'", "''") & "'); "
+            ' Only the search value has its backslashes and single quotes doubled, so a value
+            ' containing an apostrophe stays inside the string literal.
+            sSQL &= " WHERE (`" & sSearchFieldName & "` = '" & EscapeSqlValue(sSearchFieldValue) & "'); "
             MyDataTable = RESTGet(sSQL)
             If MyDataTable.Rows.Count > 0 Then
                 ' If several rows match, the value from the last one is kept.
@@ -52,7 +52,7 @@ Partial Module modDataInOut
             Dim sSQL As String = ""
             sSQL &= " SELECT `id` "
             sSQL &= " FROM `sugarcrm`.`gr_corporations` "
-            sSQL &= " WHERE (`name` = '" & CorporationName.Replace("'", "''") & "' AND `deleted` =0); "
+            sSQL &= " WHERE (`name` = '" & EscapeSqlValue(CorporationName) & "' AND `deleted` =0); "
             MyDataTable = RESTGet(sSQL)
             If MyDataTable.Rows.Count > 0 Then
                 For i As Integer = 0 To MyDataTable.Rows.Count - 1
@@ -244,7 +244,7 @@ Partial Module modDataInOut
             MyNVC.Add("deleted", 0)
             MyNVC.Add("modified_user_id", gsSugarUserID)
             MyNVC.Add("date_modified", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
-            MyNVC.Add("id", MyAccount.ID)
+            MyNVC.Set("id", MyAccount.ID)
             MyNVC.Add("name", MyAccount.Name)
             MyNVC.Add("account_type", MyAccount.ProfileType)
             MyNVC.Add("billing_address_city", MyAccount.City)
