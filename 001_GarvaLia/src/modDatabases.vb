@@ -283,6 +283,7 @@ Public Module modDatabases
         Catch ex As Exception
             Debug.Print(ex.Message)
         Finally
+            If drFound IsNot Nothing Then drFound.Close()
             cmdData.Dispose()
             cmdData = Nothing
             drFound = Nothing
@@ -402,7 +403,7 @@ Public Module modDatabases
             sSQL = sSQL & " SELECT * "
             sSQL = sSQL & " FROM tblAccountingSummary  "
 
-            sSQL = sSQL & " WHERE (((tblAccountingSummary.tblCompanies_ID) = " & CompanyID & ") AND ((tblAccountingSummary.Entry_Date) = #" & CStr(dDate) & "#)) "
+            sSQL = sSQL & " WHERE (((tblAccountingSummary.tblCompanies_ID) = " & CompanyID & ") AND ((tblAccountingSummary.Entry_Date) = #" & dDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#)) "
 
             cmdData = New OleDbCommand(sSQL, dbLocal)
             drFound = cmdData.ExecuteReader
@@ -416,6 +417,7 @@ Public Module modDatabases
         Catch ex As Exception
             Debug.Print(ex.Message)
         Finally
+            If drFound IsNot Nothing Then drFound.Close()
             cmdData.Dispose()
             cmdData = Nothing
             drFound = Nothing
@@ -481,6 +483,7 @@ Public Module modDatabases
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "GetApplicationVersion", ex.Message, Erl)
         Finally
+            If drFound IsNot Nothing Then drFound.Close()
             cmdData.Dispose()
             cmdData = Nothing
             drFound = Nothing
@@ -507,6 +510,9 @@ Public Module modDatabases
                 sSQL = sSQL & "  ([MyVersion] )"
                 sSQL = sSQL & " VALUES (@MyVersion) "
             Else
+                Using cmdID As New OleDbCommand("SELECT MAX([ID]) FROM tblVersion", dbLocal)
+                    lReturn = MakeZeroIfNull(cmdID.ExecuteScalar)
+                End Using
                 sSQL = sSQL & " UPDATE tblVersion SET "
                 sSQL = sSQL & " [MyVersion] = @MyVersion "
                 sSQL = sSQL & " WHERE [ID]  =  " & lReturn & "  "
@@ -830,6 +836,7 @@ Public Module modDatabases
             AddTotblFieldSelector("AAAAAA", "AAAAA", "AAAAA", True)
             AddTotblFieldSelector("AAAAAA", "AAAAA", "AAAAA", True)
 
+            bReturn = True
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "PopulatetblFieldSelector", ex.Message, Erl)
@@ -845,9 +852,9 @@ Public Module modDatabases
 
             Dim sSQL As String = ""
 
-            sSQL = sSQL & " INSERT INTO tblCompanies "
-            sSQL = sSQL & "  ([Company_Name], [Unique_Number], [Reference_Number], [Clearview_Name], [Path_Import], [Path_Export] )"
-            sSQL = sSQL & " VALUES (@Company_Name, @Unique_Number, @Reference_Number, @Clearview_Name, @Path_Import, @Path_Export) "
+            sSQL = sSQL & " INSERT INTO tblFieldSelector "
+            sSQL = sSQL & "  ([Field_Name], [English_Description], [French_Description], [Selected] )"
+            sSQL = sSQL & " VALUES (@Field_Name, @English_Description, @French_Description, @Selected) "
 
             cmdExec = New OleDbCommand(sSQL, dbLocal)
             cmdExec.Parameters.AddWithValue("@Field_Name", Field_Name)
