@@ -31,6 +31,7 @@ Module modFormControl
                 MyForm.WindowState = FormWindowState.Normal
             End If
             MyForm.Activate()
+            LoadFormAsMdiChild = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadFormAsMdiChild", ex.Message, Erl())
         End Try
