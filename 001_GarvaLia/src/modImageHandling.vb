@@ -17,9 +17,11 @@ Module modImageHandling
         PictureBoxFromURL = False
         Try
             ' Downloads the resource with the specified URI to a byte array.
-            Dim client As New WebClient()
-            Dim bImage As Bitmap = Bitmap.FromStream(New MemoryStream(client.DownloadData(sURL)))
-            MyPictureBox.Image = ResizeMyImage(bImage, 128, 128)
+            Using client As New WebClient()
+                Using bImage As Bitmap = Bitmap.FromStream(New MemoryStream(client.DownloadData(sURL)))
+                    MyPictureBox.Image = ResizeMyImage(bImage, 128, 128)
+                End Using
+            End Using
             PictureBoxFromURL = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "PictureBoxFromURL", ex.Message, Erl())
@@ -29,15 +31,16 @@ Module modImageHandling
     Public Function ImageFromURLToString(ByVal sURL As String, ByRef sTargetString As String) As Boolean
         ImageFromURLToString = False
         Try
-            ' Every occurrence of "https" in the URL becomes "http", including any that appear
-            ' outside the scheme.
-            sURL = sURL.Replace("https", "http")
             ' Downloads the resource with the specified URI to a byte array.
 
-            Dim client As New WebClient()
-            Dim bImage As Bitmap = Bitmap.FromStream(New MemoryStream(client.DownloadData(sURL)))
-            ' The result is a Base64 string of a 128x128 PNG.
-            sTargetString = ImageToString(ResizeMyImage(bImage, 128, 128))
+            Using client As New WebClient()
+                Using bImage As Bitmap = Bitmap.FromStream(New MemoryStream(client.DownloadData(sURL)))
+                    ' The result is a Base64 string of a 128x128 PNG.
+                    Using bResized As Bitmap = ResizeMyImage(bImage, 128, 128)
+                        sTargetString = ImageToString(bResized)
+                    End Using
+                End Using
+            End Using
 
             ImageFromURLToString = True
         Catch ex As Exception
@@ -54,8 +57,9 @@ Module modImageHandling
         Try
             Dim sConverted As String
             Dim ims As New MemoryStream()
-            Dim bmp As New Bitmap(sImagePath)
-            bmp.Save(ims, ImageFormat.Png)
+            Using bmp As New Bitmap(sImagePath)
+                bmp.Save(ims, ImageFormat.Png)
+            End Using
 
             sConverted = Convert.ToBase64String(ims.ToArray())
 
@@ -104,13 +108,15 @@ Module modImageHandling
     ''' </summary>
     Public Function ResizeMyImage(ByRef bImage As Bitmap, Optional ByVal xFactor As Integer = 128, Optional ByVal yFactor As Integer = 128) As Bitmap
         ' The image is drawn from a copy, so the caller's bitmap is left unchanged.
-        Dim bTempImage As New Bitmap(bImage)
-        Dim bImageOut As New Bitmap(xFactor, yFactor)
-        Dim ResizeGraphics As Graphics = Graphics.FromImage(bImageOut)
-        ' The destination rectangle is one pixel wider and taller than the bitmap, and the bitmap
-        ' edge clips the extra pixel.
-        ResizeGraphics.DrawImage(bTempImage, 0, 0, bImageOut.Width + 1, bImageOut.Height + 1)
-        Return bImageOut
+        Using bTempImage As New Bitmap(bImage)
+            Dim bImageOut As New Bitmap(xFactor, yFactor)
+            Using ResizeGraphics As Graphics = Graphics.FromImage(bImageOut)
+                ' The destination rectangle is one pixel wider and taller than the bitmap, and the bitmap
+                ' edge clips the extra pixel.
+                ResizeGraphics.DrawImage(bTempImage, 0, 0, bImageOut.Width + 1, bImageOut.Height + 1)
+            End Using
+            Return bImageOut
+        End Using
     End Function
 
 End Module
