@@ -208,7 +208,8 @@ Module modMySQL
     ''' <summary>
     ''' Returns True at once for an open connection. Otherwise it reconnects while iTries stays
     ''' below 5. From a fresh start, iTries goes 1 through 4 with one connect attempt each, and the
-    ''' pass that reaches 5 stops. After a reset to 1, three attempts remain.
+    ''' pass that reaches 5 stops and sets it back to 0 for the next call. After a reset to 1, three
+    ''' attempts remain.
     ''' </summary>
     Public Function MySQLIsConnected(ByRef MySqlConnection As MySqlConnection) As Boolean
         Dim bRetVal As Boolean = False
@@ -223,9 +224,10 @@ Module modMySQL
                         bRetVal = True
                     Else
                         ' Wait for the connection
-                        MySQLIsConnected(MySqlConnection)
+                        bRetVal = MySQLIsConnected(MySqlConnection)
                     End If
                 Else
+                    iTries = 0
                     bRetVal = False
                 End If
             End If
