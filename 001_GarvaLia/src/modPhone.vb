@@ -109,9 +109,9 @@ Module modPhone
             If InputString.Contains("JAN") Then iRetVal = 1
             If InputString.Contains("FE") Then iRetVal = 2
             If InputString.Contains("MAR") Then iRetVal = 3
-            If InputString.Contains("RIL") Then iRetVal = 4
+            If InputString.Contains("RIL") Or InputString.Contains("APR") Then iRetVal = 4
             If InputString.Contains("MAI") Or InputString.Contains("MAY") Then iRetVal = 5
-            If InputString.Contains("UIN") Or InputString.Contains("UNE") Then iRetVal = 6
+            If InputString.Contains("UIN") Or InputString.Contains("UNE") Or InputString.Contains("JUN") Then iRetVal = 6
             If InputString.Contains("JUIL") Or InputString.Contains("JUL") Then iRetVal = 7
             If InputString.Contains("AO") Or InputString.Contains("AUG") Then iRetVal = 8
             If InputString.Contains("SEP") Then iRetVal = 9
@@ -139,9 +139,9 @@ Module modPhone
             ' Try to dial the phone
             If ActivateMyProcess(gsSoftPhoneProcessName) Then
 
-                ' SendKeys treats + ^ % ~ ( ) { } [ ] as commands, so the text sent must be plain
-                ' digits.
-                SendKeys.SendWait(gsPhonePrefix & sNumber)
+                ' SendKeys treats + ^ % ~ ( ) { } [ ] as commands, so each of these in the number
+                ' is wrapped in braces to be typed as plain text.
+                SendKeys.SendWait(gsPhonePrefix & EscapeForSendKeys(sNumber))
                 SendKeys.SendWait(vbCr)
                 bRetVal = True
             Else
@@ -150,7 +150,7 @@ Module modPhone
                     ' Try to dial the phone
                     If ActivateMyProcess(gsSoftPhoneProcessName) Then
 
-                        SendKeys.SendWait(gsPhonePrefix & sNumber)
+                        SendKeys.SendWait(gsPhonePrefix & EscapeForSendKeys(sNumber))
                         SendKeys.SendWait(vbCr)
                         bRetVal = True
                     End If
@@ -190,8 +190,9 @@ Module modPhone
             Else
                 ' check to see if this is ninjadial and if we are using it
                 ' add it here
+                Dim sNumberOnly As String = sNumber.Substring(0, sNumber.Length - sAppend.Length)
                 sProperNumber = GetDialAsNumber(sNumber)
-                If sProperNumber = "" Or AskAgain Then     ' Security anyone 
+                If sProperNumber = "" Or sProperNumber = CStr(False) Or AskAgain Then     ' Security anyone 
                     If MyStart = "450" Or AskAgain Then ' This 450 and 438 are MY numbers, maybe it should be the area of Montreal
                         Dim MyMessage As String = ""
                         MyMessage += "You are calling: " & sName & vbNewLine
@@ -200,19 +201,19 @@ Module modPhone
                         MyMessage += "Do you want to dial 1 (for long distance)?" & vbNewLine
                         Dim MyMsgBoxResult As MsgBoxResult = MsgBox(MyMessage, MsgBoxStyle.YesNoCancel)
                         If MyMsgBoxResult = MsgBoxResult.Yes Then
-                            sProperNumber = "1" & sNumber
+                            sProperNumber = "1" & sNumberOnly
                         ElseIf MyMsgBoxResult = MsgBoxResult.Cancel Then
                             ' Cancel leaves the result False with nothing saved, dialed or logged.
                             Exit Try ' This is a cancel - not a NO choice - so we should still exit 
                         Else
-                            sProperNumber = sNumber
+                            sProperNumber = sNumberOnly
                         End If
 
                         If SetDialAsNumber(sAccountID, sNumber, sProperNumber, sName) Then
                             ' Add the Number to MY dialer.
                         End If
                     Else
-                        sProperNumber = "1" & sNumber
+                        sProperNumber = "1" & sNumberOnly
                     End If
                 Else
                     ' Just dial the NINJAdial number.
@@ -435,6 +436,19 @@ Module modPhone
 #End Region
 
 #Region "Private Functions"
+
+    Private Function EscapeForSendKeys(ByVal sText As String) As String
+        If String.IsNullOrEmpty(sText) Then Return sText
+        Dim sb As New System.Text.StringBuilder
+        For Each c As Char In sText
+            If "+^%~(){}[]".IndexOf(c) >= 0 Then
+                sb.Append("{").Append(c).Append("}")
+            Else
+                sb.Append(c)
+            End If
+        Next
+        Return sb.ToString
+    End Function
 
 #End Region
 

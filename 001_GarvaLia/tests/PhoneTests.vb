@@ -37,4 +37,10 @@ Public Class PhoneTests
         Assert.Equal("9" & sNumber, DialAndRead("Local test", sNumber, GenerateSugarID()))
     End Sub
 
+    <Fact>
+    Public Sub AnExtensionIsDialledOnce()
+        Dim sNumber As String = "819" & RandomDigits()
+        Assert.Equal("91" & sNumber & ",123", DialAndRead("Extension test", sNumber & ",123", GenerateSugarID()))
+    End Sub
+
 End Class
