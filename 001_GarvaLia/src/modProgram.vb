@@ -159,6 +159,7 @@ Module modProgram
             gsPathOfOtherBrowser = ReadIni("Settings", "gsPathOfOtherBrowser", "", "")
 190:
             gsPathOfSelectedBrowser = ReadIni("Settings", "gsPathOfSelectedBrowser", gsPathOfInternetExplorer, "")
+            gsSelectedBrowser = ReadIni("Settings", "gsSelectedBrowser", "", "")
 200:
             gbTransparentWhileMoving = ReadIni("Settings", "gbTransparentWhileMoving", CStr(True), "")
 210:
@@ -854,7 +855,7 @@ Module modProgram
             If ProcessNameIsRunning("SugarRemote") Then
                 'Do nothing
             Else
-                Shell("c:\zaldatia\sugarremote\sugarremote UserName=" & gsSugarUserName & " UserID=" & gsSugarUserID & sModule & "=" & sID & "", vbNormalFocus)
+                Shell("c:\zaldatia\sugarremote\sugarremote UserName=" & gsSugarUserName & " UserID=" & gsSugarUserID & " " & sModule & "=" & sID & "", vbNormalFocus)
             End If
             OpenOnSugarRemote = True
 
