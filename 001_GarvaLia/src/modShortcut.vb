@@ -71,7 +71,7 @@ Module modShortcut
                 If x > 0 Then
                     If Not (KeyString Is Nothing) Then
                         Dim lcMid As String = UCase(Mid(tmp, x + 1, 1))
-                        If UCase(KeyString) = lcMid Then
+                        If UCase(KeyString) = lcMid OrElse (lcMid Like "#" AndAlso UCase(KeyString) = "D" & lcMid) Then
                             RetVal = True
                             Exit For
                         End If
