@@ -318,14 +318,14 @@ Partial Public Class frmAccount
 
         Try
 
-            Dim oSelectedLeadID As String = ""
+            Dim sSelectedContactID As String = ""
 
             If lstContacts.SelectedItems.Count > 0 Then
                 ' Sub-item 0 is the contact id. The list is reloaded only when the contact form
                 ' returns True.
-                oSelectedLeadID = lstContacts.SelectedItems(0).SubItems(0).Text
+                sSelectedContactID = lstContacts.SelectedItems(0).SubItems(0).Text
                 Dim x As New frmContacts
-                If x.LoadTheForm(oSelectedLeadID, lblID.Text, txtName.Text, Me) Then
+                If x.LoadTheForm(sSelectedContactID, lblID.Text, txtName.Text, Me) Then
                     LoadContactList()
                 End If
             End If

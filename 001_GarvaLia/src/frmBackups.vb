@@ -158,12 +158,12 @@ Public Class frmBackups
                     ' then derived from the latest backup log and is "Successful" only if that
                     ' exact phrase appears; the Contains match is case-sensitive, and any other
                     ' log text, including none, gives "Failed".
-                    Dim bVmWareSave As Double = MakeZeroIfNull(dt.Rows(i)("VmWareSave").ToString, "")
-                    If bVmWareSave = 1 Then
+                    Dim dVmWareSave As Double = MakeZeroIfNull(dt.Rows(i)("VmWareSave").ToString, "")
+                    If dVmWareSave = 1 Then
                         ' -------------------------------------------------------------- Look in the backup log for success/fail statment
-                        Dim sBL As String = dt.Rows(i)("Backup_Log").ToString
+                        Dim sBackupLog As String = dt.Rows(i)("Backup_Log").ToString
 
-                        If sBL.Contains("Transfer of the VM Config Files Succeeded") Then
+                        If sBackupLog.Contains("Transfer of the VM Config Files Succeeded") Then
                             itmX.SubItems.Add("Successful")
                         Else
                             itmX.SubItems.Add("Failed")
@@ -230,7 +230,7 @@ Public Class frmBackups
 
         Try
 
-            Dim iClickBait As Integer = 0
+            Dim iOverdueCount As Integer = 0
             Dim NumberFailedBackups As Integer = 0
             Dim iCurrentlyRunningBackup As Integer = 0
 
@@ -242,13 +242,13 @@ Public Class frmBackups
                 Dim bAbort As Boolean = False
 
                 ' -------------------------------------------------------------------------------------------------- Check the number of days
-                Dim bNumberOfDaysSinceLastSuccessfulBackup As Integer
+                Dim iDaysSinceLastBackup As Integer
                 ' A row is overdue once its newest entry is 2 or more calendar days old, for
                 ' example an entry created the day before yesterday gives 2. The result texts are
                 ' then overwritten with "Overdue", so an overdue row is never counted in the
                 ' failure total below.
-                bNumberOfDaysSinceLastSuccessfulBackup = MakeZeroIfNull(itmX.SubItems(ListCol.Days).Text, "")
-                If bNumberOfDaysSinceLastSuccessfulBackup > 1 Then
+                iDaysSinceLastBackup = MakeZeroIfNull(itmX.SubItems(ListCol.Days).Text, "")
+                If iDaysSinceLastBackup > 1 Then
 
                     bAbort = True
                     itmX.SubItems(ListCol.Days).BackColor = Color.LightPink
@@ -376,10 +376,10 @@ Public Class frmBackups
 
                     ' A check-in 90 minutes ago gives yellow, and 150 minutes ago gives pink. The
                     ' time comes from tblsites.LastUpdated, not from the entries.
-                    Dim eyeDate As Date = itmX.SubItems(ListCol.LastCheckIn).Text
-                    If DateDiff(DateInterval.Minute, eyeDate, Now) > 120 Then
+                    Dim dLastCheckIn As Date = itmX.SubItems(ListCol.LastCheckIn).Text
+                    If DateDiff(DateInterval.Minute, dLastCheckIn, Now) > 120 Then
                         itmX.SubItems(ListCol.LastCheckIn).BackColor = Color.LightPink
-                    ElseIf DateDiff(DateInterval.Minute, eyeDate, Now) > 60 Then
+                    ElseIf DateDiff(DateInterval.Minute, dLastCheckIn, Now) > 60 Then
                         itmX.SubItems(ListCol.LastCheckIn).BackColor = Color.LightYellow
                     Else
                         itmX.SubItems(ListCol.LastCheckIn).BackColor = SystemColors.Window
@@ -390,7 +390,7 @@ Public Class frmBackups
                 ' Count the record if it is over due
                 ' ---------------------------------------------------------------------------------------------------------------------------------------------------------------
                 If MakeZeroIfNull(itmX.SubItems(ListCol.Days).Text, "") >= 2 Then
-                    iClickBait = iClickBait + 1
+                    iOverdueCount = iOverdueCount + 1
                 End If
 
                 ' ---------------------------------------------------------------------------------------------------------------------------------------------------------------
@@ -430,8 +430,8 @@ Public Class frmBackups
             End If
 
             ' ------------------------------------------------------------------------------------------------------------------------------------------- Set the overdue count
-            lblOverdueCount.Text = iClickBait
-            If iClickBait > 0 Then
+            lblOverdueCount.Text = iOverdueCount
+            If iOverdueCount > 0 Then
                 lblOverdueCount.BackColor = Color.LightPink
             Else
                 lblOverdueCount.BackColor = SystemColors.Control

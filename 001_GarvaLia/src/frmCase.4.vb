@@ -305,17 +305,17 @@ Partial Public Class frmCase
     ''' </summary>
     Private Sub PopulateEntriesTextBox()
         Try
-            Dim Grey As Boolean
+            Dim bBlackText As Boolean
 
-            Grey = False
+            bBlackText = False
 
             Me.txtEntries.Text = ""
 
             For Each item As ListViewItem In lstEntries.Items
-                If Grey Then
-                    Grey = False
+                If bBlackText Then
+                    bBlackText = False
                 Else
-                    Grey = True
+                    bBlackText = True
                 End If
 
                 ' The selection font and colour are set before AppendText so that the appended
@@ -327,7 +327,7 @@ Partial Public Class frmCase
 
                 txtEntries.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
 
-                If Grey Then
+                If bBlackText Then
                     txtEntries.SelectionColor = Color.Black
                 Else
                     txtEntries.SelectionColor = Color.SaddleBrown

@@ -61,16 +61,16 @@ Partial Public Class frmCase
 
         Try
             If lstItemsUsed.SelectedItems.Count > 0 Then
-                Dim IU_ID As String = lstItemsUsed.SelectedItems.Item(0).Text
-                Dim CA_ID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(1).Text
+                Dim sItemUsedID As String = lstItemsUsed.SelectedItems.Item(0).Text
+                Dim sRelationID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(1).Text
                 ' Both ids must be present, otherwise nothing happens and no prompt is shown.
-                If IU_ID <> "" And CA_ID <> "" Then
+                If sItemUsedID <> "" And sRelationID <> "" Then
                     If ConfirmDeletion("") Then
                         ' The relation row, whose id comes from the second column, is deleted
                         ' first. The item row is deleted only if that succeeds, and the list
                         ' reloads only after both succeed.
-                        If DeleteMyRow("gr_items_case_cases_c", "id", CA_ID) Then
-                            If DeleteMyRow("gr_items_case", "id", IU_ID) Then
+                        If DeleteMyRow("gr_items_case_cases_c", "id", sRelationID) Then
+                            If DeleteMyRow("gr_items_case", "id", sItemUsedID) Then
                                 LoadTheItemUsedList(Me.lblID.Text, Me.lstItemsUsed, ItemUsedModule_e.Cases)
                             End If
                         End If

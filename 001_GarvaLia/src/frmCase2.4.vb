@@ -384,15 +384,15 @@ Partial Public Class frmCase2
     ''' </summary>
     Private Sub PopulateEntriesTextBox()
         Try
-            Dim Grey As Boolean = False
+            Dim bBlackText As Boolean = False
             txtEntries.Text = ""
             For Each item As ListViewItem In lstEntries.Items
-                Grey = Not Grey
+                bBlackText = Not bBlackText
                 txtEntries.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Bold)
                 txtEntries.SelectionColor = Color.Blue
                 txtEntries.AppendText(item.SubItems(2).Text & " [" & item.SubItems(3).Text & "]   ")
                 txtEntries.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
-                txtEntries.SelectionColor = IIf(Grey, Color.Black, Color.SaddleBrown)
+                txtEntries.SelectionColor = IIf(bBlackText, Color.Black, Color.SaddleBrown)
                 txtEntries.AppendText(item.SubItems(5).Text & vbCrLf & vbCrLf)
             Next
         Catch ex As Exception
@@ -634,12 +634,12 @@ Partial Public Class frmCase2
     Private Sub cmdItemsUsedDelete_Click(sender As Object, e As EventArgs) Handles cmdItemsUsedDelete.Click, ToolStripMenuItem12.Click
         Try
             If lstItemsUsed.SelectedItems.Count > 0 Then
-                Dim IU_ID As String = lstItemsUsed.SelectedItems.Item(0).Text
-                Dim CA_ID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(1).Text
-                If IU_ID <> "" And CA_ID <> "" Then
+                Dim sItemUsedID As String = lstItemsUsed.SelectedItems.Item(0).Text
+                Dim sRelationID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(1).Text
+                If sItemUsedID <> "" And sRelationID <> "" Then
                     If ConfirmDeletion("") Then
-                        If DeleteMyRow("gr_items_case_cases_c", "id", CA_ID) Then
-                            If DeleteMyRow("gr_items_case", "id", IU_ID) Then
+                        If DeleteMyRow("gr_items_case_cases_c", "id", sRelationID) Then
+                            If DeleteMyRow("gr_items_case", "id", sItemUsedID) Then
                                 LoadTheListOfItemsUsed()
                             End If
                         End If

@@ -319,7 +319,7 @@ Public Class frmCorporations
 
     End Sub
 
-    Private Sub DoTheVooDoo(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DebugPrintMenuItems(ByVal sender As Object, ByVal e As EventArgs)
 
         For Each menu As Object In rcList.Items
 

@@ -447,10 +447,10 @@ Public Class frmEsxi
                     MouseWait(Me)
                     For Each sSelectedItem As ListViewItem In lstSensors.SelectedItems
 
-                        Dim sEsxId As String = sSelectedItem.Text
+                        Dim sSensorId As String = sSelectedItem.Text
                         Dim sRelationId As String = sSelectedItem.SubItems(ListCol_Sensor.RelationID).Text
                         ' delete the bean
-                        If DeleteMyRow("gr_esx_sensors", "id", sEsxId) Then
+                        If DeleteMyRow("gr_esx_sensors", "id", sSensorId) Then
                             '   delete relation
                             If DeleteMyRow("gr_esx_sensors_gr_esx_server_c", "id", sRelationId) Then
                                 'DoNothing()
@@ -492,10 +492,10 @@ Public Class frmEsxi
                     MouseWait(Me)
                     For Each sSelectedItem As ListViewItem In lstVMs.SelectedItems
 
-                        Dim sEsxId As String = sSelectedItem.Text
+                        Dim sVmId As String = sSelectedItem.Text
                         Dim sRelationId As String = sSelectedItem.SubItems(ListCol_VM.RelationID).Text
                         ' delete the bean
-                        If DeleteMyRow("gr_esx_vm", "id", sEsxId) Then
+                        If DeleteMyRow("gr_esx_vm", "id", sVmId) Then
                             '   delete relation
                             If DeleteMyRow("gr_esx_vm_gr_esx_server_c", "id", sRelationId) Then
                                 'DoNothing()

@@ -136,17 +136,17 @@ Public Class frmPhoneSystems
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("Name").ToString)
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("Model").ToString)
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("last_reboot").ToString)
-                    Dim rbTime As Date
+                    Dim dDateModified As Date
                     ' A null date_modified throws here and ends the loop. Rows already added stay
                     ' in the list, but the list count is not updated.
-                    rbTime = rsPhoneSystems.Rows(x)("date_modified")
+                    dDateModified = rsPhoneSystems.Rows(x)("date_modified")
                     Dim curup As Long
                     curup = MakeZeroIfNull(rsPhoneSystems.Rows(x)("uptime"), "")
                     ' This equals -curup, so the next line steps back from date_modified by the
                     ' uptime in seconds. For example, uptime 3600 and date_modified 10:00:00 give
                     ' an Up Since of 09:00:00.
                     curup = curup - curup - curup
-                    ListItem.SubItems.Add(DateAdd(DateInterval.Second, curup, rbTime))
+                    ListItem.SubItems.Add(DateAdd(DateInterval.Second, curup, dDateModified))
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("date_modified").ToString)
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("external_ip").ToString)
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("internal_ip").ToString)

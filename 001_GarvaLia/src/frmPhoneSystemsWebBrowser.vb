@@ -232,7 +232,7 @@ Public Class frmPhoneSystemsWebBrowser
             i = InStr(WebBrowser1.Document.Body.InnerHtml, sSearchString) + sSearchString.Length
             j = InStr(i + 1, WebBrowser1.Document.Body.InnerHtml, "</P>")
             msLastReboot = WebBrowser1.Document.Body.InnerHtml.Substring(i, j - 1 - i).Trim
-            mbLastReboot = CDate(msLastReboot)
+            mdLastReboot = CDate(msLastReboot)
 
 
         Catch ex As Exception
@@ -381,7 +381,7 @@ Public Class frmPhoneSystemsWebBrowser
 
             End If
 
-            For nTimeOut As Integer = 1 To mnPageCount
+            For iPage As Integer = 1 To mnPageCount
 
                 Wait(2)
 
@@ -446,18 +446,18 @@ Public Class frmPhoneSystemsWebBrowser
 
             Dim mnExtensionListing As Integer = MakeZeroIfNull(WebBrowser1.Document.GetElementsByTagName("table")(2).GetElementsByTagName("tr").Count, "")
             If mnExtensionListing > 1 Then
-                For nTimeOut As Integer = 1 To mnExtensionListing - 1
+                For iRow As Integer = 1 To mnExtensionListing - 1
                     'id
 
-                    Dim msExtension As String = WebBrowser1.Document.GetElementsByTagName("table")(2).GetElementsByTagName("tr")(nTimeOut).GetElementsByTagName("td")(0).OuterText
-                    Dim msModel As String = WebBrowser1.Document.GetElementsByTagName("table")(2).GetElementsByTagName("tr")(nTimeOut).GetElementsByTagName("td")(1).OuterText
-                    Dim msMAC As String = WebBrowser1.Document.GetElementsByTagName("table")(2).GetElementsByTagName("tr")(nTimeOut).GetElementsByTagName("td")(2).GetElementsByTagName("a")(0).OuterText
+                    Dim msExtension As String = WebBrowser1.Document.GetElementsByTagName("table")(2).GetElementsByTagName("tr")(iRow).GetElementsByTagName("td")(0).OuterText
+                    Dim sModel As String = WebBrowser1.Document.GetElementsByTagName("table")(2).GetElementsByTagName("tr")(iRow).GetElementsByTagName("td")(1).OuterText
+                    Dim msMAC As String = WebBrowser1.Document.GetElementsByTagName("table")(2).GetElementsByTagName("tr")(iRow).GetElementsByTagName("td")(2).GetElementsByTagName("a")(0).OuterText
 
                     Dim li As New ListViewItem
                     SetListItem(li)
 
                     li.SubItems(ListColum_e.ExtensionNumber).Text = msExtension
-                    li.SubItems(ListColum_e.Model_e).Text = msModel
+                    li.SubItems(ListColum_e.Model_e).Text = sModel
                     li.SubItems(ListColum_e.MacAddress).Text = msMAC
 
                     lstExtensions.Items.Add(li)
@@ -754,7 +754,7 @@ Public Class frmPhoneSystemsWebBrowser
 
     'Timer
     Dim msLastReboot As String = ""
-    Dim mbLastReboot As Date = CDate("2001-01-01 01:01:01")
+    Dim mdLastReboot As Date = CDate("2001-01-01 01:01:01")
     Dim miSecondsToClose As Integer = 120
 
     Private Sub TimerClose_Tick(sender As Object, e As EventArgs) Handles TimerClose.Tick

@@ -1,6 +1,6 @@
 Public Class frmPickEmployee
     Private msModuleName As String = "frmPickAccount"
-    Private moAccountDataTable As DataTable
+    Private moEmployeeDataTable As DataTable
     Private mbOK As Boolean = False
     Private moTransparent As New TransparentMoveResize_class(Me)
     Private msEmployeeID As String = ""
@@ -15,16 +15,16 @@ Public Class frmPickEmployee
         Try
             Me.Cursor = Cursors.WaitCursor
 
-            Dim Last As String = ""
+            Dim sSQL As String = ""
 
-            Last += " SELECT id, user_name  "
-            Last += " FROM users  "
-            Last += " WHERE user_name is not null   "
-            Last += " ORDER BY user_name  "
+            sSQL += " SELECT id, user_name  "
+            sSQL += " FROM users  "
+            sSQL += " WHERE user_name is not null   "
+            sSQL += " ORDER BY user_name  "
 
 
             '---------------------------------------------------
-            moAccountDataTable = RESTBigGet(Last)
+            moEmployeeDataTable = RESTBigGet(sSQL)
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadList", ex.Message, Erl)
@@ -83,7 +83,7 @@ Public Class frmPickEmployee
         ' Blank input leaves the previous filter results in place rather than clearing or
         ' refilling the list.
         If txtSearchEmployee.Text.Trim() <> "" Then
-            DataTableToSeachList(lstSearchEmployee, moAccountDataTable, txtSearchEmployee.Text.Trim)
+            DataTableToSeachList(lstSearchEmployee, moEmployeeDataTable, txtSearchEmployee.Text.Trim)
         End If
 
     End Sub

@@ -350,9 +350,9 @@ Public Class frmPickSomething
         Try
             Dim sStart As String
             Dim sEnd As String
-            Dim bIncludeTime As Boolean = True
+            Dim bMultipleSelected As Boolean = True
 
-            If frmPickDate.LoadTheForm(mdStart, mdEnd, bFromStart, bIncludeTime, Me) Then
+            If frmPickDate.LoadTheForm(mdStart, mdEnd, bFromStart, bMultipleSelected, Me) Then
                 '-- Set the values
                 sStart = Format(mdStart, "yyyy-MM-dd HH:mm:ss")
                 If mdEnd < mdStart Then : mdEnd = mdStart

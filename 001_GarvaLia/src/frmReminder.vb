@@ -97,10 +97,10 @@ Public Class frmReminder
             nvc.Add("reminder_date_c", Format(dDueAt, "yyyy-MM-dd HH:mm:ss"))
             ' Resetting the seen flag lets the reminder fire again at the new time.
             nvc.Add("reminder_seen_c", 0)
-            Dim nID = MakeZeroIfNull(RESTUpdate("`sugarcrm`.`tasks_cstm`", lblID.Text, nvc, "id_c"), "")
+            Dim nResult = MakeZeroIfNull(RESTUpdate("`sugarcrm`.`tasks_cstm`", lblID.Text, nvc, "id_c"), "")
             ' Only a result of exactly 1 closes the form; any other result keeps it open so the
             ' user can retry.
-            If nID = 1 Then
+            If nResult = 1 Then
                 Me.Close()
             Else
                 MsgBox("Something Went Wrong")

@@ -158,46 +158,46 @@ Public Class frmTaskEditor
         Dim bReturn As Boolean = False
         ' Any exception here leaves bReturn False, which the closing handler treats as no change.
         Try
-            Dim iNoOfErrors As Integer = 0
+            Dim iNoOfChanges As Integer = 0
             If moTaskStructure.description <> txtBody.Text Then
-                iNoOfErrors += 1
+                iNoOfChanges += 1
             End If
             If moTaskStructure.NAME <> txtSubject.Text Then
-                iNoOfErrors += 1
+                iNoOfChanges += 1
             End If
             If moTaskStructure.STATUS <> cboStatus.Text Then
-                iNoOfErrors += 1
+                iNoOfChanges += 1
             End If
             If moTaskStructure.priority <> cboPriority.Text Then
-                iNoOfErrors += 1
+                iNoOfChanges += 1
             End If
             If moTaskStructure.assigned_user_id <> txtAssignedTo.Tag Then
-                iNoOfErrors += 1
+                iNoOfChanges += 1
             End If
             ' The account is compared only while one is shown.
             If txtAccount.Text <> "" Then
                 If moTaskStructure.parent_id <> txtAccount.Tag Then
-                    iNoOfErrors += 1
+                    iNoOfChanges += 1
                 End If
             End If
 
             If moTaskStructure.date_start_flag <> IIf(chkStartDate.Checked, 1, 0) Then
-                iNoOfErrors += 1
+                iNoOfChanges += 1
             End If
             If chkStartDate.Checked = True Then
                 If moTaskStructure.date_start <> Format(dpStartDate.Value, "yyyy-MM-dd HH:mm:ss") Then
-                    iNoOfErrors += 1
+                    iNoOfChanges += 1
                 End If
             End If
             If moTaskStructure.date_due_flag <> IIf(chkDueDate.Checked, 1, 0) Then
-                iNoOfErrors += 1
+                iNoOfChanges += 1
             End If
             If chkDueDate.Checked = True Then
                 If moTaskStructure.date_due <> Format(dpDueDate.Value, "yyyy-MM-dd HH:mm:ss") Then
-                    iNoOfErrors += 1
+                    iNoOfChanges += 1
                 End If
             End If
-            bReturn = iNoOfErrors > 0
+            bReturn = iNoOfChanges > 0
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "FormChanged", ex.Message, Erl)
         End Try
@@ -222,18 +222,18 @@ Public Class frmTaskEditor
             If ValidateControls() = False Then
             Else
                 Dim sTaskID As String = lblID.Text
-                Dim bInsertAccount As Boolean = False
+                Dim bInsertTask As Boolean = False
                 ' An empty ID or the designer's "N/A" means the task is new and gets a freshly
                 ' generated ID. ToUpper also lets "n/a" match.
                 If lblID.Text.ToUpper = "" Or lblID.Text.ToUpper = "N/A" Then
-                    bInsertAccount = True
+                    bInsertTask = True
                     sTaskID = GenerateSugarID()
                 End If
                 ' The custom row is written only after the main row succeeds.
                 ' SaveTaskCustomToServer reads the ID from lblID, which SaveTaskToServer has just
                 ' set.
-                If SaveTaskToServer(sTaskID, bInsertAccount) = True Then
-                    If SaveTaskCustomToServer(bInsertAccount) Then
+                If SaveTaskToServer(sTaskID, bInsertTask) = True Then
+                    If SaveTaskCustomToServer(bInsertTask) Then
                         bReturn = True
                     End If
                 End If
@@ -244,7 +244,7 @@ Public Class frmTaskEditor
         Return bReturn
     End Function
 
-    Private Function SaveTaskToServer(sSugarID As String, bInsertAccount As Boolean) As Boolean
+    Private Function SaveTaskToServer(sSugarID As String, bInsertTask As Boolean) As Boolean
         Dim bReturn As Boolean = False
         Try
             Dim oPostVariables As New Specialized.NameValueCollection
@@ -285,7 +285,7 @@ Public Class frmTaskEditor
             Else
                 oPostVariables.Add("date_due", "")
             End If
-            If bInsertAccount = True Then
+            If bInsertTask = True Then
                 oPostVariables.Add("date_entered", Format(System.DateTime.UtcNow, "yyyy-MM-dd HH:mm:ss"))
                 oPostVariables.Add("created_by", gsSugarUserID)
 
@@ -312,14 +312,14 @@ Public Class frmTaskEditor
         End Try
         Return bReturn
     End Function
-    Private Function SaveTaskCustomToServer(bInsertAccount As Boolean) As Boolean
+    Private Function SaveTaskCustomToServer(bInsertTask As Boolean) As Boolean
         Dim bReturn As Boolean = False
         Try
             Dim sResult As String
-            Dim sCaseID As String = lblID.Text
+            Dim sTaskID As String = lblID.Text
             Dim oPostVariables As New Specialized.NameValueCollection
             ' id_c ties the custom row to the task row through the task's ID.
-            oPostVariables.Add("id_c", sCaseID)
+            oPostVariables.Add("id_c", sTaskID)
             ' The order number is always sent as 1. The hidden txtOrderNumber is not read.
             oPostVariables.Add("order_number_c", 1)
             oPostVariables.Add("reminder_c", IIf(chkReminder.Checked, 1, 0))
@@ -332,7 +332,7 @@ Public Class frmTaskEditor
             End If
 
             'NUKE and rebuild
-            DeleteMySugarRowUsingREST("tasks_cstm", "id_c", sCaseID)
+            DeleteMySugarRowUsingREST("tasks_cstm", "id_c", sTaskID)
             ' Pause between the delete and the insert. If the insert then fails, the custom row
             ' stays deleted and the save reports failure.
             Wait(1)

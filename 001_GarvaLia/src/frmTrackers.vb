@@ -322,7 +322,7 @@ Public Class frmTrackers
 
         Dim dtAccounts As New DataTable
 
-        Dim dtTheses As New DataTable
+        Dim dtTrackerFields As New DataTable
 
         Try
 
@@ -335,7 +335,7 @@ Public Class frmTrackers
 
 
             dtAccounts = GetListOfFields("accounts", "id")
-            dtTheses = GetListOfFields("gr_traker", "id")
+            dtTrackerFields = GetListOfFields("gr_traker", "id")
 
             ' Sorting is turned off so rows keep the expiration order from the query instead of
             ' the last column sort.
@@ -389,10 +389,10 @@ Public Class frmTrackers
 
                     sSQL += " AND (   "
 
-                    For i = 0 To dtTheses.Columns.Count - 1
+                    For i = 0 To dtTrackerFields.Columns.Count - 1
                         If i > 0 Then sSQL += " OR "
 
-                        sSQL += " ( `gr_traker`.`" & dtTheses.Columns(i).ColumnName & "` LIKE '%" & s_escaped & "%' ) "
+                        sSQL += " ( `gr_traker`.`" & dtTrackerFields.Columns(i).ColumnName & "` LIKE '%" & s_escaped & "%' ) "
 
                     Next
 
@@ -482,8 +482,8 @@ Public Class frmTrackers
             ' cleared from the earlier Clear.
             dtReturned.Dispose()
             dtReturned = Nothing
-            dtTheses.Dispose()
-            dtTheses = Nothing
+            dtTrackerFields.Dispose()
+            dtTrackerFields = Nothing
             dtAccounts.Dispose()
             dtAccounts = Nothing
         End Try

@@ -149,7 +149,7 @@ Public Class frmTrackers2
         '###  Load the ListView with all the data from all the Customers that matches the criteria
         Dim oDT As DataTable = New DataTable
         Dim oListOfFieldsDT As DataTable = New DataTable
-        Dim oListOfFieldsDTProvider As DataTable = New DataTable
+        Dim oListOfFieldsDTTracker As DataTable = New DataTable
         Try
             ' Captures the current selection before Clear so ReselectOriginal can restore it after
             ' the reload.
@@ -159,7 +159,7 @@ Public Class frmTrackers2
 
             '###  Get a list of fields from the customer table to make building the WHERE clause easier
             oListOfFieldsDT = GetListOfFields("accounts", "id")
-            oListOfFieldsDTProvider = GetListOfFields("gr_traker", "id")
+            oListOfFieldsDTTracker = GetListOfFields("gr_traker", "id")
 
             ' Sorting is cleared before loading, otherwise the last column sort would reorder the
             ' rows away from expiry order.
@@ -198,9 +198,9 @@ Public Class frmTrackers2
                 For Each oWord In oWords
                     Dim sWord As String = MySqlHelper.EscapeString(oWord)
                     sSQL &= " AND (   "
-                    For iCol = 0 To oListOfFieldsDTProvider.Columns.Count - 1
+                    For iCol = 0 To oListOfFieldsDTTracker.Columns.Count - 1
                         If iCol > 0 Then sSQL &= " OR "
-                        sSQL &= " ( `gr_traker`.`" & oListOfFieldsDTProvider.Columns(iCol).ColumnName & "` LIKE '%" & sWord & "%' ) "
+                        sSQL &= " ( `gr_traker`.`" & oListOfFieldsDTTracker.Columns(iCol).ColumnName & "` LIKE '%" & sWord & "%' ) "
                     Next
 
                     ' These terms always start with OR, so they rely on the tracker loop above
@@ -285,8 +285,8 @@ Public Class frmTrackers2
             oDT = Nothing
             oListOfFieldsDT.Dispose
             oListOfFieldsDT = Nothing
-            oListOfFieldsDTProvider.Dispose
-            oListOfFieldsDTProvider = Nothing
+            oListOfFieldsDTTracker.Dispose
+            oListOfFieldsDTTracker = Nothing
         End Try
     End Sub
 

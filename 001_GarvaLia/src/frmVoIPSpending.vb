@@ -238,41 +238,41 @@ Public Class frmVoIPSpending
                 For i As Integer = 0 To dt.Rows.Count - 1
 
 
-                    Dim lstListTickets As New ListViewItem
+                    Dim oItem As New ListViewItem
 
                     ' Subitems must be added in ListCol_e order, since the other handlers read
                     ' them by those indexes.
-                    lstListTickets.Text = dt.Rows(i)("id").ToString
-                    lstListTickets.SubItems.Add(dt.Rows(i)("name").ToString)
-                    lstListTickets.SubItems.Add(VoipProviderFromNumber(MakeBlankIfNull(dt.Rows(i)("Provider").ToString, -1)))
-                    lstListTickets.SubItems.Add(dt.Rows(i)("Reference").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("Billing_Type").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("protocol").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("monthly_fee").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("rate").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("Purchase_Date").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("Next_Billing").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("AccountName").ToString)
-                    lstListTickets.SubItems.Add(dt.Rows(i)("account_id_c").ToString)
+                    oItem.Text = dt.Rows(i)("id").ToString
+                    oItem.SubItems.Add(dt.Rows(i)("name").ToString)
+                    oItem.SubItems.Add(VoipProviderFromNumber(MakeBlankIfNull(dt.Rows(i)("Provider").ToString, -1)))
+                    oItem.SubItems.Add(dt.Rows(i)("Reference").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("Billing_Type").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("protocol").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("monthly_fee").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("rate").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("Purchase_Date").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("Next_Billing").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("AccountName").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("account_id_c").ToString)
                     ' The text is converted to a number for the comparison. A blank or non-numeric
                     ' value throws, and the catch ends the load with only the rows added so far.
-                    lstListTickets.SubItems.Add(IIf(dt.Rows(i)("Active_DID").ToString = 1, "Yes", "No"))
+                    oItem.SubItems.Add(IIf(dt.Rows(i)("Active_DID").ToString = 1, "Yes", "No"))
 
                     Dim nLastMonth As Double = MakeZeroIfNull(dt.Rows(i)("LastMonth").ToString, "")
                     Dim nLastThree As Double = MakeZeroIfNull(dt.Rows(i)("LastThree").ToString, "")
                     Dim nLastYear As Double = MakeZeroIfNull(dt.Rows(i)("LastYear").ToString, "")
 
 
-                    lstListTickets.SubItems.Add(MakeBlankIfZero(nLastMonth))
-                    lstListTickets.SubItems.Add(MakeBlankIfZero(nLastThree))
-                    lstListTickets.SubItems.Add(MakeBlankIfZero(nLastYear))
+                    oItem.SubItems.Add(MakeBlankIfZero(nLastMonth))
+                    oItem.SubItems.Add(MakeBlankIfZero(nLastThree))
+                    oItem.SubItems.Add(MakeBlankIfZero(nLastYear))
 
                     ' Blank when no phone system trunk matches. SumTheList and the context menu
                     ' use that to decide highlighting and whether editing is allowed.
-                    lstListTickets.SubItems.Add(dt.Rows(i)("PhoneSystemID").ToString)
+                    oItem.SubItems.Add(dt.Rows(i)("PhoneSystemID").ToString)
 
 
-                    ListView1.Items.Add(lstListTickets)
+                    ListView1.Items.Add(oItem)
                 Next
 
                 ' Already set unconditionally below.
