@@ -142,8 +142,8 @@ Public Class SearchBox_class
 
     Private Sub moList_DoubleClick(sender As Object, e As EventArgs) Handles moList.DoubleClick
         If moList.SelectedItems.Count > 0 Then
-            moTextBox.Text = moList.SelectedItems(0).SubItems(1).Text.ToString
-            moTextBox.Tag = moList.SelectedItems(0).SubItems(0).Text.ToString
+            moTextBox.Text = moList.SelectedItems(0).SubItems(1).Text
+            moTextBox.Tag = moList.SelectedItems(0).SubItems(0).Text
             mbMovingToTextBox = True
             moTextBox.Focus()
             mbMovingToTextBox = False

@@ -56,8 +56,7 @@ Public Class WebService_class
     Public Function Connect() As Boolean
         Connect = False
         Try
-            Dim lReturn As String = moWebClient.DownloadString("https://" & msWebServicePath & "/" & msWebServiceSubFolder & "/check.php")
-            If lReturn = "2" Then
+            If moWebClient.DownloadString("https://" & msWebServicePath & "/" & msWebServiceSubFolder & "/check.php") = "2" Then
                 Connect = True
             End If
         Catch ex As Exception

@@ -281,7 +281,7 @@ Partial Public Class frmAccount
 
             If oTempDT.Rows.Count > 0 Then
                 For Each r As DataRow In oTempDT.Rows
-                    Dim li As New ListViewItem
+                    Dim li As ListViewItem
                     ' The same case-insensitive lookup applies here: ID and Value_1 match the id
                     ' and value_1 columns.
                     li = lstMisc.Items.Add(r("ID").ToString)

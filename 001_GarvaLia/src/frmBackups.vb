@@ -586,11 +586,9 @@ Public Class frmBackups
             sSQL += " `" + sWhatField + "` = '" + Replace(Replace(sValue, "\", "\\"), "'", "''") + "' "
             sSQL += " WHERE ID  =  " & ID & "  "
 
-            Dim sResults As String = RESTUpdateFromQuery(sSQL)
-
             ' Only the exact reply "1" counts as success, and any other reply returns False. The
             ' callers here ignore the result and reload either way.
-            If sResults = "1" Then
+            If RESTUpdateFromQuery(sSQL) = "1" Then
                 bReturn = True
             End If
 
@@ -613,9 +611,7 @@ Public Class frmBackups
             sSQL += " `ObserveSite` = '" & Observe & "' "
             sSQL += " WHERE ID  =  " & ID & "  "
 
-            Dim sResults As String = RESTUpdateFromQuery(sSQL)
-
-            If sResults = "1" Then
+            If RESTUpdateFromQuery(sSQL) = "1" Then
                 bReturn = True
             End If
 

@@ -104,10 +104,9 @@ Public Class frmBackupsCleanUp
             ' Picking the 21st deletes up to the 20th at 23:59:59. This filter must stay identical
             ' to the one in CountWithDate, or the confirmed count will not match what is deleted.
             sSQL += " WHERE (`DateCreated` < '" & Format(dpBefore.Value.Date, "yyyy-MM-dd") & " 00:00:00'); "
-            Dim sTest As String = RESTUpdateFromQuery(sSQL)
             ' Only an exact "1" counts as success. Any other reply returns False, and the caller
             ' then skips reloading the totals.
-            DeleteMyEntries = sTest = "1"
+            DeleteMyEntries = RESTUpdateFromQuery(sSQL) = "1"
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "DeleteMyEntries", ex.Message, Erl())

@@ -701,14 +701,13 @@ Partial Public Class frmCase
 
             If PrintReport Then
 
-                Dim OnePage As String = "Use a Single Page FSR?"
                 Dim ReportToShow As ReportToShow_enum
 
                 ReportToShow = ReportToShow_enum.Case_1Page_1
 
                 ' Only No selects the multi-page FSR. Yes and Cancel both keep the single-page
                 ' report.
-                If MsgBox(OnePage, MsgBoxStyle.YesNoCancel) = MsgBoxResult.No Then
+                If MsgBox("Use a Single Page FSR?", MsgBoxStyle.YesNoCancel) = MsgBoxResult.No Then
                     ReportToShow = ReportToShow_enum.CaseFSR_e
                 End If
 

@@ -160,10 +160,7 @@ Public Class frmMikrotik_List
             ' columns through ListCol.
             Dim lsArguments As String = QuoteArgument(li.SubItems(ListCol.IP).Text) & " " & QuoteArgument(li.SubItems(ListCol.User).Text) & " " & QuoteArgument(li.SubItems(ListCol.Password).Text)
 
-            Dim lpProgram = New System.Diagnostics.Process()
-            Using lpProgram
-                Using lpStarted As Process = Process.Start(lsProgram, lsArguments)
-                End Using
+            Using lpStarted As Process = Process.Start(lsProgram, lsArguments)
             End Using
         Catch ex As Exception
             modErrorHandling.WriteToErrorLog(msModuleName, "ConnectWithWinBox", ex.Message, Erl)

@@ -145,7 +145,7 @@ Public Class frmPhoneSystems
                     ' This equals -curup, so the next line steps back from date_modified by the
                     ' uptime in seconds. For example, uptime 3600 and date_modified 10:00:00 give
                     ' an Up Since of 09:00:00.
-                    curup = curup - curup - curup
+                    curup = -curup
                     ListItem.SubItems.Add(DateAdd(DateInterval.Second, curup, dDateModified))
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("date_modified").ToString)
                     ListItem.SubItems.Add(rsPhoneSystems.Rows(x)("external_ip").ToString)
@@ -358,7 +358,7 @@ Public Class frmPhoneSystems
     ''' </summary>
     Private Sub cmdOnTop_Click(sender As Object, e As EventArgs) Handles cmdOnTop.Click
         If mbOnTop = True Then
-            Me.MdiParent = DirectCast(frmMain, Form)
+            Me.MdiParent = frmMain
             Me.cmdOnTop.BackColor = System.Drawing.SystemColors.Control
             mbOnTop = False
             Me.TopMost = False

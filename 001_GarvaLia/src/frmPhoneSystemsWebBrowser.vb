@@ -272,9 +272,6 @@ Public Class frmPhoneSystemsWebBrowser
 
                 For i As Integer = 0 To dt.Rows.Count - 1
 
-                    Dim li As New ListViewItem
-
-                    li.Text = dt.Rows(i)("id").ToString
                     msUserName = dt.Rows(i)("user_name").ToString
                     msUserPassword = dt.Rows(i)("user_password").ToString
                     msURL = dt.Rows(i)("url").ToString
@@ -286,8 +283,7 @@ Public Class frmPhoneSystemsWebBrowser
 
             ' Make URL with user name and password
             Dim msHTTP As String = msURL.Substring(0, InStr(msURL, "//") + 1)
-            Dim msOlddress As String = msURL.Substring(msHTTP.Length)
-            msURLWithCredentials = msHTTP & msUserName & ":" & msUserPassword & "@" & msOlddress
+            msURLWithCredentials = msHTTP & msUserName & ":" & msUserPassword & "@" & msURL.Substring(msHTTP.Length)
             msURLWithOutCredentials = msURL
 
             ' make just the plain URL
@@ -394,8 +390,7 @@ Public Class frmPhoneSystemsWebBrowser
 
                         Dim h1 As HtmlElement = WebBrowser1.Document.GetElementById("ext-gen52").GetElementsByTagName("table")(mnTables - 1).Parent.Parent.Children(extensionOnPage)
 
-                        Dim li As New ListViewItem
-                        li = lstExtensions.Items.Add("")
+                        Dim li As ListViewItem = lstExtensions.Items.Add("")
 
                         li.SubItems.Add(h1.GetElementsByTagName("tr").Item(0).GetElementsByTagName("td").Item(1).OuterText)
                         li.SubItems.Add("")
@@ -735,7 +730,7 @@ Public Class frmPhoneSystemsWebBrowser
 
                 Dim mnUptime As Int64 = MakeZeroIfNull(msSystemUptime.Substring(0, InStr(msSystemUptime, " ")), "")
 
-                Dim dLastReboot As Date = DateAdd(DateInterval.Second, mnUptime - mnUptime - mnUptime, Now)
+                Dim dLastReboot As Date = DateAdd(DateInterval.Second, -mnUptime, Now)
                 Dim sLastReboot As String = Format(dLastReboot, "yyyy-MM-dd HH:mm:ss")
 
                 Dim uoNamevalues As Specialized.NameValueCollection
@@ -808,8 +803,7 @@ Public Class frmPhoneSystemsWebBrowser
 
                         Dim h1 As HtmlElement = WebBrowser1.Document.GetElementById("ext-gen52").GetElementsByTagName("table")(mnTables - 1).Parent.Parent.Children(nTrunk)
 
-                        Dim li As New ListViewItem
-                        li = lstTrunks.Items.Add("")
+                        Dim li As ListViewItem = lstTrunks.Items.Add("")
 
                         li.SubItems.Add(h1.GetElementsByTagName("tr").Item(0).GetElementsByTagName("td").Item(1).OuterText)
                         li.SubItems.Add(h1.GetElementsByTagName("tr").Item(0).GetElementsByTagName("td").Item(5).OuterText)
@@ -833,8 +827,7 @@ Public Class frmPhoneSystemsWebBrowser
                         If mnTables > 1 Then
                             With WebBrowser1.Document.GetElementsByTagName("tbody")(2)
                                 For t As Integer = 1 To .Children.Count - 1
-                                    Dim li As New ListViewItem
-                                    li = lstTrunks.Items.Add("")
+                                    Dim li As ListViewItem = lstTrunks.Items.Add("")
                                     li.SubItems.Add(.Children(t).Children(0).OuterText)
                                     li.SubItems.Add(.Children(t).Children(1).OuterText)
                                 Next

@@ -348,17 +348,13 @@ Public Class frmPickSomething
     Private Sub PickDateRange(bFromStart As Boolean)
 
         Try
-            Dim sStart As String
-            Dim sEnd As String
             Dim bMultipleSelected As Boolean = True
 
             If frmPickDate.LoadTheForm(mdStart, mdEnd, bFromStart, bMultipleSelected, Me) Then
                 '-- Set the values
-                sStart = Format(mdStart, "yyyy-MM-dd HH:mm:ss")
                 If mdEnd < mdStart Then : mdEnd = mdStart
 
                 End If
-                sEnd = Format(mdEnd, "yyyy-MM-dd HH:mm:ss")
                 mbFilterDate = True
 
             End If

@@ -18,13 +18,11 @@ Public Class frmReminder
 
     Public Function LoadTheForm(ByRef sID As String, ByRef CallingForm As Form) As Boolean
         LoadTheForm = False
-        Dim ok As Boolean
         Try
             ClearControls()
             mbOK = False
             lblID.Text = sID
-            ok = LoadTheRecord(sID)
-            If ok Then
+            If LoadTheRecord(sID) Then
                 LoadTheForm = True
                 Show()
                 Me.BringToFront()

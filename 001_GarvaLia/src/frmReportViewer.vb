@@ -125,12 +125,6 @@ Public Class frmReportViewer
 
         ' Tell the Cyrstal Report Viewer the report to display
 
-        ' Create a set of table logon information - not entire connection string needed
-        ' - just table name, and dataset name, and server name - that is all 
-        ' Crystal Report Viewer needs to find the data
-        Dim CRLogonInfo As New TableLogOnInfos
-        ' logon info (i.e. database name etc) for an individual CR table
-        Dim tableLogonInfo As New TableLogOnInfo
         ' db connection info (i.e. server name etc) for a database
         Dim crConnectionInfo As New ConnectionInfo
         Dim loginfo As TableLogOnInfo

@@ -49,7 +49,6 @@ Public Class frmStations
             LoadStationList(ListView1, "", chkShowDeleted.Checked, chkShowNotMonitored.Checked, cboSortField.Text, cboSortAscending.Text, txtSearch.Text.Trim)
             CountErrorsAndWarnings(ListView1, iErrorCount, iWarningCount)
             lblErrorCount.Text = iErrorCount
-            lblErrorCount.Text = iErrorCount
             lblWarningCount.Text = iWarningCount
             lblListCount.Text = ListView1.Items.Count
             If iErrorCount > 0 Then
@@ -121,7 +120,7 @@ Public Class frmStations
 
                 If FoundList.Index > iListIndex Then
                     For i = 0 To ListView1.Columns.Count - 1
-                        If FoundList.SubItems(i).Text.ToUpper.ToUpper.Contains(txtSearch.Text.Trim.ToUpper) Then
+                        If FoundList.SubItems(i).Text.ToUpper.Contains(txtSearch.Text.Trim.ToUpper) Then
                             FoundList.Selected = True
                             FoundList.EnsureVisible()
                             Exit Sub
@@ -450,15 +449,13 @@ Public Class frmStations
     Function SetStatus(sText As String, Optional cBackColor As Drawing.Color = Nothing) As Boolean
 
         Dim bRetVal As Boolean
-        Dim outputText As String
 
         ' Initialize the return value with "False"
         bRetVal = False
 
         Try
             ' Log the Text
-            outputText = sText
-            WriteToProgramLog(outputText)
+            WriteToProgramLog(sText)
 
 
             ' Set The Text

@@ -730,7 +730,6 @@ Public Class frmTaskEditor
                 'bypass this becaes of my desire to make the case initial entry "required"
                 If txtBody.Text.Trim <> "" Then
                     Dim moCaseEntry As New CaseEntry_struc
-                    moCaseEntry = Nothing
                     moCaseEntry.id = ""   ' SaveCaseEntry inserts an entry whose id is blank and gives it one
                     moCaseEntry.CaseID = sID
                     moCaseEntry.assigned_user_id = gsSugarUserID
@@ -828,7 +827,7 @@ Public Class frmTaskEditor
                 Dim iSpan As Double
                 ' This equals -iEventSpanFromReminder. For example, a selection worth 900 seconds
                 ' gives -900, so a 14:00 due date yields a 13:45 reminder.
-                iSpan = iEventSpanFromReminder - iEventSpanFromReminder - iEventSpanFromReminder
+                iSpan = -iEventSpanFromReminder
 
                 Dim dCandidateDateTime As DateTime = DateAdd(DateInterval.Second, iSpan, dpDueDate.Value)
                 ' This text is parsed back with IsDate and CDate in ValidateControls and

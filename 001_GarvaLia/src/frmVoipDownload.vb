@@ -899,8 +899,7 @@ Public Class frmVoipDownload
             Dim tb As New DataTable
             Dim ofd As New OpenFileDialog
             Dim tbPath As New TextBox
-            Dim bVal As Boolean = BrowseMeAFile(ofd, tbPath, "*.csv", "")
-            If bVal Then
+            If BrowseMeAFile(ofd, tbPath, "*.csv", "") Then
                 'Clear List OF CDR
                 lstCDR.Items.Clear()
                 If CsvFileToDataTable(tbPath.Text, tb, ",", False) Then
@@ -1002,8 +1001,7 @@ Public Class frmVoipDownload
             Dim tb As New DataTable
             Dim ofd As New OpenFileDialog
             Dim tbPath As New TextBox
-            Dim bVal As Boolean = BrowseMeAFile(ofd, tbPath, "*.csv", "")
-            If bVal Then
+            If BrowseMeAFile(ofd, tbPath, "*.csv", "") Then
                 'Clear List OF CDR
                 lstCDR.Items.Clear()
                 If CsvFileToDataTable(tbPath.Text, tb, ",", False) Then
