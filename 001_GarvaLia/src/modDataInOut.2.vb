@@ -6,13 +6,12 @@ Partial Module modDataInOut
                                  Optional SortingOrder As String = "ASC", Optional SearchWords As String = "") As Boolean
         LoadStationList = False
         Dim MyData As New DataTable
-        Dim MyListSort As ListViewRemember_class
+        Dim MyListSelection As ListViewRemember_class
         Dim MyFields As DataTable
         Try
             ' The selection is captured before Items.Clear, which would drop it. ReselectOriginal
             ' restores it after the reload.
-            MyListSort = New ListViewRemember_class(MyList)
-            MyFields = New DataTable
+            MyListSelection = New ListViewRemember_class(MyList)
             MyFields = modDataInOut.GetListOfFields("gr_stations", "id")
             ' Words are ANDed together, and each word may match any one field, which is the OR
             ' inside the parentheses. An empty search gives one empty word, and its LIKE '%%' is
@@ -99,8 +98,8 @@ Partial Module modDataInOut
                 Next
             End If
 
-            MyListSort.ReselectOriginal()
-            MyListSort = Nothing
+            MyListSelection.ReselectOriginal()
+            MyListSelection = Nothing
             LoadStationList = True
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadStationList", ex.Message, Erl())
@@ -151,19 +150,19 @@ Partial Module modDataInOut
             ' "OK" means a clean check and "Ok" means files were repaired or a reboot is pending.
             ' ColorMyStationList tells them apart, showing green for "OK" and yellow, counted as a
             ' warning, for "Ok".
-            If oValue.ToString().ToString().ToLower.Contains("did not find any integrity violations") Or oValue.ToString().ToString().ToLower.Contains("aucune violation") Then
+            If oValue.ToString().ToLower.Contains("did not find any integrity violations") Or oValue.ToString().ToLower.Contains("aucune violation") Then
                 'All found and fixed "Windows Resource Protection found corrupt files and successfully repaired them. Details are included in the CBS.Log"
                 'Nothing to do "Windows Resource Protection did not find any integrity violations."
                 'Änderungen rückgängig gemacht., "Die vom Windows-Modulinstaller angeforderten Änderungen wurden durch einen Neustart des Computers rückgängig gemacht."
                 ReturnSfcResultOkOrNot = "OK"
-            ElseIf oValue.ToString().ToString().ToLower.Contains("found corrupt files and successfully repaired") Or oValue.ToString().ToString().ToLower.Contains("requires reboot") Then
+            ElseIf oValue.ToString().ToLower.Contains("found corrupt files and successfully repaired") Or oValue.ToString().ToLower.Contains("requires reboot") Then
                 ReturnSfcResultOkOrNot = "Ok"
-            ElseIf oValue.ToString().ToString().ToLower.Contains("found corrupt files but was unable to fix") Or oValue.ToString().ToString().ToLower.Contains("could not perform the requested operation") Then
+            ElseIf oValue.ToString().ToLower.Contains("found corrupt files but was unable to fix") Or oValue.ToString().ToLower.Contains("could not perform the requested operation") Then
                 ReturnSfcResultOkOrNot = "Err"
             Else
                 ' Only this exact text gives a blank. Any other text not matched above is reported
                 ' as "Err".
-                If oValue.ToString().ToString() = "No File Found" Then
+                If oValue.ToString() = "No File Found" Then
                     Exit Function
                 Else
                     ReturnSfcResultOkOrNot = "Err"
@@ -297,28 +296,28 @@ Partial Module modDataInOut
                 End If
                 ' Column 12 is either "NoRead" or the raw ilo_last_read text. Column 9's Error/Ok
                 ' from ReturnErrorsOrOk is overwritten here from columns 12 and 16.
-                Dim MyBackup As String = MyItem.SubItems(12).Text
-                Dim MyWindowsUpdate As String = MyItem.SubItems(16).Text.ToUpper
-                If MyBackup <> "N/A" Then
-                    If MyBackup.Contains("NoRead") Then
+                Dim MyIloLastRead As String = MyItem.SubItems(12).Text
+                Dim MyIloResult As String = MyItem.SubItems(16).Text.ToUpper
+                If MyIloLastRead <> "N/A" Then
+                    If MyIloLastRead.Contains("NoRead") Then
                         MyItem.SubItems(9).Text = ""
                     Else
                         ' This yellow can still be replaced by the Overdue or Error pink set
                         ' below.
-                        If MyBackup.Contains("Failed") Then
+                        If MyIloLastRead.Contains("Failed") Then
                             MyItem.SubItems(9).Text = "Failed"
                             MyItem.SubItems(9).BackColor = Color.Yellow
                         End If
                         ' The text before the first comma, or the whole text when there is no
                         ' comma, is read as a date. Text that is not a date is not counted as
                         ' overdue.
-                        If InStr(MyBackup, ",") > 0 Then MyBackup = MyBackup.Substring(0, InStr(MyBackup, ",") - 1)
-                        Dim LastRead As Date = If(IsDate(MyBackup), CDate(Format(CDate(MyBackup), "yyyy-MM-dd HH:mm:ss")), Now)
+                        If InStr(MyIloLastRead, ",") > 0 Then MyIloLastRead = MyIloLastRead.Substring(0, InStr(MyIloLastRead, ",") - 1)
+                        Dim LastRead As Date = If(IsDate(MyIloLastRead), CDate(Format(CDate(MyIloLastRead), "yyyy-MM-dd HH:mm:ss")), Now)
                         If DateDiff(DateInterval.Hour, LastRead, Now) > 24 Then
                             MyItem.SubItems(9).Text = "Overdue"
                             MyItem.SubItems(9).BackColor = Color.LightPink
                         Else
-                            If MyWindowsUpdate.Contains("FAULT") Or MyWindowsUpdate.Contains("DEGRADED") Or MyWindowsUpdate.Contains("DOWN") Or MyWindowsUpdate.Contains("FAILED") Then
+                            If MyIloResult.Contains("FAULT") Or MyIloResult.Contains("DEGRADED") Or MyIloResult.Contains("DOWN") Or MyIloResult.Contains("FAILED") Then
                                 MyItem.SubItems(9).Text = "Error"
                                 MyItem.SubItems(9).BackColor = Color.LightPink
                             End If
@@ -447,9 +446,9 @@ Partial Module modDataInOut
         Try
             ' A blank relation id means no link exists yet, so a new one is inserted. Otherwise
             ' the existing link is updated by its id.
-            Dim NewContact As Boolean = MyStation.StationAccountRelationID.Trim = ""
+            Dim bNewRelation As Boolean = MyStation.StationAccountRelationID.Trim = ""
             Dim MyValueList As New System.Collections.Specialized.NameValueCollection
-            If NewContact Then MyStation.StationAccountRelationID = GenerateSugarID()
+            If bNewRelation Then MyStation.StationAccountRelationID = GenerateSugarID()
 
             MyValueList.Add("id", MyStation.StationAccountRelationID)
 
@@ -457,10 +456,10 @@ Partial Module modDataInOut
 
             ' Deleted is always written as 0, so saving brings a soft-deleted link back.
             MyValueList.Add("deleted", CStr(0))
-            MyValueList.Add("gr_stations_accountsaccounts_ida", CStr(MyStation.AccountID))
-            MyValueList.Add("gr_stations_accountsgr_stations_idb", CStr(MyStation.ID))
+            MyValueList.Add("gr_stations_accountsaccounts_ida", MyStation.AccountID)
+            MyValueList.Add("gr_stations_accountsgr_stations_idb", MyStation.ID)
 
-            If NewContact Then
+            If bNewRelation Then
                 Dim MyID As String = RESTInsert("gr_stations_accounts_c", MyValueList)
                 If CDbl(MyID) = 0 Then
                     SaveStationRelation = True
@@ -476,13 +475,13 @@ Partial Module modDataInOut
     Public Function DateOrBlankFromDatabase(ByVal oValue As Object) As String
         DateOrBlankFromDatabase = ""
         Try
-            Dim dResult As String = MakeBlankIfNull(oValue.ToString(), "")
+            Dim sResult As String = MakeBlankIfNull(oValue.ToString(), "")
             ' MySQL's zero date and blank values give an empty string. Dates in 1970 or earlier
             ' are also blanked.
-            If dResult = "" Or dResult = "0000-00-00 00:00:00" Then
+            If sResult = "" Or sResult = "0000-00-00 00:00:00" Then
                 Exit Function
             Else
-                Dim MyDate As Date = CDate(dResult)
+                Dim MyDate As Date = CDate(sResult)
                 If MyDate.Year > 1970 Then
                     DateOrBlankFromDatabase = Format(MyDate.ToLocalTime(), "yyyy-MM-dd HH:mm:ss")
                 End If

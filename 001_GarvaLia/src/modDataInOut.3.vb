@@ -129,7 +129,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
             ' An id shorter than 10 characters, including an empty one, means a new record. A
             ' Nothing id throws here, is logged, and the method returns False.
             Dim bInsertMode As Boolean = MyMisc.id.Length < 10
@@ -196,7 +195,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
             ' Same insert rule as SaveMisc: ids shorter than 10 characters are replaced with a
             ' generated id, and the caller sees it through ByRef.
             Dim bInsertMode As Boolean = MyModule.id.Length < 10
@@ -255,7 +253,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
             ' Same insert rule as SaveMisc: ids shorter than 10 characters get a generated id.
             Dim bInsertMode As Boolean = MyStructure.id.Length < 10
             Dim nvcFieldList As New NameValueCollection
@@ -324,7 +321,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
             Dim sStatement As String = ""
             ' This is a hard delete. Table and field names are put into the SQL as given, so
             ' callers must pass literal identifiers, never user input. Only the id value is
@@ -357,7 +353,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
             Dim nvcFieldList As New NameValueCollection
             Dim IntValue As Integer
 
@@ -398,7 +393,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
             Dim nvcFieldList As New NameValueCollection
             Dim IntValue As Integer
 
@@ -435,7 +429,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
             Dim nvcFieldList As New NameValueCollection
 
             nvcFieldList.Add("Status", "Closed")
@@ -586,7 +579,6 @@ Partial Module modDataInOut
         Dim MyFunction As Boolean = False
 
         Try
-            Dim iCtr As Integer
 
             MyList.Items.Clear()
             ' Layout is suspended while items are added and resumed at the end; an exception skips

@@ -315,7 +315,7 @@ Partial Module modDataInOut
 
 
             sAdditionalWhereClause = " WHERE ( "
-            Dim iWhilecount As Integer = 0
+            Dim iWordCount As Integer = 0
 
             Dim WordsStrings() As String
             ' Splitting on single spaces means two spaces in a row produce an empty word. An empty
@@ -325,8 +325,8 @@ Partial Module modDataInOut
             ' "printer jam": ( `a` like '%printer%' OR `b` like '%printer%' ) AND ( `a` like
             ' '%jam%' OR `b` like '%jam%' ).
             For Each sCurrentWordString As String In WordsStrings
-                iWhilecount += 1
-                If iWhilecount > 1 Then sAdditionalWhereClause &= "  AND  "
+                iWordCount += 1
+                If iWordCount > 1 Then sAdditionalWhereClause &= "  AND  "
                 For iCurrentColumn As Integer = 0 To VeryShortTable.Columns.Count - 1
                     If (iCurrentColumn = 0) Then
                         sAdditionalWhereClause &= " (  "
@@ -359,26 +359,26 @@ Partial Module modDataInOut
         Dim rvalue As Boolean = False
         Dim MyTable As New DataTable
         Try
-            Dim fromstring As String = ""
+            Dim sSQL As String = ""
             ' date_entered is selected twice. Only the copy aliased as CaseCreationDate is read
             ' below.
-            fromstring &= " SELECT `cases`.`id` AS `CaseID`, `cases`.`date_entered` AS `CaseCreationDate`, `Creator`.`user_name` AS `CreatedByName`, `Creator`.`id` AS `CreatedByID` "
-            fromstring &= "   , `cases`.`date_entered`, `accounts`.`name` AS `Accountname`, `accounts`.`id` AS `AccountID` "
-            fromstring &= "   , `cases_cstm`.`who_called_c`, `cases_cstm`.`for_whom_c`, `cases_cstm`.`phone_number_c` "
-            fromstring &= "   , `cases`.`case_number`, `cases_cstm`.`quaravoid_c`, `cases`.`status` "
-            fromstring &= "   , `cases`.`priority`, `Assigned`.`user_name` AS `AssignedUserName` "
-            fromstring &= "   , `Assigned`.`id` AS `AssignedUserID`, `cases`.`name` AS `Subject`, `accounts_cases`.`id` AS `RelationID`"
-            fromstring &= "   , `cases_cstm`.`printed_c`, `cases_cstm`.`fsr_number_c`, `cases_cstm`.`printed_date_c` "
-            fromstring &= " FROM `sugarcrm`.`cases` "
-            fromstring &= " INNER JOIN `sugarcrm`.`cases_cstm` ON (`cases`.`id` = `cases_cstm`.`id_c`) "
+            sSQL &= " SELECT `cases`.`id` AS `CaseID`, `cases`.`date_entered` AS `CaseCreationDate`, `Creator`.`user_name` AS `CreatedByName`, `Creator`.`id` AS `CreatedByID` "
+            sSQL &= "   , `cases`.`date_entered`, `accounts`.`name` AS `Accountname`, `accounts`.`id` AS `AccountID` "
+            sSQL &= "   , `cases_cstm`.`who_called_c`, `cases_cstm`.`for_whom_c`, `cases_cstm`.`phone_number_c` "
+            sSQL &= "   , `cases`.`case_number`, `cases_cstm`.`quaravoid_c`, `cases`.`status` "
+            sSQL &= "   , `cases`.`priority`, `Assigned`.`user_name` AS `AssignedUserName` "
+            sSQL &= "   , `Assigned`.`id` AS `AssignedUserID`, `cases`.`name` AS `Subject`, `accounts_cases`.`id` AS `RelationID`"
+            sSQL &= "   , `cases_cstm`.`printed_c`, `cases_cstm`.`fsr_number_c`, `cases_cstm`.`printed_date_c` "
+            sSQL &= " FROM `sugarcrm`.`cases` "
+            sSQL &= " INNER JOIN `sugarcrm`.`cases_cstm` ON (`cases`.`id` = `cases_cstm`.`id_c`) "
             ' These joins are LEFT JOINs, so a case with no creator, assignee or account still
             ' loads. Each missing value is read as "" because DBNull.ToString gives "".
-            fromstring &= " LEFT JOIN `sugarcrm`.`users` AS `Creator` ON (`cases`.`created_by` = `Creator`.`id`) "
-            fromstring &= " LEFT JOIN `sugarcrm`.`accounts_cases` ON (`cases`.`id` = `accounts_cases`.`case_id`) "
-            fromstring &= " LEFT JOIN `sugarcrm`.`users` AS `Assigned` ON (`cases`.`assigned_user_id` = `Assigned`.`id`) "
-            fromstring &= " LEFT JOIN `sugarcrm`.`accounts` ON (`accounts_cases`.`account_id` = `accounts`.`id`) "
-            fromstring &= " WHERE (`cases`.`id` = '" & Replace(Replace(MyCase.id, "\", "\\"), "'", "''") & "'); "
-            MyTable = RESTGet(fromstring)
+            sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Creator` ON (`cases`.`created_by` = `Creator`.`id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`accounts_cases` ON (`cases`.`id` = `accounts_cases`.`case_id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Assigned` ON (`cases`.`assigned_user_id` = `Assigned`.`id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`accounts` ON (`accounts_cases`.`account_id` = `accounts`.`id`) "
+            sSQL &= " WHERE (`cases`.`id` = '" & Replace(Replace(MyCase.id, "\", "\\"), "'", "''") & "'); "
+            MyTable = RESTGet(sSQL)
             If MyTable.Rows.Count > 0 Then
                 ' Every matching row is copied in turn, so when there are several rows (for
                 ' example, one case linked to more than one account), the values from the last row
@@ -426,11 +426,11 @@ Partial Module modDataInOut
         Dim rvalue As String = ""
         Dim MyTable As New DataTable
         Try
-            Dim fromstring As String = ""
-            fromstring &= " SELECT `cases`.`id` AS `CaseID`"
-            fromstring &= " FROM `sugarcrm`.`cases` "
-            fromstring &= " WHERE (`cases`.`case_number` = '" & Replace(Replace(sCasenumber, "\", "\\"), "'", "''") & "'); "
-            MyTable = RESTGet(fromstring)
+            Dim sSQL As String = ""
+            sSQL &= " SELECT `cases`.`id` AS `CaseID`"
+            sSQL &= " FROM `sugarcrm`.`cases` "
+            sSQL &= " WHERE (`cases`.`case_number` = '" & Replace(Replace(sCasenumber, "\", "\\"), "'", "''") & "'); "
+            MyTable = RESTGet(sSQL)
             If MyTable.Rows.Count > 0 Then
                 For i = 0 To MyTable.Rows.Count - 1
                     rvalue = MyTable.Rows(i).Item("CaseID").ToString
@@ -455,21 +455,21 @@ Partial Module modDataInOut
         Dim rvalue As Boolean = False
         Dim MyTable As New DataTable
         Try
-            Dim fromstring As String = ""
-            fromstring &= " SELECT `cases`.`id` AS `CaseID`, `Creator`.`user_name` AS `CreatedByName`, `Creator`.`id` AS `CreatedByID` "
-            fromstring &= "   , `cases`.`date_entered`, `accounts`.`name` AS `Accountname`, `accounts`.`id` AS `AccountID` "
-            fromstring &= "   , `cases_cstm`.`who_called_c`, `cases_cstm`.`for_whom_c`, `cases_cstm`.`phone_number_c` "
-            fromstring &= "   , `cases`.`case_number`, `cases_cstm`.`quaravoid_c`, `cases`.`state`, `cases`.`status` "
-            fromstring &= "   , `cases`.`priority`, `Assigned`.`user_name` AS `AssignedUserName` "
-            fromstring &= "   , `Assigned`.`id` AS `AssignedUserID`, `cases`.`name` AS `Subject`, `accounts_cases`.`id` AS `RelationID`"
-            fromstring &= " FROM `sugarcrm`.`cases` "
-            fromstring &= " INNER JOIN `sugarcrm`.`cases_cstm` ON (`cases`.`id` = `cases_cstm`.`id_c`) "
-            fromstring &= " LEFT JOIN `sugarcrm`.`users` AS `Creator` ON (`cases`.`created_by` = `Creator`.`id`) "
-            fromstring &= " LEFT JOIN `sugarcrm`.`accounts_cases` ON (`cases`.`id` = `accounts_cases`.`case_id`) "
-            fromstring &= " LEFT JOIN `sugarcrm`.`users` AS `Assigned` ON (`cases`.`assigned_user_id` = `Assigned`.`id`) "
-            fromstring &= " LEFT JOIN `sugarcrm`.`accounts` ON (`accounts_cases`.`account_id` = `accounts`.`id`) "
-            fromstring &= " WHERE (`cases`.`case_number` = '" & Replace(Replace(MyCase.CaseNumber, "\", "\\"), "'", "''") & "'); "
-            MyTable = RESTGet(fromstring)
+            Dim sSQL As String = ""
+            sSQL &= " SELECT `cases`.`id` AS `CaseID`, `Creator`.`user_name` AS `CreatedByName`, `Creator`.`id` AS `CreatedByID` "
+            sSQL &= "   , `cases`.`date_entered`, `accounts`.`name` AS `Accountname`, `accounts`.`id` AS `AccountID` "
+            sSQL &= "   , `cases_cstm`.`who_called_c`, `cases_cstm`.`for_whom_c`, `cases_cstm`.`phone_number_c` "
+            sSQL &= "   , `cases`.`case_number`, `cases_cstm`.`quaravoid_c`, `cases`.`state`, `cases`.`status` "
+            sSQL &= "   , `cases`.`priority`, `Assigned`.`user_name` AS `AssignedUserName` "
+            sSQL &= "   , `Assigned`.`id` AS `AssignedUserID`, `cases`.`name` AS `Subject`, `accounts_cases`.`id` AS `RelationID`"
+            sSQL &= " FROM `sugarcrm`.`cases` "
+            sSQL &= " INNER JOIN `sugarcrm`.`cases_cstm` ON (`cases`.`id` = `cases_cstm`.`id_c`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Creator` ON (`cases`.`created_by` = `Creator`.`id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`accounts_cases` ON (`cases`.`id` = `accounts_cases`.`case_id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`users` AS `Assigned` ON (`cases`.`assigned_user_id` = `Assigned`.`id`) "
+            sSQL &= " LEFT JOIN `sugarcrm`.`accounts` ON (`accounts_cases`.`account_id` = `accounts`.`id`) "
+            sSQL &= " WHERE (`cases`.`case_number` = '" & Replace(Replace(MyCase.CaseNumber, "\", "\\"), "'", "''") & "'); "
+            MyTable = RESTGet(sSQL)
             If MyTable.Rows.Count > 0 Then
                 For i = 0 To MyTable.Rows.Count - 1
                     MyCase.id = MyTable.Rows(i).Item("CaseID").ToString

@@ -236,7 +236,6 @@ Partial Module modDataInOut
     End Function
 
     Public Function GetListOfFields(ByVal sTableName As String, ByVal IDFieldName As String) As DataTable
-        Dim ReturnBoolean As Boolean = False
         Dim MyTable As New DataTable
         Try
             Dim sSql As String = ""

@@ -344,14 +344,14 @@ ExitMe:
         Try
             ' A blank or whitespace ID means a new record. A Nothing ID throws at Trim, the
             ' exception is logged and the function returns False.
-            Dim sNewSet As Boolean = sID.Trim = ""
+            Dim bNewRecord As Boolean = sID.Trim = ""
             Dim MyCollection As New System.Collections.Specialized.NameValueCollection
             MyCollection.Add("name", sName)
             MyCollection.Add("date_modified", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
             MyCollection.Add("deleted", 0)
             MyCollection.Add("modified_user_id", gsSugarUserID)
 
-            If sNewSet Then
+            If bNewRecord Then
                 sID = GenerateSugarID()
                 MyCollection.Add("id", sID)
                 MyCollection.Add("date_entered", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
@@ -371,18 +371,18 @@ ExitMe:
         Get_Voip_Account = False
         Dim dt As New DataTable()
         Try
-            Dim sDid As String = ""
-            sDid &= " SELECT *  "
-            sDid &= " FROM `sugarcrm`.`gr_voip_accounts` "
+            Dim sSQL As String = ""
+            sSQL &= " SELECT *  "
+            sSQL &= " FROM `sugarcrm`.`gr_voip_accounts` "
             ' With GetFromDIDNumber set, the account is looked up by Name instead of id.
             If GetFromDIDNumber Then
-                sDid &= " WHERE (`name` = '" & EscapeSqlValue(MyStructure.Name) & "'); "
+                sSQL &= " WHERE (`name` = '" & EscapeSqlValue(MyStructure.Name) & "'); "
             Else
-                sDid &= " WHERE (`id` = '" & EscapeSqlValue(MyStructure.id) & "'); "
+                sSQL &= " WHERE (`id` = '" & EscapeSqlValue(MyStructure.id) & "'); "
             End If
 
 
-            dt = RESTGet(sDid)
+            dt = RESTGet(sSQL)
             'Is it already in the database
             If dt.Rows.Count > 0 Then
                 ' If several rows match, each one overwrites the structure, so the values of the
@@ -445,17 +445,17 @@ ExitMe:
     Public Function Save_Voip_Account(ByRef MyStructure As Voip_Account_struc) As Boolean
         Save_Voip_Account = False
         Try
-            Dim sNew As Boolean = False
+            Dim bNew As Boolean = False
             ' An id of Nothing or "" means a new account.
             If IsNothing(MyStructure.id) Then
-                sNew = True
+                bNew = True
             Else
-                If MyStructure.id = "" Then sNew = True
+                If MyStructure.id = "" Then bNew = True
             End If
 
             Dim MyCollection As New System.Collections.Specialized.NameValueCollection
 
-            If sNew Then
+            If bNew Then
                 MyCollection.Add("created_by", gsSugarUserID)
 
                 ' The new ID is written back before the insert, so it stays set even if the insert
@@ -470,7 +470,7 @@ ExitMe:
             MyCollection.Add("modified_user_id", gsSugarUserID)
             MyCollection.Add("date_modified", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
 
-            If Not sNew Then MyCollection.Add("id", MyStructure.id)
+            If Not bNew Then MyCollection.Add("id", MyStructure.id)
             MyCollection.Add("name", MyStructure.Name)
             MyCollection.Add("Billing_Type", MyStructure.Billing_Type)
             MyCollection.Add("description", MyStructure.description)
@@ -489,7 +489,7 @@ ExitMe:
 
             Dim bReturn As Boolean = False
 
-            If sNew Then
+            If bNew Then
                 Dim sReturnCode As String = RESTInsert("`sugarcrm`.`gr_voip_accounts`", MyCollection)
                 If sReturnCode = 0 Then bReturn = True
             Else

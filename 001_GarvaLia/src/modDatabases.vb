@@ -150,36 +150,36 @@ Public Module modDatabases
     ''' AddColumnToTable writes DOUBLE and MEMO itself.
     ''' </summary>
     Public Function DataTypeName(ByVal MyType As AccessDataType_e) As String
-        Dim sTableName As String = ""
+        Dim sTypeName As String = ""
         Try
             Select Case MyType
                 Case AccessDataType_e.AUTONUMBER_e
-                    sTableName = "COUNTER PRIMARY KEY"
+                    sTypeName = "COUNTER PRIMARY KEY"
                 Case AccessDataType_e.BYTE_e
-                    sTableName = "BYTE"
+                    sTypeName = "BYTE"
                 Case AccessDataType_e.CURRENCY_e
-                    sTableName = "CURRENCY"
+                    sTypeName = "CURRENCY"
                 Case AccessDataType_e.DATETIME_e
-                    sTableName = "DATETIME"
+                    sTypeName = "DATETIME"
                 Case AccessDataType_e.INTEGER_e
-                    sTableName = "INTEGER"
+                    sTypeName = "INTEGER"
                 Case AccessDataType_e.LONG_e
-                    sTableName = "LONG"
+                    sTypeName = "LONG"
                 Case AccessDataType_e.MEMO_e
-                    sTableName = "MEMO"
+                    sTypeName = "MEMO"
                 Case AccessDataType_e.SINGLE_e
-                    sTableName = "SINGLE"
+                    sTypeName = "SINGLE"
                 Case AccessDataType_e.TEXT_e
-                    sTableName = "TEXT"
+                    sTypeName = "TEXT"
                 Case AccessDataType_e.YESNO_e
-                    sTableName = "YESNO"
+                    sTypeName = "YESNO"
             End Select
 
 
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "DataTypeName", ex.Message, Erl)
         End Try
-        Return sTableName
+        Return sTypeName
     End Function
 
     Public Function ReturnFullSQLFromCommand(ByVal MyCommand As OleDbCommand) As String
@@ -273,7 +273,6 @@ Public Module modDatabases
             cmdData.Parameters.AddWithValue("@Company_Name", sName)
             drFound = cmdData.ExecuteReader
 
-            Dim k As Integer = 0
             If drFound.HasRows Then
                 While drFound.Read
                     sReturn = drFound.Item("Credit_Account").ToString

@@ -5,7 +5,6 @@ Imports System.Windows.Forms
 
 Module modFormControl
     Private msModuleName As String = "modFormControl"
-    Private gsApplicationName As String = My.Application.Info.AssemblyName
     ''' <summary>
     ''' These hold the main form's bounds for LoadFormPosition. While they are left at 0, every
     ''' saved MDI child position counts as out of bounds and the form goes to 0,0.

@@ -103,13 +103,13 @@ Module modImageHandling
     End Function
 
     ''' <summary>
-    ''' Stretches the image to exactly xFactor by yFactor pixels. This routine has no error
+    ''' Stretches the image to exactly iWidth by iHeight pixels. This routine has no error
     ''' handling, so failures reach the caller.
     ''' </summary>
-    Public Function ResizeMyImage(ByRef bImage As Bitmap, Optional ByVal xFactor As Integer = 128, Optional ByVal yFactor As Integer = 128) As Bitmap
+    Public Function ResizeMyImage(ByRef bImage As Bitmap, Optional ByVal iWidth As Integer = 128, Optional ByVal iHeight As Integer = 128) As Bitmap
         ' The image is drawn from a copy, so the caller's bitmap is left unchanged.
         Using bTempImage As New Bitmap(bImage)
-            Dim bImageOut As New Bitmap(xFactor, yFactor)
+            Dim bImageOut As New Bitmap(iWidth, iHeight)
             Using ResizeGraphics As Graphics = Graphics.FromImage(bImageOut)
                 ' The destination rectangle is one pixel wider and taller than the bitmap, and the bitmap
                 ' edge clips the extra pixel.

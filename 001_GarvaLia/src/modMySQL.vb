@@ -173,16 +173,16 @@ Module modMySQL
                                               "Pwd=" & gsMySQLDatabasePassword & ";" &
                                               "Database=voip;" &
                                               "Convert Zero Datetime=True"
-            Dim sAppend As String
+            Dim sQuery As String
             If sSelect = "" Then
-                sAppend = "SELECT * FROM " & sTableName & ""
+                sQuery = "SELECT * FROM " & sTableName & ""
             Else
-                sAppend = sSelect
+                sQuery = sSelect
             End If
             db.ConnectionString = sConnectionString
             With MySQLCommand
                 .Connection = db
-                .CommandText = sAppend
+                .CommandText = sQuery
                 .CommandType = CommandType.Text
             End With
 
@@ -247,9 +247,8 @@ Module modMySQL
     ''' </summary>
     Private Sub LoadMyProvider(ByRef MyDateBox As TextBox, ByRef MyAccountBox As TextBox, ByVal MySQLConnection As MySqlConnection)
 
-        Dim bRetVal As Boolean = False
         Dim MyMySQLReader As MySqlDataReader
-        Dim MyMySQLCommand As New MySqlCommand
+        Dim MyMySQLCommand As MySqlCommand
 
         Try
             Dim MyQueryString As String = ""

@@ -46,18 +46,18 @@ Module modPhone
 
                     ' The day is read as 3 characters and trimmed, so it must be two digits. A
                     ' one-digit day would take part of the month and fail CInt.
-                    Dim iNumber = CInt(MyOuterText.Substring(iPostion1, 3).Trim)
-                    Dim iMonth As String = MyOuterText.Substring(iPostion2, 4).Trim
+                    Dim iDay = CInt(MyOuterText.Substring(iPostion1, 3).Trim)
+                    Dim sMonth As String = MyOuterText.Substring(iPostion2, 4).Trim
                     Dim iYear = CInt(MyOuterText.Substring(iPostion3, 4).Trim)
                     ' With no fifth space, iPostion5 is 0, the length turns negative and Substring
                     ' throws.
-                    Dim iTime As String = MyOuterText.Substring(iPostion4, iPostion5 - iPostion4).Trim
+                    Dim sTime As String = MyOuterText.Substring(iPostion4, iPostion5 - iPostion4).Trim
 
                     Dim MyDateTime As Date
                     ' The date and time are joined as text and converted back to Date, so both
                     ' parts must round-trip in the current culture. A month number of 0 makes
                     ' DateSerial roll back to December of the year before.
-                    MyDateTime = DateSerial(iYear, MonthNumberFromText(iMonth), iNumber) & " " & CDate(iTime)
+                    MyDateTime = DateSerial(iYear, MonthNumberFromText(sMonth), iDay) & " " & CDate(sTime)
                     ' Stored as text in the yyyy-MM-dd HH:mm:ss form that MySQL datetime accepts.
                     MySystemInfo.last_reboot = Format(MyDateTime, "yyyy-MM-dd HH:mm:ss")
                     Exit For
