@@ -182,8 +182,8 @@ Public Class frmVoipSpendingEdit
                 Dim ud As New Voip_Account_struc
                 ud.id = lblID.Text
                 ud.assigned_user_id = gsSugarUserID
-                ' The provider is stored as its position in cboProvider's item list, and 546 reads
-                ' it back the same way. Reordering or inserting items changes which provider every
+                ' The provider is stored as its position in cboProvider's item list, and the record
+                ' is read back the same way. Reordering or inserting items changes which provider every
                 ' saved record shows.
                 ud.Provider = cboProvider.SelectedIndex
                 ud.Billing_Type = txtBillingType.Text
@@ -197,7 +197,7 @@ Public Class frmVoipSpendingEdit
                 ud.RelatingAccountID = txtRelatingAccount.Tag
                 ud.RelatingAccountName = txtRelatingAccount.Text
 
-                ' Stored as 1 or 0. The load at 558 treats only 1 as checked.
+                ' Stored as 1 or 0. Loading treats only 1 as checked.
                 ud.Active_DID = IIf(chkActive_DID.Checked = True, 1, 0)
 
                 ' On a failed save the form stays open with the entries kept.
