@@ -311,7 +311,7 @@ Public Class frmBackups
                             ' ---------------------------------------------------------------------------------------------------------------------------------------------------------------
                             itmX.SubItems(ListCol.MirrorResult).BackColor = Color.LightYellow
 
-                        ElseIf itmX.SubItems(ListCol.MirrorResult).Text = "Pending" And itmX.SubItems(6).Text = "0 - Full" Then
+                        ElseIf itmX.SubItems(ListCol.MirrorResult).Text = "Pending" And itmX.SubItems(ListCol.Set_c).Text = "0 - Full" Then
                             ' ---------------------------------------------------------------------------------------------------------------------------------------------------------------
                             ' This was set to light yellow, changed to green because it is only set to pending, when it it the first record this full backup
                             ' ---------------------------------------------------------------------------------------------------------------------------------------------------------------
@@ -356,7 +356,7 @@ Public Class frmBackups
                     ' The text is converted to a Date with the current culture's rules. A value
                     ' that will not convert throws, and the outer Catch then ends the whole pass,
                     ' leaving later rows and the status counts as they were.
-                    d = itmX.SubItems(7).Text
+                    d = itmX.SubItems(ListCol.ExpiresOn).Text
                     ' The number of days from now until expiry decides the colour. For example, 5
                     ' days gives pink, 20 days gives yellow, and a date already passed is negative
                     ' and also gives pink.
@@ -415,9 +415,9 @@ Public Class frmBackups
                 If itmX.SubItems(ListCol.ObserveSite).Text = 1 Then
                     ' SubItems(1) is the site name. The numeric comparison converts the cell text,
                     ' so a non-numeric ObserveSite value throws and ends the colouring pass.
-                    itmX.SubItems(1).BackColor = SystemColors.Window
+                    itmX.SubItems(ListCol.SiteName).BackColor = SystemColors.Window
                 Else
-                    itmX.SubItems(1).BackColor = Color.LightGray
+                    itmX.SubItems(ListCol.SiteName).BackColor = Color.LightGray
                 End If
             Next
 

@@ -160,16 +160,16 @@ Partial Public Class frmCase
 
             For Each item As ListViewItem In lstLabour.Items
                 ' columns 4 and 5 are datetime_start and datetime_end
-                If item.SubItems(4).Text <> "" And item.SubItems(5).Text = "" And item.SubItems(2).Text = gsSugarUserName Then PunchedIn = True
+                If item.SubItems(LabourListColumn.StarDate).Text <> "" And item.SubItems(LabourListColumn.EndDate).Text = "" And item.SubItems(LabourListColumn.AssignedName).Text = gsSugarUserName Then PunchedIn = True
 
-                If item.SubItems(4).Text <> "" And item.SubItems(5).Text <> "" Then
+                If item.SubItems(LabourListColumn.StarDate).Text <> "" And item.SubItems(LabourListColumn.EndDate).Text <> "" Then
                     Dim dFrom As DateTime
                     Dim dTo As DateTime
 
                     ' Both columns were converted to local time when loaded, so their difference
                     ' is the true duration. For example, 09:15:00 to 10:45:30 is 5430 seconds.
-                    dFrom = item.SubItems(4).Text
-                    dTo = item.SubItems(5).Text
+                    dFrom = item.SubItems(LabourListColumn.StarDate).Text
+                    dTo = item.SubItems(LabourListColumn.EndDate).Text
 
                     SecondsChunk = DateDiff(DateInterval.Second, dFrom, dTo)
                     TotalSeconds += SecondsChunk
@@ -212,7 +212,7 @@ Partial Public Class frmCase
                         If item.Selected Then
                             Dim sID As String
 
-                            sID = item.SubItems(1).Text
+                            sID = item.SubItems(CaseEntryListColum.RelationID).Text
 
                             If DeleteMyRow("`sugarcrm`.`gr_case_entries_cases_c`", "id", sID) Then
                             Else
@@ -323,7 +323,7 @@ Partial Public Class frmCase
                 txtEntries.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Bold)
 
                 txtEntries.SelectionColor = Color.Blue
-                txtEntries.AppendText(item.SubItems(2).Text & " [" & item.SubItems(3).Text & "]   ")
+                txtEntries.AppendText(item.SubItems(CaseEntryListColum.Date_e).Text & " [" & item.SubItems(CaseEntryListColum.UserName).Text & "]   ")
 
                 txtEntries.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
 
@@ -333,7 +333,7 @@ Partial Public Class frmCase
                     txtEntries.SelectionColor = Color.SaddleBrown
                 End If
 
-                txtEntries.AppendText(item.SubItems(5).Text & vbCrLf & vbCrLf)
+                txtEntries.AppendText(item.SubItems(CaseEntryListColum.Text_e).Text & vbCrLf & vbCrLf)
 
             Next
 
@@ -530,7 +530,7 @@ Partial Public Class frmCase
         Try
             For Each item As ListViewItem In lstLabour.Items
                 ' Row 4 is datetime_start  # Row 5 is datetime_end
-                If item.SubItems(4).Text <> "" And item.SubItems(5).Text = "" And item.SubItems(2).Text = gsSugarUserName Then
+                If item.SubItems(LabourListColumn.StarDate).Text <> "" And item.SubItems(LabourListColumn.EndDate).Text = "" And item.SubItems(LabourListColumn.AssignedName).Text = gsSugarUserName Then
                     Dim MyStructure As CaseLabour_struc
                     MyStructure = New CaseLabour_struc
                     MyStructure.id = item.Text
@@ -541,9 +541,9 @@ Partial Public Class frmCase
                     ' These carry the existing no-charge, reference and relation id over from
                     ' columns 7, 6 and 1, so they depend on the column order set in
                     ' LoadTheListOfLabour.
-                    MyStructure.NoCharge = item.SubItems(7).Text ' row 8 
-                    MyStructure.Reference = item.SubItems(6).Text
-                    MyStructure.RelationID = item.SubItems(1).Text
+                    MyStructure.NoCharge = item.SubItems(LabourListColumn.NoCharge).Text ' row 8 
+                    MyStructure.Reference = item.SubItems(LabourListColumn.Reference).Text
+                    MyStructure.RelationID = item.SubItems(LabourListColumn.RelationID).Text
 
                     If SaveCaseLabour(MyStructure) Then
 

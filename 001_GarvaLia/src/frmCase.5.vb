@@ -62,7 +62,7 @@ Partial Public Class frmCase
         Try
             If lstItemsUsed.SelectedItems.Count > 0 Then
                 Dim sItemUsedID As String = lstItemsUsed.SelectedItems.Item(0).Text
-                Dim sRelationID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(1).Text
+                Dim sRelationID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(ItemUsedColum.RelationID).Text
                 ' Both ids must be present, otherwise nothing happens and no prompt is shown.
                 If sItemUsedID <> "" And sRelationID <> "" Then
                     If ConfirmDeletion("") Then

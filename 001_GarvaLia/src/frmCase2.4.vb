@@ -390,10 +390,10 @@ Partial Public Class frmCase2
                 bBlackText = Not bBlackText
                 txtEntries.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Bold)
                 txtEntries.SelectionColor = Color.Blue
-                txtEntries.AppendText(item.SubItems(2).Text & " [" & item.SubItems(3).Text & "]   ")
+                txtEntries.AppendText(item.SubItems(CaseEntryListColum.Date_e).Text & " [" & item.SubItems(CaseEntryListColum.UserName).Text & "]   ")
                 txtEntries.SelectionFont = New Font("Microsoft Sans Serif", 9, FontStyle.Regular)
                 txtEntries.SelectionColor = IIf(bBlackText, Color.Black, Color.SaddleBrown)
-                txtEntries.AppendText(item.SubItems(5).Text & vbCrLf & vbCrLf)
+                txtEntries.AppendText(item.SubItems(CaseEntryListColum.Text_e).Text & vbCrLf & vbCrLf)
             Next
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "PopulateEntriesTextBox", ex.Message, Erl())
@@ -502,11 +502,11 @@ Partial Public Class frmCase2
             Dim TotalSeconds As Long = 0
 
             For Each item As ListViewItem In lstLabour.Items
-                If item.SubItems(4).Text <> "" And item.SubItems(5).Text = "" Then
-                    If item.SubItems(2).Text = gsSugarUserName Then PunchedIn = True Else OthersPunchedIn = True
+                If item.SubItems(LabourListColumn.StarDate).Text <> "" And item.SubItems(LabourListColumn.EndDate).Text = "" Then
+                    If item.SubItems(LabourListColumn.AssignedName).Text = gsSugarUserName Then PunchedIn = True Else OthersPunchedIn = True
                 End If
-                If item.SubItems(4).Text <> "" And item.SubItems(5).Text <> "" Then
-                    TotalSeconds += DateDiff(DateInterval.Second, CDate(item.SubItems(4).Text), CDate(item.SubItems(5).Text))
+                If item.SubItems(LabourListColumn.StarDate).Text <> "" And item.SubItems(LabourListColumn.EndDate).Text <> "" Then
+                    TotalSeconds += DateDiff(DateInterval.Second, CDate(item.SubItems(LabourListColumn.StarDate).Text), CDate(item.SubItems(LabourListColumn.EndDate).Text))
                 End If
             Next
 
@@ -547,14 +547,14 @@ Partial Public Class frmCase2
     Private Sub cmdLabourPunchOut_Click(sender As Object, e As EventArgs) Handles cmdLabourPunchOut.Click, cmdPunchOut.Click
         Try
             For Each item As ListViewItem In lstLabour.Items
-                If item.SubItems(4).Text <> "" And item.SubItems(5).Text = "" And item.SubItems(2).Text = gsSugarUserName Then
+                If item.SubItems(LabourListColumn.StarDate).Text <> "" And item.SubItems(LabourListColumn.EndDate).Text = "" And item.SubItems(LabourListColumn.AssignedName).Text = gsSugarUserName Then
                     Dim MyStructure As New CaseLabour_struc
                     MyStructure.id = item.Text
                     MyStructure.CaseID = lblID.Text
                     MyStructure.EndDate = Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss")
-                    MyStructure.NoCharge = item.SubItems(7).Text
-                    MyStructure.Reference = item.SubItems(6).Text
-                    MyStructure.RelationID = item.SubItems(1).Text
+                    MyStructure.NoCharge = item.SubItems(LabourListColumn.NoCharge).Text
+                    MyStructure.Reference = item.SubItems(LabourListColumn.Reference).Text
+                    MyStructure.RelationID = item.SubItems(LabourListColumn.RelationID).Text
                     SaveCaseLabour(MyStructure)
                 End If
             Next
@@ -585,7 +585,7 @@ Partial Public Class frmCase2
         Try
             If lstLabour.SelectedItems.Count > 0 Then
                 If ConfirmDeletion("") Then
-                    If DeleteMyRow("gr_case_labour_cases_c", "id", lstLabour.SelectedItems(0).SubItems(1).Text) Then
+                    If DeleteMyRow("gr_case_labour_cases_c", "id", lstLabour.SelectedItems(0).SubItems(LabourListColumn.RelationID).Text) Then
                         DeleteMyRow("gr_labour", "id", lstLabour.SelectedItems(0).Text)
                     End If
                     LoadTheListOfLabour()
@@ -635,7 +635,7 @@ Partial Public Class frmCase2
         Try
             If lstItemsUsed.SelectedItems.Count > 0 Then
                 Dim sItemUsedID As String = lstItemsUsed.SelectedItems.Item(0).Text
-                Dim sRelationID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(1).Text
+                Dim sRelationID As String = lstItemsUsed.SelectedItems.Item(0).SubItems(ItemUsedColum.RelationID).Text
                 If sItemUsedID <> "" And sRelationID <> "" Then
                     If ConfirmDeletion("") Then
                         If DeleteMyRow("gr_items_case_cases_c", "id", sRelationID) Then

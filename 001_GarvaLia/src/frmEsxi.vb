@@ -13,8 +13,7 @@ Public Class frmEsxi
         ''' <summary>
         ''' These are indexes into SubItems, in the order LoadTheListVM adds them. Index 0 is the
         ''' item Text, the VM id. RelationID = 12 must match the thirteenth value added.
-        ''' ColorTheLists uses the raw indexes 2, 3, 4, 8 and 9 for heartbeat, overall, config,
-        ''' snapshot and power.
+        ''' ColorTheLists uses the members heartbeat, overall, config, snapshot and power.
         ''' </summary>
         id = 0
         name
@@ -33,7 +32,7 @@ Public Class frmEsxi
 
     ''' <summary>
     ''' These indexes follow the order LoadTheListDataStore adds values, so RelationID = 9.
-    ''' ColorTheLists uses index 2 for health.
+    ''' ColorTheLists uses health.
     ''' </summary>
     Private Enum ListCol_DS
         id = 0
@@ -389,28 +388,28 @@ Public Class frmEsxi
                 ' ignores the BackColor set below.
                 itm.UseItemStyleForSubItems = False
                 ' Heartbeat Column
-                itm.SubItems(2).BackColor = SetColor(itm.SubItems(2).Text)
+                itm.SubItems(ListCol_VM.heartbeat).BackColor = SetColor(itm.SubItems(ListCol_VM.heartbeat).Text)
                 ' Overall Column
-                itm.SubItems(3).BackColor = SetColor(itm.SubItems(3).Text)
+                itm.SubItems(ListCol_VM.overall).BackColor = SetColor(itm.SubItems(ListCol_VM.overall).Text)
                 ' Config Status Column
-                itm.SubItems(4).BackColor = SetColor(itm.SubItems(4).Text)
+                itm.SubItems(ListCol_VM.config).BackColor = SetColor(itm.SubItems(ListCol_VM.config).Text)
                 ' snap show column
-                itm.SubItems(8).BackColor = IIf(itm.SubItems(8).Text = "NA", Color.LightGreen, Color.LightPink)
+                itm.SubItems(ListCol_VM.snapshot).BackColor = IIf(itm.SubItems(ListCol_VM.snapshot).Text = "NA", Color.LightGreen, Color.LightPink)
                 ' pwr column
-                itm.SubItems(9).BackColor = IIf(itm.SubItems(9).Text = "On", Color.LightGreen, Color.LightYellow)
+                itm.SubItems(ListCol_VM.power).BackColor = IIf(itm.SubItems(ListCol_VM.power).Text = "On", Color.LightGreen, Color.LightYellow)
             Next
 
             For Each itm As ListViewItem In lstDataStore.Items
                 itm.UseItemStyleForSubItems = False
                 ' Health Column
-                itm.SubItems(2).BackColor = SetColor(itm.SubItems(2).Text)
+                itm.SubItems(ListCol_DS.health).BackColor = SetColor(itm.SubItems(ListCol_DS.health).Text)
 
             Next
 
             For Each itm As ListViewItem In lstSensors.Items
                 itm.UseItemStyleForSubItems = False
                 ' Health Column
-                itm.SubItems(2).BackColor = SetColor(itm.SubItems(2).Text)
+                itm.SubItems(ListCol_Sensor.health).BackColor = SetColor(itm.SubItems(ListCol_Sensor.health).Text)
 
             Next
 

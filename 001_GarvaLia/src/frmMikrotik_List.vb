@@ -180,8 +180,8 @@ Public Class frmMikrotik_List
             If lstMikrotik.SelectedItems.Count > 0 Then
                 Dim lsContactID As String = lstMikrotik.SelectedItems(0).Text
                 ' Indexes 1 and 2 are ListCol.AccountID and ListCol.Account.
-                Dim lsAcountID As String = lstMikrotik.SelectedItems(0).SubItems(1).Text
-                Dim lsAcountName As String = lstMikrotik.SelectedItems(0).SubItems(2).Text
+                Dim lsAcountID As String = lstMikrotik.SelectedItems(0).SubItems(ListCol.AccountID).Text
+                Dim lsAcountName As String = lstMikrotik.SelectedItems(0).SubItems(ListCol.Account).Text
                 If frmContacts.LoadTheForm(lsContactID, lsAcountID, lsAcountName, Me) = True Then
                     LoadTheList()
                 End If

@@ -180,7 +180,7 @@ Public Class frmPhoneSystems
 
         Try
             If Me.lstPhoneSystems.SelectedItems.Count > 0 Then
-                Dim sCheckString As String = Me.lstPhoneSystems.SelectedItems(0).SubItems(4).Text
+                Dim sCheckString As String = Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.Account).Text
                 'Do we have this form already open?
                 Dim bFound As Boolean = False
                 ' Here the title match uses the account text alone.
@@ -200,7 +200,7 @@ Public Class frmPhoneSystems
 
                 ' This uses the same subitem indexes as lstPhoneSystems_DoubleClick, so both must
                 ' change together with ListCol.
-                bRetVal = baseform.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(0).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(4).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(6).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(3).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(1).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(2).Text, Me)
+                bRetVal = baseform.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.ID).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.Account).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.Model).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.url).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.user_name).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.user_password).Text, Me)
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, sPROCEDURE, ex.Message, Erl)
@@ -216,7 +216,7 @@ Public Class frmPhoneSystems
 
                 Dim bRetVal As Boolean
                 ' The list is reloaded only when the editor returns True.
-                bRetVal = frmPhoneSystemEditor.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(0).Text, Me)
+                bRetVal = frmPhoneSystemEditor.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.ID).Text, Me)
                 If bRetVal = True Then
                     LoadTheList()
                 End If
@@ -280,7 +280,7 @@ Public Class frmPhoneSystems
             If Me.lstPhoneSystems.SelectedItems.Count > 0 Then
                 ' An open form whose title is "Account, Friendly Name" is brought to the front
                 ' instead of opening a second copy.
-                Dim sCheckString As String = Me.lstPhoneSystems.SelectedItems(0).SubItems(4).Text & ", " & Me.lstPhoneSystems.SelectedItems(0).SubItems(5).Text
+                Dim sCheckString As String = Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.Account).Text & ", " & Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.FriendlyName).Text
                 'Do we have this form already open?
                 Dim bFound As Boolean = False
                 For Each openForms As Form In My.Application.OpenForms()
@@ -299,7 +299,7 @@ Public Class frmPhoneSystems
 
                 ' Index 0 is the id, 4 the account, 6 the model, 3 the url, 1 the user_name and 2
                 ' the user_password.
-                bRetVal = baseform.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(0).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(4).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(6).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(3).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(1).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(2).Text, Me)
+                bRetVal = baseform.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.ID).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.Account).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.Model).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.url).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.user_name).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.user_password).Text, Me)
             End If
         Catch ex As Exception
             WriteToErrorLog(msModuleName, sPROCEDURE, ex.Message, Erl)
@@ -341,7 +341,7 @@ Public Class frmPhoneSystems
             Dim bRetVal As Boolean
 
             ' The list is reloaded only when the read returns True.
-            bRetVal = baseform.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(0).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(4).Text, Me)
+            bRetVal = baseform.LoadTheForm(Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.ID).Text, Me.lstPhoneSystems.SelectedItems(0).SubItems(ListCol.Account).Text, Me)
             If bRetVal = True Then
                 LoadTheList()
             End If

@@ -78,13 +78,13 @@ Public Class frmPickItemUsed
             Me.ShowDialog(CallingForm)
             If mbOK = True Then
                 With MyStructure
-                    .id = ListView1.SelectedItems(0).SubItems(0).Text
-                    .Model = ListView1.SelectedItems(0).SubItems(3).Text
-                    .sDescription = ListView1.SelectedItems(0).SubItems(7).Text
-                    .sMake = ListView1.SelectedItems(0).SubItems(2).Text
-                    .sSerial1 = ListView1.SelectedItems(0).SubItems(5).Text
-                    .sSerial2 = ListView1.SelectedItems(0).SubItems(6).Text
-                    .sType = ListView1.SelectedItems(0).SubItems(4).Text
+                    .id = ListView1.SelectedItems(0).SubItems(listColumn_e.ID_e).Text
+                    .Model = ListView1.SelectedItems(0).SubItems(listColumn_e.Model_e).Text
+                    .sDescription = ListView1.SelectedItems(0).SubItems(listColumn_e.Description_e).Text
+                    .sMake = ListView1.SelectedItems(0).SubItems(listColumn_e.Make_e).Text
+                    .sSerial1 = ListView1.SelectedItems(0).SubItems(listColumn_e.Serial1_e).Text
+                    .sSerial2 = ListView1.SelectedItems(0).SubItems(listColumn_e.Serial2_e).Text
+                    .sType = ListView1.SelectedItems(0).SubItems(listColumn_e.Type_e).Text
                 End With
                 LoadTheForm = True
             End If

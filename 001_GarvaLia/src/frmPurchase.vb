@@ -484,7 +484,7 @@ Public Class frmPurchase
 
                 ' Index 3 is DocumentRevisionID, the key DownloadMyImage uses. The file it writes
                 ' to goScanImageFile is then opened with its default program.
-                Dim sDocumentRevisionID As String = lstDocuments.SelectedItems(0).SubItems(3).Text
+                Dim sDocumentRevisionID As String = lstDocuments.SelectedItems(0).SubItems(DocumentListColumn.DocumentRevisionID).Text
 
                 If DownloadMyImage(sDocumentRevisionID) Then
                     Process.Start(goScanImageFile)
@@ -572,7 +572,7 @@ Public Class frmPurchase
             For Each olistitem In Me.lstDocuments.Items
 
                 ' The comparison ignores case. Index 6 is the FileName column.
-                If sFileName.ToUpper = olistitem.SubItems(6).Text.ToUpper Then
+                If sFileName.ToUpper = olistitem.SubItems(DocumentListColumn.FileName).Text.ToUpper Then
 
                     bReturn = True
                     Exit For
@@ -594,7 +594,7 @@ Public Class frmPurchase
 
                 ' Index 3 is DocumentRevisionID. Because the list is filled in ascending date
                 ' order, the last item is the most recent document.
-                Dim sDocumentRevisionID As String = lstDocuments.Items(lstDocuments.Items.Count - 1).SubItems(3).Text
+                Dim sDocumentRevisionID As String = lstDocuments.Items(lstDocuments.Items.Count - 1).SubItems(DocumentListColumn.DocumentRevisionID).Text
 
                 If DownloadMyImage(sDocumentRevisionID) Then
                     Process.Start(goScanImageFile)
@@ -612,8 +612,8 @@ Public Class frmPurchase
             If lstItems.SelectedItems.Count > 0 Then
 
                 ' SubItems 0 and 1 are the hidden id and Rel_ID columns, which have width 0.
-                Dim sItemID As String = lstItems.SelectedItems(0).SubItems(0).Text
-                Dim sItemPurchaseID As String = lstItems.SelectedItems(0).SubItems(1).Text
+                Dim sItemID As String = lstItems.SelectedItems(0).SubItems(ItemUsedColum.ID).Text
+                Dim sItemPurchaseID As String = lstItems.SelectedItems(0).SubItems(ItemUsedColum.RelationID).Text
 
                 If sItemID <> "" Then
                     If sItemPurchaseID <> "" Then

@@ -195,7 +195,7 @@ Public Class frmStations
                 ' Column order comes from the designer. Text (column 0) is the station ID,
                 ' SubItems(1) the account name, SubItems(2) the station name and SubItems(3) the
                 ' AnyDesk ID. Reordering the columns breaks every index used in this form.
-                sName = ListView1.SelectedItems(0).SubItems(2).Text
+                sName = ListView1.SelectedItems(0).SubItems(Stations_List_Column.Station_Name).Text
                 If ConfirmDeletion("This will delete any associated account for " & sName & "." & vbCrLf & "Are you sure?") Then
                     sID = ListView1.SelectedItems(0).Text
 
@@ -312,7 +312,7 @@ Public Class frmStations
             sID = ""
             sName = ""
             If ListView1.SelectedItems.Count > 0 Then
-                sName = ListView1.SelectedItems(0).SubItems(2).Text
+                sName = ListView1.SelectedItems(0).SubItems(Stations_List_Column.Station_Name).Text
                 If ConfirmDeletion("This will delete any associated account for " & sName & "." & vbCrLf & "And re Row itself." & vbCrLf & "Are you sure?") Then
                     sID = ListView1.SelectedItems(0).Text
 
@@ -340,7 +340,7 @@ Public Class frmStations
         Dim sBatFile As String
 
         If ListView1.SelectedItems.Count > 0 Then
-            sAnyDeskID = ListView1.SelectedItems(0).SubItems(3).Text
+            sAnyDeskID = ListView1.SelectedItems(0).SubItems(Stations_List_Column.AnyDesk_ID).Text
             ' Everything except letters, digits, @ . _ and - is stripped, because the ID is
             ' written into a batch command line.
             sAnyDeskID = System.Text.RegularExpressions.Regex.Replace(sAnyDeskID, "[^A-Za-z0-9@._-]", "")
@@ -387,7 +387,7 @@ Public Class frmStations
             If ListView1.SelectedItems.Count > 0 Then
                 ' The account is found by name, not by ID. An empty result means no match, and
                 ' nothing opens.
-                sAccountID = GetAccountIDFromName(ListView1.SelectedItems(0).SubItems(1).Text)
+                sAccountID = GetAccountIDFromName(ListView1.SelectedItems(0).SubItems(Stations_List_Column.AccountName).Text)
                 If sAccountID <> "" Then
                     frmAccount.Show()
                     frmAccount.LoadTheForm(sAccountID)
@@ -409,7 +409,7 @@ Public Class frmStations
         Try
             If ListView1.SelectedItems.Count > 0 Then
 
-                sAccountID = GetAccountIDFromName(ListView1.SelectedItems(0).SubItems(1).Text)
+                sAccountID = GetAccountIDFromName(ListView1.SelectedItems(0).SubItems(Stations_List_Column.AccountName).Text)
                 If sAccountID <> "" Then
                     ' When SugarRemote is already running, the account is sent to it over UDP
                     ' instead of starting a second copy.
@@ -492,19 +492,19 @@ Public Class frmStations
         ' ILO_Result, 17 WinVer. The green button marks the widened state.
         If mbSowAllColumns Then
             mbSowAllColumns = False
-            ListView1.Columns(3).Width = 92
-            ListView1.Columns(4).Width = 159
-            ListView1.Columns(10).Width = 64
-            ListView1.Columns(16).Width = 243
-            ListView1.Columns(17).Width = 427
+            ListView1.Columns(Stations_List_Column.AnyDesk_ID).Width = 92
+            ListView1.Columns(Stations_List_Column.Up_Since).Width = 159
+            ListView1.Columns(Stations_List_Column.Mikrotik).Width = 64
+            ListView1.Columns(Stations_List_Column.Ilo_Result).Width = 243
+            ListView1.Columns(Stations_List_Column.WinVer).Width = 427
             cmdShowColumns.BackColor = Color.LightGreen
         Else
             mbSowAllColumns = True
-            ListView1.Columns(3).Width = 0
-            ListView1.Columns(4).Width = 0
-            ListView1.Columns(10).Width = 0
-            ListView1.Columns(16).Width = 0
-            ListView1.Columns(17).Width = 0
+            ListView1.Columns(Stations_List_Column.AnyDesk_ID).Width = 0
+            ListView1.Columns(Stations_List_Column.Up_Since).Width = 0
+            ListView1.Columns(Stations_List_Column.Mikrotik).Width = 0
+            ListView1.Columns(Stations_List_Column.Ilo_Result).Width = 0
+            ListView1.Columns(Stations_List_Column.WinVer).Width = 0
             cmdShowColumns.BackColor = SystemColors.Control
         End If
 

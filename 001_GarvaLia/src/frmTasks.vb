@@ -167,28 +167,28 @@ Public Class frmTasks
             For Each lvi As ListViewItem In ListView1.Items
 
                 'color the Task Due Date
-                If lvi.SubItems.Item(7).Text = "" Then
-                    lvi.SubItems.Item(7).BackColor = SystemColors.Window
+                If lvi.SubItems.Item(TaskListColumn.Due_Date_e).Text = "" Then
+                    lvi.SubItems.Item(TaskListColumn.Due_Date_e).BackColor = SystemColors.Window
                 Else
-                    If IsDate(lvi.SubItems.Item(7).Text) Then
-                        Dim d As Date = CDate((lvi.SubItems.Item(7).Text))
+                    If IsDate(lvi.SubItems.Item(TaskListColumn.Due_Date_e).Text) Then
+                        Dim d As Date = CDate((lvi.SubItems.Item(TaskListColumn.Due_Date_e).Text))
                         If d < Now() Then
-                            lvi.SubItems.Item(7).BackColor = Color.LightPink
+                            lvi.SubItems.Item(TaskListColumn.Due_Date_e).BackColor = Color.LightPink
                         Else
-                            lvi.SubItems.Item(7).BackColor = SystemColors.Window
+                            lvi.SubItems.Item(TaskListColumn.Due_Date_e).BackColor = SystemColors.Window
                         End If
                     Else
-                        lvi.SubItems.Item(7).BackColor = SystemColors.Window
+                        lvi.SubItems.Item(TaskListColumn.Due_Date_e).BackColor = SystemColors.Window
                     End If
                 End If
 
                 'color the priority
-                If lvi.SubItems.Item(2).Text = "High" Then
-                    lvi.SubItems.Item(2).BackColor = Color.LightPink
-                ElseIf lvi.SubItems.Item(2).Text = "Medium" Then
-                    lvi.SubItems.Item(2).BackColor = Color.Yellow
-                ElseIf lvi.SubItems.Item(2).Text = "Low" Then
-                    lvi.SubItems.Item(2).BackColor = Color.LightGreen
+                If lvi.SubItems.Item(TaskListColumn.Priority_e).Text = "High" Then
+                    lvi.SubItems.Item(TaskListColumn.Priority_e).BackColor = Color.LightPink
+                ElseIf lvi.SubItems.Item(TaskListColumn.Priority_e).Text = "Medium" Then
+                    lvi.SubItems.Item(TaskListColumn.Priority_e).BackColor = Color.Yellow
+                ElseIf lvi.SubItems.Item(TaskListColumn.Priority_e).Text = "Low" Then
+                    lvi.SubItems.Item(TaskListColumn.Priority_e).BackColor = Color.LightGreen
                 End If
 
             Next

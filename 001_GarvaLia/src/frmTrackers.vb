@@ -298,7 +298,7 @@ Public Class frmTrackers
 
             ListView1.Focus()
 
-            SelectItemInListViewByID(ListView1, s_ID, 0)
+            SelectItemInListViewByID(ListView1, s_ID, ListCol.id)
 
         End If
 

@@ -132,7 +132,7 @@ Public Class frmTrackers2
             LoadTheList()
             ListView1.Focus()
             ' Selects the row whose column 0 equals sID.
-            modControls.SelectItemInListViewByID(ListView1, sID, 0)
+            modControls.SelectItemInListViewByID(ListView1, sID, ListCol.id)
         End If
     End Sub
 

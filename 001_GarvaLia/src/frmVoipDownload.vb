@@ -334,14 +334,14 @@ Public Class frmVoipDownload
     Private Sub AddToExistingRow(DID As String, Reference_c As String, Protocol As String)
         Try
             For Each lstItem As ListViewItem In lstSubAccount.Items
-                If lstItem.SubItems(0).Text = DID Then
+                If lstItem.SubItems(ListAccountCol_e.DID_Number).Text = DID Then
                     If Reference_c = "none" Or Reference_c = "Main Account" Then
                         Reference_c = "140919"
                     Else
                         If Reference_c.Contains("140919_") Then Reference_c = Reference_c.Replace("140919_", "")
                     End If
-                    lstItem.SubItems(1).Text = Reference_c
-                    lstItem.SubItems(3).Text = Protocol
+                    lstItem.SubItems(ListAccountCol_e.Reference).Text = Reference_c
+                    lstItem.SubItems(ListAccountCol_e.Protocol).Text = Protocol
                 End If
             Next
         Catch ex As Exception
@@ -355,7 +355,7 @@ Public Class frmVoipDownload
             TabControlMain.SelectedTab = TabControlMain.TabPages.Item(1)
             Call FetchDIDInfo()
             ' Sorts by DID number once all pages of both tables are in.
-            Call SortMyListViewByColumn(lstSubAccount, 0, True)
+            Call SortMyListViewByColumn(lstSubAccount, ListAccountCol_e.DID_Number, True)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "cmdFetchSubAccount_Click", ex.Message, Erl)
         End Try
@@ -375,7 +375,7 @@ Public Class frmVoipDownload
                     ' typVoIP is reset for each row so nothing carries over from the previous one.
                     ' Only Name and Provider are set before Get_Voip_Account is called.
                     Dim typVoIP As Voip_Account_struc = Nothing
-                    typVoIP.Name = Row.SubItems.Item(0).Text
+                    typVoIP.Name = Row.SubItems.Item(ListAccountCol_e.DID_Number).Text
                     typVoIP.Provider = iProvider
                     Call SetStatus("Updating " & typVoIP.Name & "...", Drawing.Color.Yellow)
                     If Get_Voip_Account(typVoIP, True) Then
@@ -412,21 +412,21 @@ Public Class frmVoipDownload
     Private Function ListItemToStructure(ByRef li As ListViewItem, ByRef MyStructure As Voip_Account_struc) As Boolean
         Dim bReturn As Boolean = False
         Try
-            MyStructure.Name = li.SubItems.Item(0).Text
-            MyStructure.Reference = li.SubItems.Item(1).Text
-            MyStructure.Billing_Type = li.SubItems.Item(2).Text
-            MyStructure.Protocol = li.SubItems.Item(3).Text
-            MyStructure.Monthly_Fee = li.SubItems.Item(4).Text
-            MyStructure.Rate = li.SubItems.Item(5).Text
-            If li.SubItems.Item(6).Text = "" Then
+            MyStructure.Name = li.SubItems.Item(ListAccountCol_e.DID_Number).Text
+            MyStructure.Reference = li.SubItems.Item(ListAccountCol_e.Reference).Text
+            MyStructure.Billing_Type = li.SubItems.Item(ListAccountCol_e.BillingType).Text
+            MyStructure.Protocol = li.SubItems.Item(ListAccountCol_e.Protocol).Text
+            MyStructure.Monthly_Fee = li.SubItems.Item(ListAccountCol_e.MonthlyFee).Text
+            MyStructure.Rate = li.SubItems.Item(ListAccountCol_e.Rate_e).Text
+            If li.SubItems.Item(ListAccountCol_e.NextBillingDate).Text = "" Then
                 MyStructure.Next_Billing = Nothing
             Else
-                MyStructure.Next_Billing = li.SubItems.Item(6).Text
+                MyStructure.Next_Billing = li.SubItems.Item(ListAccountCol_e.NextBillingDate).Text
             End If
-            If li.SubItems.Item(7).Text = "" Then
+            If li.SubItems.Item(ListAccountCol_e.PurchaseDate).Text = "" Then
                 MyStructure.Purchase_Date = Nothing
             Else
-                MyStructure.Purchase_Date = li.SubItems.Item(7).Text
+                MyStructure.Purchase_Date = li.SubItems.Item(ListAccountCol_e.PurchaseDate).Text
             End If
 
             bReturn = True

@@ -262,7 +262,7 @@ Partial Module modDataInOut
                 For i As Integer = 0 To MyList.Columns.Count - 1
                     ' The router column gets a light yellow instead of pink.
                     ' CountErrorsAndWarnings skips it, so router faults never add to either count.
-                    If i = 10 Then
+                    If i = Stations_List_Column.Mikrotik Then
                         If MyItem.SubItems(i).Text.ToUpper.Contains("ERROR") Or MyItem.SubItems(i).Text.ToUpper.Contains("OVERDUE") Then
                             MyItem.SubItems(i).BackColor = Color.LightYellow
                         End If
@@ -277,36 +277,36 @@ Partial Module modDataInOut
                 Dim LastCheckAsDate As DateTime
                 ' ReturnDateInString leaves column 5 blank when the value can't be read. Such a
                 ' row gets no check-in colour.
-                If MyItem.SubItems.Item(5).Text = "" Then
+                If MyItem.SubItems.Item(Stations_List_Column.Last_Check_In).Text = "" Then
                     MyItem.SubItems.Add("")
                 Else
-                    LastCheck = MyItem.SubItems.Item(5).Text
+                    LastCheck = MyItem.SubItems.Item(Stations_List_Column.Last_Check_In).Text
                     LastCheckAsDate = CDate(Format(LastCheck, "yyyy-MM-dd HH:mm:ss"))
-                    Dim AlwaysOn As Boolean = MyItem.SubItems(13).Text = "Yes"
+                    Dim AlwaysOn As Boolean = MyItem.SubItems(Stations_List_Column.AlwaysOn).Text = "Yes"
                     MyItem.SubItems.Add(LastCheck)
                     ' A station that misses its hourly check-in is counted as an error only when it is
                     ' always on. Otherwise it gets LemonChiffon, which is not counted.
                     If DateDiff(DateInterval.Minute, LastCheckAsDate, Now) > 60 Then
                         If AlwaysOn Then
-                            MyItem.SubItems(5).BackColor = Color.LightPink
+                            MyItem.SubItems(Stations_List_Column.Last_Check_In).BackColor = Color.LightPink
                         Else
-                            MyItem.SubItems(5).BackColor = Color.LemonChiffon
+                            MyItem.SubItems(Stations_List_Column.Last_Check_In).BackColor = Color.LemonChiffon
                         End If
                     End If
                 End If
                 ' Column 12 is either "NoRead" or the raw ilo_last_read text. Column 9's Error/Ok
                 ' from ReturnErrorsOrOk is overwritten here from columns 12 and 16.
-                Dim MyIloLastRead As String = MyItem.SubItems(12).Text
-                Dim MyIloResult As String = MyItem.SubItems(16).Text.ToUpper
+                Dim MyIloLastRead As String = MyItem.SubItems(Stations_List_Column.Ilo_LastCheck).Text
+                Dim MyIloResult As String = MyItem.SubItems(Stations_List_Column.Ilo_Result).Text.ToUpper
                 If MyIloLastRead <> "N/A" Then
                     If MyIloLastRead.Contains("NoRead") Then
-                        MyItem.SubItems(9).Text = ""
+                        MyItem.SubItems(Stations_List_Column.ILO).Text = ""
                     Else
                         ' This yellow can still be replaced by the Overdue or Error pink set
                         ' below.
                         If MyIloLastRead.Contains("Failed") Then
-                            MyItem.SubItems(9).Text = "Failed"
-                            MyItem.SubItems(9).BackColor = Color.Yellow
+                            MyItem.SubItems(Stations_List_Column.ILO).Text = "Failed"
+                            MyItem.SubItems(Stations_List_Column.ILO).BackColor = Color.Yellow
                         End If
                         ' The text before the first comma, or the whole text when there is no
                         ' comma, is read as a date. Text that is not a date is not counted as
@@ -314,37 +314,37 @@ Partial Module modDataInOut
                         If InStr(MyIloLastRead, ",") > 0 Then MyIloLastRead = MyIloLastRead.Substring(0, InStr(MyIloLastRead, ",") - 1)
                         Dim LastRead As Date = If(IsDate(MyIloLastRead), CDate(Format(CDate(MyIloLastRead), "yyyy-MM-dd HH:mm:ss")), Now)
                         If DateDiff(DateInterval.Hour, LastRead, Now) > 24 Then
-                            MyItem.SubItems(9).Text = "Overdue"
-                            MyItem.SubItems(9).BackColor = Color.LightPink
+                            MyItem.SubItems(Stations_List_Column.ILO).Text = "Overdue"
+                            MyItem.SubItems(Stations_List_Column.ILO).BackColor = Color.LightPink
                         Else
                             If MyIloResult.Contains("FAULT") Or MyIloResult.Contains("DEGRADED") Or MyIloResult.Contains("DOWN") Or MyIloResult.Contains("FAILED") Then
-                                MyItem.SubItems(9).Text = "Error"
-                                MyItem.SubItems(9).BackColor = Color.LightPink
+                                MyItem.SubItems(Stations_List_Column.ILO).Text = "Error"
+                                MyItem.SubItems(Stations_List_Column.ILO).BackColor = Color.LightPink
                             End If
                         End If
                     End If
                 Else
-                    MyItem.SubItems(9).Text = ""
+                    MyItem.SubItems(Stations_List_Column.ILO).Text = ""
                 End If
                 ' Only the previous row is compared, so a repeated station is flagged only when
                 ' its copies are adjacent. The LEFT JOIN on link rows yields one row per link, and
                 ' the ORDER BY decides adjacency.
-                If MyItemBefore.SubItems(0).Text = MyItem.SubItems(0).Text Then
-                    If MyItemBefore.SubItems(1).Text = MyItem.SubItems(1).Text Then
+                If MyItemBefore.SubItems(Stations_List_Column.ID).Text = MyItem.SubItems(Stations_List_Column.ID).Text Then
+                    If MyItemBefore.SubItems(Stations_List_Column.AccountName).Text = MyItem.SubItems(Stations_List_Column.AccountName).Text Then
                         MyItem.UseItemStyleForSubItems = True
                         MyItem.BackColor = Color.Pink
                     End If
                 End If
-                Dim MySFCresult As String = MyItem.SubItems(19).Text
+                Dim MySFCresult As String = MyItem.SubItems(Stations_List_Column.Sfc).Text
                 Select Case MySFCresult
                     Case "OK"
-                        MyItem.SubItems(19).BackColor = Color.LightGreen
+                        MyItem.SubItems(Stations_List_Column.Sfc).BackColor = Color.LightGreen
                     Case "Ok"
-                        MyItem.SubItems(19).BackColor = Color.Yellow
+                        MyItem.SubItems(Stations_List_Column.Sfc).BackColor = Color.Yellow
                     Case "Err"
-                        MyItem.SubItems(19).BackColor = Color.LightPink
+                        MyItem.SubItems(Stations_List_Column.Sfc).BackColor = Color.LightPink
                     Case Else
-                        MyItem.SubItems(19).BackColor = SystemColors.Window
+                        MyItem.SubItems(Stations_List_Column.Sfc).BackColor = SystemColors.Window
                 End Select
                 MyItemBefore = DirectCast(MyItem.Clone, ListViewItem)
             Next
@@ -364,7 +364,7 @@ Partial Module modDataInOut
             For Each MyItem As ListViewItem In MyList.Items
                 Dim iMax As Integer = MyList.Columns.Count
                 For i As Integer = 0 To iMax Step 1
-                    If i = 10 Then
+                    If i = Stations_List_Column.Mikrotik Then
                         Continue For
                     End If
                     If MyItem.SubItems(i).BackColor = Color.LightPink Then

@@ -193,16 +193,16 @@ Partial Module modDataInOut
             myStruc.RelationID = ""
             myStruc.MainID = ID
             myStruc.assigned_user_id = gsSugarUserID
-            myStruc.HardwareType = MyList.SelectedItems(0).SubItems(2).Text
-            myStruc.Name = MyList.SelectedItems(0).SubItems(4).Text
-            myStruc.Description = MyList.SelectedItems(0).SubItems(5).Text
-            myStruc.Make = MyList.SelectedItems(0).SubItems(3).Text
-            myStruc.Quantity = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(8).Text, "")
+            myStruc.HardwareType = MyList.SelectedItems(0).SubItems(ItemUsedColum.type_e).Text
+            myStruc.Name = MyList.SelectedItems(0).SubItems(ItemUsedColum.Model).Text
+            myStruc.Description = MyList.SelectedItems(0).SubItems(ItemUsedColum.Description).Text
+            myStruc.Make = MyList.SelectedItems(0).SubItems(ItemUsedColum.Make).Text
+            myStruc.Quantity = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(ItemUsedColum.Quantity).Text, "")
             myStruc.SerialNumber1 = "Enter a Number"
             myStruc.SerialNumber2 = ""
-            myStruc.Cost = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(9).Text, "")
-            myStruc.Price = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(10).Text, "")
-            myStruc.Notes = MyList.SelectedItems(0).SubItems(11).Text
+            myStruc.Cost = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(ItemUsedColum.Cost).Text, "")
+            myStruc.Price = MakeZeroIfNull(MyList.SelectedItems(0).SubItems(ItemUsedColum.Price).Text, "")
+            myStruc.Notes = MyList.SelectedItems(0).SubItems(ItemUsedColum.Note_e).Text
 
             If SaveItemUsed(myStruc, ForWhatModule) Then DuplicateItemUsed = True
         Catch ex As Exception
