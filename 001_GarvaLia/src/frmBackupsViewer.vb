@@ -109,7 +109,6 @@ Public Class frmBackupsViewer
                 lblObserving.Text = ""
             End If
 
-            LoadTheRecord = (rsData.Rows.Count > 0)
             ' Loading txtLog above fires txtLog_TextChanged, which shows Save, so Save is hidden
             ' only after all fields are filled. Moving this line earlier would leave Save visible
             ' on every load.

@@ -150,8 +150,6 @@ Public Class frmEsxi
                 Next
                 LoadTheServer = True
             End If
-
-            LoadTheServer = (DT.Rows.Count > 0)
         Catch ex As Exception
             WriteToErrorLog(msModuleName, "LoadTheServer", ex.Message, Erl())
         Finally

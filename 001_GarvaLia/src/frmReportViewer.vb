@@ -117,10 +117,7 @@ Public Class frmReportViewer
 
         Dim vbRtn As Boolean = False
 
-        If mcrReportDocument IsNot Nothing Then
-            mcrReportDocument.Close()
-            mcrReportDocument.Dispose()
-        End If
+        CloseReportDocument()
         mcrReportDocument = New ReportDocument
 
         ' Tell the Cyrstal Report Viewer the report to display
@@ -174,6 +171,12 @@ Public Class frmReportViewer
 
         Return vbRtn
     End Function
+    Private Sub CloseReportDocument()
+        If mcrReportDocument IsNot Nothing Then
+            mcrReportDocument.Close()
+            mcrReportDocument.Dispose()
+        End If
+    End Sub
     Private Function LoadMyReport() As Boolean
         Dim vbRtn As Boolean = False
         Dim CRTables As CrystalDecisions.CrystalReports.Engine.Tables
@@ -216,10 +219,7 @@ Public Class frmReportViewer
     Private Sub frmReportViewer_FormClosing(ByVal sender As Object, _
         ByVal e As FormClosingEventArgs) Handles Me.FormClosing
 
-        If mcrReportDocument IsNot Nothing Then
-            mcrReportDocument.Close()
-            mcrReportDocument.Dispose()
-        End If
+        CloseReportDocument()
         Me.Dispose()
 
     End Sub
