@@ -13,7 +13,7 @@ if [ ! -f $ini ]; then
 gsWebService=127.0.0.1:${GARVALIA_PORT:-8443}
 gbWebServiceOverWriteSecurity=True
 gbCertificateAcceptAny=True
-goSecurityProtocolType=48
+goSecurityProtocolType=3072
 gsUserName=admin
 gsSugarURL=https://127.0.0.1:${GARVALIA_PORT:-8443}/sugarcrm/soap.php
 gsSugarPassword=nkJCN7x3oYOOdEh7Y2vauw==

@@ -34,7 +34,7 @@ Public Class frmContactOpen
 
             sSQL = ""
             sSQL &= " SELECT `contacts`.`id`, `contacts`.`title`, `contacts`.`first_name`, `contacts`.`last_name`, `contacts_cstm`.`phone_extention_c` "
-            sSQL &= "        , `contacts`.`phone_mobile`, `contacts_cstm`.`contact_ip_address_c` as email, `accounts`.`name` AS `AccountName`, `accounts`.`id` AS `AccountID` "
+            sSQL &= "        , `contacts`.`phone_mobile`, (SELECT `email_addresses`.`email_address` FROM `sugarcrm`.`email_addr_bean_rel` LEFT JOIN `sugarcrm`.`email_addresses` ON (`email_addr_bean_rel`.`email_address_id` = `email_addresses`.`id`) WHERE (`email_addr_bean_rel`.`bean_id` = `contacts`.`id` AND `email_addr_bean_rel`.`primary_address` = 1)) as email, `accounts`.`name` AS `AccountName`, `accounts`.`id` AS `AccountID` "
             sSQL &= "  FROM `sugarcrm`.`contacts`  "
             sSQL &= "  INNER JOIN `sugarcrm`.`contacts_cstm` ON (`contacts`.`id` = `contacts_cstm`.`id_c`)  "
             sSQL &= "  LEFT JOIN `sugarcrm`.`accounts_contacts` ON (`contacts`.`id` = `accounts_contacts`.`contact_id`)  "

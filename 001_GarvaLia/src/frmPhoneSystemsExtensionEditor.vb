@@ -156,6 +156,7 @@ Public Class frmPhoneSystemsExtensionEditor
             If ValidateControls() Then
                 Dim tExt As Extension_Struc
                 tExt = New Extension_Struc
+                tExt.id = lblExtensionID.Text
                 tExt.ExtentionNumber = txtExtensionNumber.Text
                 ' "Ann" and "Lee" give "Ann Lee". With the first name empty the result is "Lee",
                 ' and with the last name empty it is "Ann".

@@ -247,7 +247,7 @@ Partial Class frmSettings
         '
         Me.cboProtocol.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboProtocol.FormattingEnabled = True
-        Me.cboProtocol.Items.AddRange(New Object() {"SSL", "TLS"})
+        Me.cboProtocol.Items.AddRange(New Object() {"TLS 1.2", "TLS 1.3"})
         Me.cboProtocol.Location = New System.Drawing.Point(180, 57)
         Me.cboProtocol.Name = "cboProtocol"
         Me.cboProtocol.Size = New System.Drawing.Size(122, 21)

@@ -40,9 +40,9 @@ Public Class frmSettings
         gbWebServiceOverWriteSecurity = chkForceProtocols.Checked
         gsWebService = txtWebService.Text
         If cboProtocol.SelectedIndex = 0 Then
-            goSecurityProtocolType = Net.SecurityProtocolType.Ssl3
+            goSecurityProtocolType = Net.SecurityProtocolType.Tls12
         Else
-            goSecurityProtocolType = Net.SecurityProtocolType.Tls
+            goSecurityProtocolType = Net.SecurityProtocolType.Tls13
         End If
 
         gbWebServiceSecure = chkSecureConnection.Checked
@@ -99,7 +99,7 @@ Public Class frmSettings
             txtWebService.Text = gsWebService
             chkSecureConnection.Checked = gbWebServiceSecure
             chkCertificate.Checked = gbCertificateAcceptAny
-            If goSecurityProtocolType = Net.SecurityProtocolType.Ssl3 Then
+            If goSecurityProtocolType = Net.SecurityProtocolType.Tls12 Then
                 cboProtocol.SelectedIndex = 0
             Else
                 cboProtocol.SelectedIndex = 1

@@ -5,7 +5,7 @@ Partial Module modDataInOut
         Dim rvalue As Boolean = False
         Try
             ' A contact counts as new when its ID is blank after trimming. That one flag also
-            ' decides whether the custom row and the account link are inserted or updated.
+            ' decides whether the custom row is inserted or updated.
             Dim bDoInsert As Boolean = (MyModule.ID.Trim = "")
             ' An ID is generated on every call, but it is only used when inserting.
             Dim sGeneratedContactID As String = GenerateSugarID()
@@ -51,14 +51,14 @@ Partial Module modDataInOut
                 If ContactEmailToSugar(MyModule, (MyModule.AltSugarEmailID = ""), True) = True Then
                 End If
             End If
-            If ContactToSugarCustom(MyModule, bDoInsert) = True Then
+            If rvalue AndAlso ContactToSugarCustom(MyModule, bDoInsert) = True Then
 
-                ' Whether the account link is inserted depends on whether the contact was
-                ' inserted, not on whether SugarContactAccountRelationID is empty. On insert, the
-                ' new link ID is written back through the ByRef argument.
+                ' The account link is inserted when SugarContactAccountRelationID is empty, as
+                ' SaveCase does for its link. On insert, the new link ID is written back through
+                ' the ByRef argument.
                 If InsertOrUpdateSugarRelation("accounts_contacts", "contact_id",
                                                MyModule.ID, "account_id", MyModule.AccountID,
-                                               MyModule.SugarContactAccountRelationID, bDoInsert) Then
+                                               MyModule.SugarContactAccountRelationID, (MyModule.SugarContactAccountRelationID = "")) Then
 
                     rvalue = True
                 End If
@@ -528,7 +528,7 @@ Partial Module modDataInOut
             SugarValueCollection.Add("modified_user_id", gsSugarUserID)
             SugarValueCollection.Add("date_modified", Format(Date.UtcNow, "yyyy-MM-dd HH:mm:ss"))
             SugarValueCollection.Add("assigned_user_id", MyStructure.assigned_user_id)
-            SugarValueCollection.Add("id", MyStructure.id)
+            SugarValueCollection.Set("id", MyStructure.id)
             SugarValueCollection.Add("name", MyStructure.name)
             SugarValueCollection.Add("Status", MyStructure.Status)
             SugarValueCollection.Add("Priority", MyStructure.Priority)

@@ -284,10 +284,13 @@ ExitMe:
             WriteExtensionToDB = False
 
             Dim sPhExID As String = ""
-            ' With no MAC, or with WriteFromID set, the extension is matched by number within this
+            ' With WriteFromID set, an extension that has an ID is written to that record. Else,
+            ' with no MAC or with WriteFromID set, the extension is matched by number within this
             ' phone system through the link table. Otherwise it is matched by MAC, in bare or
             ' colon form, across all systems.
-            If Mac = "" Or WriteFromID = True Then
+            If WriteFromID AndAlso MyExtension.id <> "" Then
+                sPhExID = MyExtension.id
+            ElseIf Mac = "" Or WriteFromID = True Then
                 sPhExID = GetSomething("SELECT `gr_phone_extensions`.`id` FROM `sugarcrm`.`gr_phone_extensions` INNER JOIN `sugarcrm`.`gr_phone_system_gr_phone_extensions_c` ON (`gr_phone_extensions`.`id` = `gr_phone_system_gr_phone_extensions_c`.`gr_phone_system_gr_phone_extensionsgr_phone_extensions_idb`) WHERE (`gr_phone_extensions`.`name` = '" & EscapeSqlValue(MyExtension.ExtentionNumber) & "' AND `gr_phone_system_gr_phone_extensions_c`.`gr_phone_system_gr_phone_extensionsgr_phone_system_ida` = '" & EscapeSqlValue(PhoneSystemID) & "');", "id")
             Else
                 sPhExID = GetSomething("SELECT * FROM `sugarcrm`.`gr_phone_extensions` WHERE (`mac_address` = '" & EscapeSqlValue(Mac) & "') OR (`mac_address` ='" & EscapeSqlValue(MacColon) & "');", "id")

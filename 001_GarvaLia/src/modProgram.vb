@@ -125,7 +125,7 @@ Module modProgram
             If gbWebServiceOverWriteSecurity Then
                 gbWebServiceSecure = ReadIni("Settings", "gbWebServiceSecure", CStr(True), "")
                 gbCertificateAcceptAny = ReadIni("Settings", "gbCertificateAcceptAny", CStr(False), "")
-                goSecurityProtocolType = CType(CInt(ReadIni("Settings", "goSecurityProtocolType", CStr(48), "")), System.Net.SecurityProtocolType)
+                goSecurityProtocolType = CType(CInt(ReadIni("Settings", "goSecurityProtocolType", CStr(3072), "")), System.Net.SecurityProtocolType)
             End If
 
 

@@ -103,6 +103,11 @@ Public Class AccountsTests
             Assert.True(GetContact(oContact))
             Assert.Equal(a.ID, oContact.AccountID)
             Assert.NotEqual("", DateOrBlankFromDatabase(GetOneThing("contacts", "id", oContact.ID, "date_modified")))
+            Using o As New frmContactOpen
+                o.txtSearch.Text = sFirstName
+                RunPrivate(o, "LoadList")
+                Assert.Equal("jane@acme.test", o.lstContacts.Items(0).SubItems(6).Text)
+            End Using
 
             ' Delete marks the contact deleted; Reload leaves it out.
             Assert.True(MarkAsDeleted("contacts", oContact.ID))

@@ -11,7 +11,12 @@ Public Class CoreTests
             gsSugarPassword = "s3cret"
             gbOpenAtStartup_Cases = True
             gdTransparentLevel = 0.25
-            Assert.True(SaveProgramSettings())
+            ' Saved through the settings form, with TLS 1.2 chosen.
+            Using f As New frmSettings
+                RunPrivate(f, "GlobalVariablesToControls")
+                f.cboProtocol.SelectedIndex = 0
+                RunPrivate(f, "cmdSave_Click", Nothing, EventArgs.Empty)
+            End Using
             Assert.Contains("gsWebService=crm.test:9443", File.ReadAllText(gsIniFilePath))
             Assert.DoesNotContain("s3cret", File.ReadAllText(gsIniFilePath))
 
@@ -21,6 +26,7 @@ Public Class CoreTests
             Assert.Equal("s3cret", gsSugarPassword)
             Assert.True(gbOpenAtStartup_Cases)
             Assert.Equal(0.25, gdTransparentLevel)
+            Assert.Equal(Net.SecurityProtocolType.Tls12, goSecurityProtocolType)
         Finally
             gsIniFilePath = sSavedPath
             UseStandIn()

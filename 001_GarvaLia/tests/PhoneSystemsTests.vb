@@ -53,6 +53,15 @@ Public Class PhoneSystemsTests
         Assert.Equal("Ann", ed.lstExtensions.Items(0).SubItems(2).Text)
         Assert.Equal(sTrunk, ed.lstTrunks.Items.Cast(Of ListViewItem).Single.SubItems(1).Text)
         Assert.Equal("0", ed.lblErrorCount.Text)
+
+        ' Renumbered in its editor, an extension keeps its own record.
+        Using ex As New frmPhoneSystemsExtensionEditor
+            ex.lblExtensionID.Text = ed.lstExtensions.Items(1).Text
+            RunPrivate(ex, "LoadTheRecord")
+            ex.txtExtensionNumber.Text = "203"
+            RunPrivate(ex, "cmdSave_Click", Nothing, EventArgs.Empty)
+        End Using
+        Assert.Equal({"201", "203"}, OpenInEditor(ps.id).lstExtensions.Items.Cast(Of ListViewItem).Select(Function(li) li.SubItems(1).Text).ToArray)
     End Sub
 
     <Fact>

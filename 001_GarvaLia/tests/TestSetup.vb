@@ -12,7 +12,7 @@ Public Module TestSetup
         WriteIni("SQL", "gsMySQLDatabasePassword", EncryptString(""))
         gbWebServiceOverWriteSecurity = True
         gbCertificateAcceptAny = True
-        goSecurityProtocolType = System.Net.SecurityProtocolType.Ssl3
+        goSecurityProtocolType = System.Net.SecurityProtocolType.Tls12
         gsSugarURL = "https://" & gsWebService & "/sugarcrm/soap.php"
         If Not mbProtocol Then EstablishProperProtocol()
         mbProtocol = True
