@@ -31,8 +31,7 @@ Public Class frmSearchBox
             ' TypeName must match the runtime class name exactly, so a subclass of TextBox matches
             ' neither branch.
             If Microsoft.VisualBasic.TypeName(MyTextBox) = "TextBox" Then
-                Me.Left = MyTextBox.Parent.PointToScreen(MyTextBox.Location).X
-                Me.Top = MyTextBox.Parent.PointToScreen(MyTextBox.Location).Y + MyTextBox.Height + 2
+                Me.Location = MyTextBox.Parent.PointToScreen(New Point(MyTextBox.Left, MyTextBox.Top + MyTextBox.Height + 2))
             End If
 
             If Microsoft.VisualBasic.TypeName(MyTextBox) = "ToolStripTextBox" Then
